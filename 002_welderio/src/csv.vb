@@ -1,0 +1,85 @@
+Imports System.IO
+Public Class csv
+
+    Private Sub Button14_Click(sender As Object, e As EventArgs) Handles Button14.Click
+
+        Dim myStream As Stream = Nothing
+        Dim openFileDialog1 As New OpenFileDialog()
+
+        openFileDialog1.InitialDirectory = loader.startuppath
+        openFileDialog1.Filter = "csv files (*.csv)|*.csv"
+        openFileDialog1.FilterIndex = 2
+        openFileDialog1.RestoreDirectory = True
+
+        If openFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            Try
+                myStream = openFileDialog1.OpenFile()
+                If (myStream IsNot Nothing) Then
+                End If
+            Catch Ex As Exception
+                MessageBox.Show("Cannot read file from disk. Original error: " & Ex.Message)
+            Finally
+                ' Check this again, since we need to make sure we didn't throw an exception on open.
+                If (myStream IsNot Nothing) Then
+                    myStream.Close()
+                End If
+            End Try
+        End If
+
+        ReadCSVFileToArray("seznam", openFileDialog1.FileName)
+
+    End Sub
+
+    Sub ReadCSVFileToArray(kam As String, fileinput As String)
+
+        Dim rows As Long
+        Dim columns As Long
+        Dim rowscount As Integer
+        Dim colscount As Integer
+        Dim CSV_array(,) As String = New String(1, 1) {}
+
+        If System.IO.File.Exists(fileinput) Then
+
+            ' Split with a string uses only its first character, so lines break at the carriage
+            ' return and each later line keeps a leading line feed.
+            Dim Lines() As String = IO.File.OpenText(fileinput).ReadToEnd.Split(Environment.NewLine) ' open and read the file to a string
+            Dim Strings() As String
+
+            rows = UBound(Lines)
+
+            Strings = Lines(0).Split(";")
+            ' The first line fixes the width for every row, so each row needs at least that many
+            ' fields. Four fields give columns = 3.
+            columns = UBound(Strings)
+            ReDim CSV_array(rows, columns)
+
+            Dim row() As String
+
+            For rowscount = 0 To rows
+                Strings = Lines(rowscount).Split(";")
+                For colscount = 0 To columns
+                    ' Removes the line feed left at the start of each line by the split above.
+                    CSV_array(rowscount, colscount) = Strings(colscount).Replace(vbLf, "")
+                Next
+            Next
+
+            DataGridView1.ColumnCount = columns
+
+            DataGridView1.Columns(0).SortMode = DataGridViewColumnSortMode.NotSortable
+
+            For rowscount = 0 To rows
+                ' Shows fields 1 to 3 and skips field 0, filling the three grid columns a
+                ' four-field header produces.
+                row = New String() {CSV_array(rowscount, 1), CSV_array(rowscount, 2), CSV_array(rowscount, 3)}
+                DataGridView1.Rows.Add(row)
+                For colscount = 0 To columns
+
+                Next
+
+            Next
+
+        End If
+
+    End Sub
+
+End Class
