@@ -1,0 +1,47 @@
+Imports System.Threading
+
+''' <summary>
+''' Runs test bodies on one shared STA thread: the program's default form instances (My.Forms)
+''' belong to the thread that made them, so every test must reach them from the same thread.
+''' </summary>
+Public Module UI
+    Private ReadOnly fronta As New System.Collections.Concurrent.BlockingCollection(Of Action)
+    Private vlakno As Thread
+
+    Public Sub Run(ByVal telo As Action)
+        SyncLock fronta
+            If vlakno Is Nothing Then
+                vlakno = New Thread(Sub()
+                                        For Each a As Action In fronta.GetConsumingEnumerable()
+                                            a()
+                                        Next
+                                    End Sub)
+                vlakno.SetApartmentState(ApartmentState.STA)
+                vlakno.IsBackground = True
+                vlakno.Start()
+            End If
+        End SyncLock
+        Dim chyba As Exception = Nothing
+        Using hotovo As New ManualResetEventSlim(False)
+            fronta.Add(Sub()
+                           Try
+                               telo()
+                               Application.DoEvents()
+                           Catch ex As Exception
+                               chyba = ex
+                           Finally
+                               hotovo.Set()
+                           End Try
+                       End Sub)
+            hotovo.Wait()
+        End Using
+        If chyba IsNot Nothing Then Throw New Exception(chyba.Message, chyba)
+    End Sub
+
+    ''' <summary>The program folder as the program sees it.</summary>
+    Public ReadOnly Property Slozka As String
+        Get
+            Return AppDomain.CurrentDomain.BaseDirectory
+        End Get
+    End Property
+End Module
