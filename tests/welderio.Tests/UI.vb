@@ -38,6 +38,33 @@ Public Module UI
         If chyba IsNot Nothing Then Throw New Exception(chyba.Message, chyba)
     End Sub
 
+
+    ''' <summary>
+    ''' Answers the message boxes the program shows while the given body runs, as a user would:
+    ''' presses the button of the given result (or closes the box) and returns the texts shown.
+    ''' Must be called on the UI thread (inside UI.Run).
+    ''' </summary>
+    Public Function Odpovidej(ByVal odpoved As DialogResult, ByVal telo As Action) As List(Of String)
+        Dim texty As New List(Of String)
+        Dim casovac As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler casovac.Tick, Sub()
+                                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                         If f.GetType().Name.Contains("MessageBox") Then
+                                             texty.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                                             f.DialogResult = odpoved
+                                         End If
+                                     Next
+                                 End Sub
+        casovac.Start()
+        Try
+            telo()
+        Finally
+            casovac.Stop()
+            casovac.Dispose()
+        End Try
+        Return texty
+    End Function
+
     ''' <summary>The program folder as the program sees it.</summary>
     Public ReadOnly Property Slozka As String
         Get
