@@ -41,7 +41,7 @@ Public Module UI
 
     ''' <summary>
     ''' Answers the message boxes the program shows while the given body runs, as a user would:
-    ''' presses the button of the given result (or closes the box) and returns the texts shown.
+    ''' gives each box the given result and returns the texts shown.
     ''' Must be called on the UI thread (inside UI.Run).
     ''' </summary>
     Public Function Odpovidej(ByVal odpoved As DialogResult, ByVal telo As Action) As List(Of String)
