@@ -45,7 +45,10 @@ Public Module INIAccess
         If s < 0 Then Return vychozi
         Dim k As Integer = NajdiKlic(radky, s, klic)
         If k < 0 Then Return vychozi
-        Return radky(k).Substring(radky(k).IndexOf("="c) + 1).Trim()
+        Dim hodnota As String = radky(k).Substring(radky(k).IndexOf("="c) + 1).Trim()
+        ' As with the Windows profile functions, quotes around a value keep its outer spaces.
+        If hodnota.Length >= 2 AndAlso hodnota.StartsWith("""") AndAlso hodnota.EndsWith("""") Then hodnota = hodnota.Substring(1, hodnota.Length - 2)
+        Return hodnota
     End Function
 
     Public Sub INIWrite(ByVal soubor As String, ByVal sekce As String, ByVal klic As String, ByVal hodnota As String)

@@ -2,13 +2,15 @@ Public Class INIAccessTests
     Private ReadOnly soubor As String = Path.Combine(Path.GetTempPath(), "welderio_ini_test.ini")
 
     <Fact>
-    Public Sub Missing_file_section_or_key_gives_the_default()
+    Public Sub Read_gives_the_default_when_missing_and_keeps_quoted_spaces()
         File.Delete(soubor)
         Assert.Equal("x", INIAccess.INIRead(soubor, "base", "klic", "x"))
         File.WriteAllText(soubor, "[base]" & vbCrLf & "klic=1" & vbCrLf)
         Assert.Equal("y", INIAccess.INIRead(soubor, "jina", "klic", "y"))
         Assert.Equal("z", INIAccess.INIRead(soubor, "base", "jiny", "z"))
         Assert.Equal("1", INIAccess.INIRead(soubor, "BASE", "Klic", "z"))
+        File.WriteAllText(soubor, "[base]" & vbCrLf & "klic = "" (jun.)"" " & vbCrLf)
+        Assert.Equal(" (jun.)", INIAccess.INIRead(soubor, "base", "klic", "z"))
     End Sub
 
     <Fact>
