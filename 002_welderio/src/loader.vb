@@ -292,6 +292,19 @@ Public Class loader
         Next
     End Sub
 
+    ''' <summary>
+    ''' Opens the selected contest ("file name - description") in the contest window and hides this
+    ''' one; closing the contest window shows it again.
+    ''' </summary>
+    Private Sub btnotevrit_Click(sender As Object, e As EventArgs) Handles btnotevrit.Click
+        If lstFiles.SelectedIndex < 0 Then Exit Sub
+        Dim polozka As String = lstFiles.SelectedItem.ToString
+        loader_soutezname = polozka.Substring(0, polozka.IndexOf(" - "))
+        loader_loaddir = txtDir.Text
+        core.Show()
+        Hide()
+    End Sub
+
     ''' <summary>After the About window: the texts again and the contest list anew.</summary>
     Public Sub reload()
         nacti_jazyk()
