@@ -116,6 +116,7 @@ Public Class core
 
     Public Sub New()
         InitializeComponent()
+        InitializeComponentHodiny()
     End Sub
 
     Private Function default_data() As String
@@ -128,6 +129,7 @@ Public Class core
         naplnseznamy()
         load_zavodniku_XML_click(0)
         load_nastaveni()
+        load_hodiny()
         nastartovano = True
     End Sub
 
