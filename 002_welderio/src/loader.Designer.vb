@@ -26,6 +26,7 @@ Partial Class loader
         Me.txtDir = New System.Windows.Forms.TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
+        Me.btnAbout = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'Label1
@@ -62,11 +63,21 @@ Partial Class loader
         Me.Label3.TabIndex = 3
         Me.Label3.Visible = False
         '
+        'btnAbout
+        '
+        Me.btnAbout.Location = New System.Drawing.Point(480, 145)
+        Me.btnAbout.Name = "btnAbout"
+        Me.btnAbout.Size = New System.Drawing.Size(150, 28)
+        Me.btnAbout.TabIndex = 4
+        Me.btnAbout.Text = "O programu"
+        Me.btnAbout.UseVisualStyleBackColor = True
+        '
         'loader
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(640, 370)
+        Me.Controls.Add(Me.btnAbout)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.lstFiles)
         Me.Controls.Add(Me.txtDir)
@@ -84,4 +95,5 @@ Partial Class loader
     Friend WithEvents txtDir As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents btnAbout As System.Windows.Forms.Button
 End Class

@@ -275,7 +275,29 @@ Public Class loader
         txtDir.Text = startuppath & "..\souteze"
         nacti_jazyk()
         nacti_souteze()
+        ' Feedback written in the About window while offline goes now; if it fails it stays queued.
+        Try
+            about.checkandsend(True)
+        Catch
+        End Try
     End Sub
+
+    Private Sub btnAbout_Click(sender As Object, e As EventArgs) Handles btnAbout.Click
+        ' The About window shows the loader again when it closes.
+        about.Show()
+        Me.Hide()
+    End Sub
+
+    ''' <summary>Whether the mail server from mailer.ini takes a connection now (2 s at most).</summary>
+    Public Function InternetConnectionAvailable() As Boolean
+        Try
+            Using spojeni As New System.Net.Sockets.TcpClient
+                Return spojeni.ConnectAsync(mailer.nastaveni("server"), CInt(mailer.nastaveni("port"))).Wait(2000) AndAlso spojeni.Connected
+            End Using
+        Catch
+            Return False
+        End Try
+    End Function
 
     ''' <summary>
     ''' Lists the contests: one item "file name - description" for each desc element of each
