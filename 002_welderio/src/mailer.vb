@@ -15,7 +15,7 @@ Public Module mailer
     Public Sub poslimiemail(ByVal body As String, ByVal silent As Boolean)
         Try
             Using smtp As New System.Net.Mail.SmtpClient(nastaveni("server"), CInt(nastaveni("port")))
-                smtp.Send(nastaveni("sender"), nastaveni("recipient"), "SORG - hodnocení programu", body)
+                smtp.Send(nastaveni("sender"), nastaveni("recipient"), "Hodnocení programu", body)
             End Using
         Catch ex As Exception
             If Not silent Then MsgBox("Zprávu se nepodařilo odeslat, zůstává uložena k pozdějšímu odeslání." & vbCrLf & ex.Message, MsgBoxStyle.Exclamation)
