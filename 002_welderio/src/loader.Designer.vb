@@ -27,6 +27,7 @@ Partial Class loader
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.btnAbout = New System.Windows.Forms.Button()
+        Me.btnotevrit = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'Label1
@@ -71,6 +72,14 @@ Partial Class loader
         Me.btnAbout.TabIndex = 4
         Me.btnAbout.Text = "O programu"
         Me.btnAbout.UseVisualStyleBackColor = True
+        'btnotevrit
+        '
+        Me.btnotevrit.Location = New System.Drawing.Point(480, 40)
+        Me.btnotevrit.Name = "btnotevrit"
+        Me.btnotevrit.Size = New System.Drawing.Size(150, 28)
+        Me.btnotevrit.TabIndex = 5
+        Me.btnotevrit.Text = "Otevřít soutěž"
+        Me.btnotevrit.UseVisualStyleBackColor = True
         '
         'loader
         '
@@ -78,6 +87,7 @@ Partial Class loader
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(640, 370)
         Me.Controls.Add(Me.btnAbout)
+        Me.Controls.Add(Me.btnotevrit)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.lstFiles)
         Me.Controls.Add(Me.txtDir)
@@ -96,4 +106,5 @@ Partial Class loader
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents btnAbout As System.Windows.Forms.Button
+    Friend WithEvents btnotevrit As System.Windows.Forms.Button
 End Class
