@@ -117,6 +117,7 @@ Public Class core
     Public Sub New()
         InitializeComponent()
         InitializeComponentHodiny()
+        InitializeComponentVysledky()
     End Sub
 
     Private Function default_data() As String
