@@ -125,4 +125,145 @@ Public Class ResultsTests
                End Sub)
     End Sub
 
+    ''' <summary>F3J (no height rule), the given rounds, no final, no drops, 2 decimals.</summary>
+    Private Shared Function F3J(ByVal kola As Integer) As String
+        Return "<typ>F3J</typ><kola>" & kola - 1 & "</kola><finale>0</finale><startovistfinale>1</startovistfinale><zakl_spatne_smazat>0</zakl_spatne_smazat>" &
+            "<zakl_dobre_smazat>0</zakl_dobre_smazat><fin_spatne_smazat>0</fin_spatne_smazat><zaokrouhlovatna>2</zaokrouhlovatna><pricitatpremie>0</pricitatpremie><usefxj>False</usefxj>"
+    End Function
+
+    <Fact>
+    Public Sub Drops_count_only_when_more_rounds_than_drops_and_the_base_standing_follows_the_chosen_round()
+        UI.Run(Sub()
+                   Dim c = Otevri("rt_drops", F3J(3), Pilot(1, "Aleš", 0, "z1", "5/0//", "z2", "6/0//", "z3", "4/0//") & Pilot(2, "Bohdan", 0, "z1", "7/0//", "z2", "1/0//", "z3", "5/10//"))
+                   c.volbasmazatpoorvzakl.SelectedIndex = 1
+                   c.volbasmazatgoodvzakl.SelectedIndex = 1
+                   c.Button_prepocitat.PerformClick()
+                   c.zakladnivysledkypokolech.SelectedIndex = 1
+                   c.Button_prepocitat.PerformClick()
+                   ' After round 2 two drops leave nothing, so none is made; round 3 does not count yet.
+                   Assert.Equal({"Aleš", "Bohdan"}, Sloupec(c.arruz, 1))
+                   Assert.Equal(Cisla(660, 480), Texty(c.sectvys))
+                   Assert.Equal({Color.White, Color.White, Color.LightGray}, Enumerable.Range(2, 3).Select(Function(s) c.arruz(s, 0).BackColor).ToArray())
+                   c.zakladnivysledkypokolech.SelectedIndex = 2
+                   c.Button_prepocitat.PerformClick()
+                   ' 300 (240 and 360 dropped) against 310 (60 and 420 dropped).
+                   Assert.Equal({"Bohdan", "Aleš"}, Sloupec(c.arruz, 1))
+                   Assert.Equal(Cisla(310, 300), Texty(c.sectvys))
+                   Assert.Equal({"+1", "-1"}, Texty(c.postuplabel))
+                   Assert.Equal({Color.GreenYellow, Color.PaleVioletRed, Color.White}, Enumerable.Range(2, 3).Select(Function(s) c.arruz(s, 0).BackColor).ToArray())
+                   c.volbasmazatpoorvzakl.SelectedIndex = 2
+                   c.volbasmazatgoodvzakl.SelectedIndex = 0
+                   c.Button_prepocitat.PerformClick()
+                   Assert.Equal(Cisla(420, 360), Texty(c.sectvys))
+                   Assert.Equal({Color.White, Color.PaleVioletRed, Color.PaleVioletRed}, Enumerable.Range(2, 3).Select(Function(s) c.arruz(s, 0).BackColor).ToArray())
+                   Zavri(c, "rt_drops")
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Equal_totals_are_decided_by_the_tie_rules_in_turn_else_the_position_is_shared()
+        UI.Run(Sub()
+                   Dim c = Otevri("rt_ties", F3J(2), Pilot(1, "Aleš", 0, "z1", "5/0//", "z2", "5/0//") & Pilot(2, "Bohdan", 0, "z1", "4/0//", "z2", "6/0//") & Pilot(3, "Cyril", 2, "z1", "6/0//", "z2", "4/0//"))
+                   c.Button_prepocitat.PerformClick()
+                   Assert.Equal({"Aleš", "Bohdan", "Cyril"}, Sloupec(c.arruz, 1))
+                   Assert.Equal({"1", "1", "1"}, Texty(c.pozice))
+                   ' lng_ds1: the better last round.
+                   c.ComboBox_shodabodu1.SelectedIndex = 1
+                   c.Button_prepocitat.PerformClick()
+                   Assert.Equal({"Bohdan", "Aleš", "Cyril"}, Sloupec(c.arruz, 1))
+                   Assert.Equal({"1", "2", "3"}, Texty(c.pozice))
+                   Assert.Contains("Bohdan > Aleš (" & MyProject.Forms.loader.lng_ds1 & ")", c.infooporadi.Text)
+                   ' lng_ds3 (best round) leaves Bohdan and Cyril equal at 360; lng_ds13 puts the younger first.
+                   c.ComboBox_shodabodu1.SelectedIndex = 3
+                   c.ComboBox_shodabodu2.SelectedIndex = 13
+                   c.Button_prepocitat.PerformClick()
+                   Assert.Equal({"Cyril", "Bohdan", "Aleš"}, Sloupec(c.arruz, 1))
+                   Assert.Equal({"1", "2", "3"}, Texty(c.pozice))
+                   ' Lots cannot be drawn here: the position stays shared and the note says so.
+                   c.ComboBox_shodabodu1.SelectedIndex = 14
+                   c.ComboBox_shodabodu2.SelectedIndex = 0
+                   c.Button_prepocitat.PerformClick()
+                   Assert.Equal({"1", "1", "1"}, Texty(c.pozice))
+                   Assert.Contains("Aleš = Bohdan (" & MyProject.Forms.loader.lng_ds14 & ")", c.infooporadi.Text)
+                   Zavri(c, "rt_ties")
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Penalty_windows_landing_table_height_rule_and_round_penalties_give_the_round_points()
+        Dim pravidla As String = Path.Combine(Slozka, "definice_pravidel.ini")
+        ' A category of its own: 1 point per 2 s, landing table with ranges, from 100 s: 1 point a second
+        ' over, 5 from the time, 10 from the landing, 3 from the sum; from 200 s no time points.
+        INIAccess.INIWrite(pravidla, "categoryeditor", "cat20", "RT")
+        For Each klic As String In {"pocetbodu=1", "pocetvterin=2", "zapis_score_pristani=0-1=30;1-2=20", "penalizace1_let_zacatek=100", "penalizace1_let_konec=199",
+                                     "penalizace1_let_odecistzavterinu=1", "penalizace1_let_odecistzvterin=5", "penalizace1_let_odecistzpristani=10", "penalizace1_let_odecistzsouctu=3",
+                                     "penalizace2_let_zacatek=200", "penalizace2_let_konec=2000", "penalizace2_let_vynulovatletovycas=True"}
+            INIAccess.INIWrite(pravidla, "RT", Split(klic, "=")(0), Mid(klic, InStr(klic, "=") + 1))
+        Next
+        Try
+            UI.Run(Sub()
+                       Dim c = Otevri("rt_pen", "<typ>RT</typ><kola>2</kola><finale>0</finale><zakl_spatne_smazat>0</zakl_spatne_smazat><zakl_dobre_smazat>0</zakl_dobre_smazat>" &
+                                      "<zaokrouhlovatna>2</zaokrouhlovatna><usefxj>True</usefxj><fxjvypinaci>100</fxjvypinaci><fxjnad>2</fxjnad><fxjstyl>1</fxjstyl>",
+                                      Pilot(1, "Aleš", 0, "z1", "2/0/0,5/", "pz1", "1", "z2", "4/0/1/110", "z3", "1/0/5/", "pz3", "7", "z3_opravny", "1/30/2/", "pz3_opravny", "5"))
+                       c.Button_prepocitat.PerformClick()
+                       ' 120 s: 60 - 21 - 5, landing 30 - 10, less 3, less the penalty 1. 240 s: no time points,
+                       ' landing 30, 10 m over 100 m at 2 points. The re-flight 90 s: 45 + 20 less its own penalty 5.
+                       Assert.Equal({"50" & vbCrLf & "2/0/0,5/", "10" & vbCrLf & "4/0/1/110", "60" & vbCrLf & "1/30/2/"}, Enumerable.Range(2, 3).Select(Function(s) c.arruz(s, 0).Text).ToArray())
+                       Assert.Equal(Cisla(120), Texty(c.sectvys))
+                       Assert.Equal({"6"}, Texty(c.pen))
+                       Zavri(c, "rt_pen")
+                   End Sub)
+        Finally
+            INIAccess.INIDelete(pravidla, "RT")
+            INIAccess.INIWrite(pravidla, "categoryeditor", "cat20", "")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Recount_to_1000_rounding_and_bonus_points_follow_the_settings()
+        UI.Run(Sub()
+                   Dim c = Otevri("rt_recount", F3J(1) & "<bonuspoints>50;30</bonuspoints>", Pilot(1, "Aleš", 0, "z1", "5/0//") & Pilot(2, "Bohdan", 0, "z1", "4/10,4//") & Pilot(3, "Cyril", 0, "z1", "3/20,6//"))
+                   c.ComboBox_zaokrouhlovatna.SelectedIndex = 0
+                   c.Button_prepocitat.PerformClick()
+                   Assert.Equal({"300", "250", "201"}, Texty(c.sectvys))
+                   Assert.Equal({"1000", "833", "670"}, Texty(c.sectvys_prep))
+                   Assert.Equal({"1000", "833", "670"}, Texty(c.finalovasectvys_prep))
+                   c.ComboBox_prepocitavatna1000.SelectedIndex = 1
+                   c.ComboBox_pricitatpremie.SelectedIndex = 1
+                   c.Button_prepocitat.PerformClick()
+                   Assert.Equal({"300", "250", "201"}, Texty(c.sectvys_prep))
+                   Assert.Equal({"1000 + 50 = 1050", "833 + 30 = 863", "670 + 0 = 670"}, Texty(c.finalovasectvys_prep))
+                   Assert.Equal({"1000 + 50 = 1050", "833 + 30 = 863", "670 + 0 = 670"}, Sloupec(c.jensenioriarr, 4))
+                   c.ComboBox_prepna1000celkove.SelectedIndex = 1
+                   c.Button_prepocitat.PerformClick()
+                   Assert.Equal({"300 + 50 = 350", "250 + 30 = 280", "201 + 0 = 201"}, Texty(c.finalovasectvys_prep))
+                   Zavri(c, "rt_recount")
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Final_drops_the_worst_flight_keeps_base_order_on_equal_totals_and_is_left_out_without_a_final()
+        UI.Run(Sub()
+                   Dim c = Otevri("rt_final", F3J(1), Pilot(1, "Aleš", 0, "z1", "9/0//", "f1", "10/0//", "f2", "9/0//", "f3", "5/0//") &
+                                  Pilot(2, "Bohdan", 0, "z1", "8/0//", "f1", "10/0//", "f2", "5/0//", "f3", "9/0//") & Pilot(3, "Cyril", 0, "z1", "7/0//", "f1", "15/0//"))
+                   c.volbafinale.SelectedIndex = 3
+                   c.volbastartovistfinale.SelectedIndex = 1
+                   c.volbasmazatpoorvfin.SelectedIndex = 1
+                   c.Button_prepocitat.PerformClick()
+                   Assert.Equal({4, 2}, {c.pocetfinkol, c.pocetstartovistfinale})
+                   Assert.Equal({"Aleš", "Bohdan", "Cyril"}, Sloupec(c.finalovaarruz, 1))
+                   Assert.Equal(Cisla(1140, 1140), Sloupec(c.finalova_vysledektextbox, 0).Take(2).ToArray())
+                   Assert.Equal({"1", "2", ""}, Texty(c.superfinalovapozice))
+                   Assert.Equal(Color.PaleVioletRed, c.finalova_vysledektextbox(3, 0).BackColor)
+                   Assert.Equal(Color.PaleVioletRed, c.finalova_vysledektextbox(2, 1).BackColor)
+                   Assert.Equal("", c.finalova_vysledektextbox(1, 2).Text)
+                   c.volbafinale.SelectedIndex = 0
+                   c.Button_prepocitat.PerformClick()
+                   Assert.Equal({1, 0}, {c.pocetfinkol, c.pocetstartovistfinale})
+                   Assert.Equal({"", "", ""}, Texty(c.superfinalovapozice))
+                   Assert.Equal({"1", "2", "3"}, Texty(c.finalovapozice))
+                   Zavri(c, "rt_final")
+               End Sub)
+    End Sub
+
 End Class
