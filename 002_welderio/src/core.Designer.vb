@@ -902,7 +902,7 @@ Partial Class core
         Me.lbl_last10basem.AutoSize = True
         Me.lbl_last10basem.Location = New System.Drawing.Point(670, 67)
         Me.lbl_last10basem.Size = New System.Drawing.Size(150, 13)
-        Me.lbl_last10basem.Text = "Posl. 10 s základ (min)"
+        Me.lbl_last10basem.Text = "Pracovní čas základ (min)"
         Me.lbl_last10basem.Name = "lbl_last10basem"
         Me.lbl_last10basem.TabIndex = 62
         '
@@ -919,7 +919,7 @@ Partial Class core
         Me.lbl_last10bases.AutoSize = True
         Me.lbl_last10bases.Location = New System.Drawing.Point(670, 93)
         Me.lbl_last10bases.Size = New System.Drawing.Size(150, 13)
-        Me.lbl_last10bases.Text = "Posl. 10 s základ (s)"
+        Me.lbl_last10bases.Text = "Pracovní čas základ (s)"
         Me.lbl_last10bases.Name = "lbl_last10bases"
         Me.lbl_last10bases.TabIndex = 64
         '
@@ -936,7 +936,7 @@ Partial Class core
         Me.lbl_last10finm.AutoSize = True
         Me.lbl_last10finm.Location = New System.Drawing.Point(670, 119)
         Me.lbl_last10finm.Size = New System.Drawing.Size(150, 13)
-        Me.lbl_last10finm.Text = "Posl. 10 s finále (min)"
+        Me.lbl_last10finm.Text = "Pracovní čas finále (min)"
         Me.lbl_last10finm.Name = "lbl_last10finm"
         Me.lbl_last10finm.TabIndex = 66
         '
@@ -953,7 +953,7 @@ Partial Class core
         Me.lbl_last10fins.AutoSize = True
         Me.lbl_last10fins.Location = New System.Drawing.Point(670, 145)
         Me.lbl_last10fins.Size = New System.Drawing.Size(150, 13)
-        Me.lbl_last10fins.Text = "Posl. 10 s finále (s)"
+        Me.lbl_last10fins.Text = "Pracovní čas finále (s)"
         Me.lbl_last10fins.Name = "lbl_last10fins"
         Me.lbl_last10fins.TabIndex = 68
         '
