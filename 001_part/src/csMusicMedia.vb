@@ -438,7 +438,13 @@ Public Class csMusicMedia
     ' =========================================================================================
     '   API Declarations, Note this is the function we will use to play all media  
     ' =========================================================================================
-    Private Declare Function mciSendString Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpstrReturnString As String, ByVal uReturnLength As Integer, ByVal hwndCallback As Integer) As Integer
+    Private Declare Function mciSendStringNative Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpstrReturnString As String, ByVal uReturnLength As Integer, ByVal hwndCallback As Integer) As Integer
+
+    ' Mono's marshalling of the reply buffer fails on Nothing, so an empty buffer is passed instead.
+    Private Function mciSendString(ByVal lpstrCommand As String, ByRef lpstrReturnString As String, ByVal uReturnLength As Integer, ByVal hwndCallback As Integer) As Integer
+        If lpstrReturnString Is Nothing Then lpstrReturnString = ""
+        Return mciSendStringNative(lpstrCommand, lpstrReturnString, uReturnLength, hwndCallback)
+    End Function
 #End Region
 
 
