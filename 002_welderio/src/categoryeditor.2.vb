@@ -5,7 +5,7 @@ Partial Public Class categoryeditor
     ''' Rebuilds the category list on the new-contest form so it shows what was saved while this
     ''' editor was open.
     ''' </summary>
-    Private Sub categoryeditor_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub categoryeditor_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Clears first so reopening the editor does not duplicate entries.
         nova_soutez.volbakategorie.Items.Clear()
         Dim valueread As String
@@ -30,7 +30,7 @@ Partial Public Class categoryeditor
     ''' The culture must be set before the separator line, because that line edits whatever culture
     ''' is current on this thread.
     ''' </summary>
-    Private Sub categoryeditor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub categoryeditor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' *************************nastaveni programu techniky, ktera uz se nepouziva -> jde na CultureInfo
         Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("cs-CZ")
         ' A culture built with New CultureInfo can be changed, so this write does not throw. It

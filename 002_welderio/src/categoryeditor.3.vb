@@ -260,7 +260,7 @@ Partial Public Class categoryeditor
     ''' Shows the second option page and hides the first. Both pages share one position, so only the
     ''' visible one can be seen.
     ''' </summary>
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
 
         GroupBox2.Visible = False
         GroupBox3.Visible = True
