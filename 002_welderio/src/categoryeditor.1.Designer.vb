@@ -1941,7 +1941,7 @@ Partial Class categoryeditor
         '
         Me.ComboBox_zaokrouhlovatna.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.ComboBox_zaokrouhlovatna.FormattingEnabled = True
-        Me.ComboBox_zaokrouhlovatna.Items.AddRange(New Object() {"0 desetinných míst", "1 desetinné místo", "2 desetinná místa", "3 desetinná místa"})
+        Me.ComboBox_zaokrouhlovatna.Items.AddRange(New Object() {"0 desetinných míst", "1 desetinné místo", "2 desetinná místa"})
         Me.ComboBox_zaokrouhlovatna.Location = New System.Drawing.Point(150, 93)
         Me.ComboBox_zaokrouhlovatna.Name = "ComboBox_zaokrouhlovatna"
         Me.ComboBox_zaokrouhlovatna.Size = New System.Drawing.Size(125, 21)
@@ -2251,7 +2251,7 @@ Partial Class categoryeditor
         '
         Me.pauzameziskupinama.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.pauzameziskupinama.FormattingEnabled = True
-        Me.pauzameziskupinama.Items.AddRange(New Object() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "11", "12", "13", "14", "15", "16", "17", "18", "19", "20", "21", "22", "23", "24", "25", "26", "27", "28", "29", "30"})
+        Me.pauzameziskupinama.Items.AddRange(New Object() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "11", "12", "13", "14", "15", "16", "17", "18", "19", "20", "21", "22", "23", "24", "25", "26", "27", "28", "29", "30", "31", "32", "33", "34", "35", "36", "37", "38", "39", "40", "41", "42", "43", "44", "45", "46", "47", "48", "49", "50", "51", "52", "53", "54", "55", "56", "57", "58", "59"})
         Me.pauzameziskupinama.Location = New System.Drawing.Point(150, 74)
         Me.pauzameziskupinama.Name = "pauzameziskupinama"
         Me.pauzameziskupinama.Size = New System.Drawing.Size(125, 21)
@@ -2269,7 +2269,7 @@ Partial Class categoryeditor
         '
         Me.pauzamezikolama.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.pauzamezikolama.FormattingEnabled = True
-        Me.pauzamezikolama.Items.AddRange(New Object() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "11", "12", "13", "14", "15", "16", "17", "18", "19", "20", "21", "22", "23", "24", "25", "26", "27", "28", "29", "30", "31", "32", "33", "34", "35", "36", "37", "38", "39", "40", "41", "42", "43", "44", "45", "46", "47", "48", "49", "50", "51", "52", "53", "54", "55", "56", "57", "58", "59", "60"})
+        Me.pauzamezikolama.Items.AddRange(New Object() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "11", "12", "13", "14", "15", "16", "17", "18", "19", "20", "21", "22", "23", "24", "25", "26", "27", "28", "29", "30", "31", "32", "33", "34", "35", "36", "37", "38", "39", "40", "41", "42", "43", "44", "45", "46", "47", "48", "49", "50", "51", "52", "53", "54", "55", "56", "57", "58", "59", "60", "61", "62", "63", "64", "65", "66", "67", "68", "69", "70", "71", "72", "73", "74", "75", "76", "77", "78", "79", "80", "81", "82", "83", "84", "85", "86", "87", "88", "89", "90", "91", "92", "93", "94", "95", "96", "97", "98", "99", "100", "101", "102", "103", "104", "105", "106", "107", "108", "109", "110", "111", "112", "113", "114", "115", "116", "117", "118", "119", "120"})
         Me.pauzamezikolama.Location = New System.Drawing.Point(150, 101)
         Me.pauzamezikolama.Name = "pauzamezikolama"
         Me.pauzamezikolama.Size = New System.Drawing.Size(125, 21)
@@ -2287,20 +2287,20 @@ Partial Class categoryeditor
         '
         Me.obed_pokole.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.obed_pokole.FormattingEnabled = True
-        Me.obed_pokole.Items.AddRange(New Object() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10"})
+        Me.obed_pokole.Items.AddRange(New Object() {"bez oběda", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10"})
         Me.obed_pokole.Location = New System.Drawing.Point(150, 128)
         Me.obed_pokole.Name = "obed_pokole"
-        Me.obed_pokole.Size = New System.Drawing.Size(60, 21)
+        Me.obed_pokole.Size = New System.Drawing.Size(75, 21)
         Me.obed_pokole.TabIndex = 9
         '
         'obed_minut
         '
         Me.obed_minut.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.obed_minut.FormattingEnabled = True
-        Me.obed_minut.Items.AddRange(New Object() {"0", "5", "10", "15", "20", "25", "30", "35", "40", "45", "50", "55", "60", "65", "70", "75", "80", "85", "90", "95", "100", "105", "110", "115", "120"})
-        Me.obed_minut.Location = New System.Drawing.Point(215, 128)
+        Me.obed_minut.Items.AddRange(New Object() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10", "11", "12", "13", "14", "15", "16", "17", "18", "19", "20", "21", "22", "23", "24", "25", "26", "27", "28", "29", "30", "31", "32", "33", "34", "35", "36", "37", "38", "39", "40", "41", "42", "43", "44", "45", "46", "47", "48", "49", "50", "51", "52", "53", "54", "55", "56", "57", "58", "59", "60", "61", "62", "63", "64", "65", "66", "67", "68", "69", "70", "71", "72", "73", "74", "75", "76", "77", "78", "79", "80", "81", "82", "83", "84", "85", "86", "87", "88", "89", "90", "91", "92", "93", "94", "95", "96", "97", "98", "99", "100", "101", "102", "103", "104", "105", "106", "107", "108", "109", "110", "111", "112", "113", "114", "115", "116", "117", "118", "119", "120"})
+        Me.obed_minut.Location = New System.Drawing.Point(230, 128)
         Me.obed_minut.Name = "obed_minut"
-        Me.obed_minut.Size = New System.Drawing.Size(60, 21)
+        Me.obed_minut.Size = New System.Drawing.Size(45, 21)
         Me.obed_minut.TabIndex = 10
         '
         'GroupBox6
