@@ -431,7 +431,7 @@ Partial Public Class nova_soutez
                 savedoXML(k, "jmeno", TextBox1_database_jmeno.Text, False)
                 savedoXML(k, "klub", TextBox1_database_klub.Text, False)
                 savedoXML(k, "stat", TextBox1_database_stat.Text, False)
-                savedoXML(k, "licence", przdzeno, False)
+                savedoXML(k, "licencenat", przdzeno, False)
 
                 savedoXML(k, "frekvence", ComboBox1__database_modul.SelectedItem, False)
                 savedoXML(k, "kanal", ComboBox_database_kanal.SelectedItem, False)

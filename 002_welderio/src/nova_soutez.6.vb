@@ -375,7 +375,7 @@ Partial Public Class nova_soutez
             savedoSORGNOVE_XML(autoincrement, "jmeno", docast(0))
             savedoSORGNOVE_XML(autoincrement, "klub", docast(1))
             savedoSORGNOVE_XML(autoincrement, "stat", docast(2))
-            savedoSORGNOVE_XML(autoincrement, "licence", docast(3))
+            savedoSORGNOVE_XML(autoincrement, "licencenat", docast(3))
             savedoSORGNOVE_XML(autoincrement, "frekvence", docast(4))
             savedoSORGNOVE_XML(autoincrement, "kanal", docast(5))
             savedoSORGNOVE_XML(autoincrement, "kanal2", docast(6))
