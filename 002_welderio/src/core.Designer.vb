@@ -30,6 +30,7 @@ Partial Class core
         Me.TabPage5 = New System.Windows.Forms.TabPage()
         Me.ListBox1_seznamzavodniku = New System.Windows.Forms.ListBox()
         Me.btn_smazatvysledky = New System.Windows.Forms.Button()
+        Me.btn_pridatzavodniky = New System.Windows.Forms.Button()
         Me.lbl_volbakategorie = New System.Windows.Forms.Label()
         Me.volbakategorie = New System.Windows.Forms.ComboBox()
         Me.lbl_volbakol = New System.Windows.Forms.Label()
@@ -174,6 +175,7 @@ Partial Class core
         '
         Me.TabPage1.Controls.Add(Me.ListBox1_seznamzavodniku)
         Me.TabPage1.Controls.Add(Me.btn_smazatvysledky)
+        Me.TabPage1.Controls.Add(Me.btn_pridatzavodniky)
         Me.TabPage1.Location = New System.Drawing.Point(4, 22)
         Me.TabPage1.Name = "TabPage1"
         Me.TabPage1.Padding = New System.Windows.Forms.Padding(3)
@@ -349,6 +351,15 @@ Partial Class core
         Me.btn_smazatvysledky.UseVisualStyleBackColor = True
         Me.btn_smazatvysledky.Name = "btn_smazatvysledky"
         Me.btn_smazatvysledky.TabIndex = 1
+        '
+        'btn_pridatzavodniky
+        '
+        Me.btn_pridatzavodniky.Location = New System.Drawing.Point(330, 45)
+        Me.btn_pridatzavodniky.Size = New System.Drawing.Size(200, 28)
+        Me.btn_pridatzavodniky.Text = "Přidat soutěžící"
+        Me.btn_pridatzavodniky.UseVisualStyleBackColor = True
+        Me.btn_pridatzavodniky.Name = "btn_pridatzavodniky"
+        Me.btn_pridatzavodniky.TabIndex = 2
         '
         'lbl_volbakategorie
         '
@@ -1368,6 +1379,7 @@ Partial Class core
     Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
     Friend WithEvents ListBox1_seznamzavodniku As System.Windows.Forms.ListBox
     Friend WithEvents btn_smazatvysledky As System.Windows.Forms.Button
+    Friend WithEvents btn_pridatzavodniky As System.Windows.Forms.Button
     Friend WithEvents lbl_volbakategorie As System.Windows.Forms.Label
     Friend WithEvents volbakategorie As System.Windows.Forms.ComboBox
     Friend WithEvents lbl_volbakol As System.Windows.Forms.Label

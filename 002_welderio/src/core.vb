@@ -507,6 +507,12 @@ Public Class core
         editaceletulohy.Show()
     End Sub
 
+    ''' <summary>Adds competitors from the pilot register; nova_soutez reloads them here when it closes.</summary>
+    Private Sub btn_pridatzavodniky_Click(sender As Object, e As EventArgs) Handles btn_pridatzavodniky.Click
+        loader.Label3.Text = "include"
+        nova_soutez.Show()
+    End Sub
+
     Private Sub btn_smazatvysledky_Click(sender As Object, e As EventArgs) Handles btn_smazatvysledky.Click
         mazaci_form.vymazej_score_u_vsech(True)
     End Sub

@@ -27,6 +27,8 @@ Partial Class loader
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.btnotevrit = New System.Windows.Forms.Button()
+        Me.btnnova = New System.Windows.Forms.Button()
+        Me.btnseznam = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'Label1
@@ -72,12 +74,32 @@ Partial Class loader
         Me.btnotevrit.Text = "Otevřít soutěž"
         Me.btnotevrit.UseVisualStyleBackColor = True
         '
+        'btnnova
+        '
+        Me.btnnova.Location = New System.Drawing.Point(480, 75)
+        Me.btnnova.Name = "btnnova"
+        Me.btnnova.Size = New System.Drawing.Size(150, 28)
+        Me.btnnova.TabIndex = 5
+        Me.btnnova.Text = "Nová soutěž"
+        Me.btnnova.UseVisualStyleBackColor = True
+        '
+        'btnseznam
+        '
+        Me.btnseznam.Location = New System.Drawing.Point(480, 110)
+        Me.btnseznam.Name = "btnseznam"
+        Me.btnseznam.Size = New System.Drawing.Size(150, 28)
+        Me.btnseznam.TabIndex = 6
+        Me.btnseznam.Text = "Seznam pilotů"
+        Me.btnseznam.UseVisualStyleBackColor = True
+        '
         'loader
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(640, 370)
         Me.Controls.Add(Me.btnotevrit)
+        Me.Controls.Add(Me.btnnova)
+        Me.Controls.Add(Me.btnseznam)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.lstFiles)
         Me.Controls.Add(Me.txtDir)
@@ -96,4 +118,6 @@ Partial Class loader
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents btnotevrit As System.Windows.Forms.Button
+    Friend WithEvents btnnova As System.Windows.Forms.Button
+    Friend WithEvents btnseznam As System.Windows.Forms.Button
 End Class

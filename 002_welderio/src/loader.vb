@@ -305,6 +305,16 @@ Public Class loader
         Hide()
     End Sub
 
+    ''' <summary>
+    ''' New contest and pilot register: nova_soutez reads its mode from Label3. This window hides
+    ''' while it is open; closing it shows this one again.
+    ''' </summary>
+    Private Sub btnnova_Click(sender As Object, e As EventArgs) Handles btnnova.Click, btnseznam.Click
+        Label3.Text = If(sender Is btnnova, "nova", "seznam")
+        nova_soutez.Show()
+        Hide()
+    End Sub
+
     ''' <summary>After the About window: the texts again and the contest list anew.</summary>
     Public Sub reload()
         nacti_jazyk()
