@@ -10,6 +10,7 @@ out=tests/welderio.Tests/bin/Release/net48
 export MONO_IOMAP=all
 cd "$out"
 status=0
+rm -f results.xml
 xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe welderio.Tests.dll -noshadow -parallel none -xml results.xml "$@" || status=$?
 python3 - <<'PY'
 import xml.etree.ElementTree as ET
