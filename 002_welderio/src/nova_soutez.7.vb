@@ -202,6 +202,10 @@ Partial Public Class nova_soutez
         For Each pocitadlo As String In {"celkemvytvorenokol", "celkemvytvorenoskupin", "celkemvytvorenostartovist"}
             prvek(data, pocitadlo, "0")
         Next
+        ' The round tasks window reads a task for each round; an F3K round stores a task position.
+        For i As Integer = 1 To 10
+            prvek(data, "letovaulohakola_" & i, If(INIAccess.INIRead(ini, kategorie, "usef3k", "False") = "True", "0", ""))
+        Next
         For i As Integer = 0 To aktuzivatel.Count - 1
             If aktuzivatel(i).id > 0 Then zapis_uzivatele(novaXML, aktuzivatel(i))
         Next

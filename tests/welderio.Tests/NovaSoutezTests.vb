@@ -135,6 +135,7 @@ Public Class NovaSoutezTests
                        Assert.Equal(INIAccess.INIRead(vychozi, "F3K", "kola", "?"), doc.SelectSingleNode("sorgdata/data/kola").InnerText)
                        Assert.Equal(INIAccess.INIRead(vychozi, "F3K", "fxjpod", "?"), doc.SelectSingleNode("sorgdata/data/fxjpod").InnerText)
                        Assert.Equal("0", doc.SelectSingleNode("sorgdata/data/celkemvytvorenostartovist").InnerText)
+                       Assert.Equal("0", doc.SelectSingleNode("sorgdata/data/letovaulohakola_10").InnerText)
                        Dim piloti = doc.SelectNodes("sorgdata/uzivatel").Cast(Of XmlNode).ToList()
                        Assert.Equal({"10", "12"}, piloti.Select(Function(u) u.Attributes("id").Value).ToArray())
                        Assert.Equal("Klub Gama", piloti(1).SelectSingleNode("klub").InnerText)
