@@ -2279,7 +2279,7 @@ Partial Class categoryeditor
         '
         Me.Label16.Location = New System.Drawing.Point(10, 131)
         Me.Label16.Name = "Label16"
-        Me.Label16.Size = New System.Drawing.Size(135, 13)
+        Me.Label16.Size = New System.Drawing.Size(135, 26)
         Me.Label16.TabIndex = 8
         Me.Label16.Text = "Oběd po kole / minut"
         '
