@@ -116,6 +116,8 @@ Public Class core
 
     Public Sub New()
         InitializeComponent()
+        InitializeComponentHodiny()
+        InitializeComponentVysledky()
     End Sub
 
     Private Function default_data() As String
@@ -128,6 +130,7 @@ Public Class core
         naplnseznamy()
         load_zavodniku_XML_click(0)
         load_nastaveni()
+        load_hodiny()
         nastartovano = True
     End Sub
 
@@ -505,6 +508,12 @@ Public Class core
             Next
         End If
         editaceletulohy.Show()
+    End Sub
+
+    ''' <summary>Adds competitors from the pilot register; nova_soutez reloads them here when it closes.</summary>
+    Private Sub btn_pridatzavodniky_Click(sender As Object, e As EventArgs) Handles btn_pridatzavodniky.Click
+        loader.Label3.Text = "include"
+        nova_soutez.Show()
     End Sub
 
     Private Sub btn_smazatvysledky_Click(sender As Object, e As EventArgs) Handles btn_smazatvysledky.Click
