@@ -118,6 +118,7 @@ Public Class core
         InitializeComponent()
         InitializeComponentHodiny()
         InitializeComponentVysledky()
+        InitializeComponentTisk()
     End Sub
 
     Private Function default_data() As String
