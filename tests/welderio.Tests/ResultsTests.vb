@@ -12,13 +12,13 @@ Public Class ResultsTests
     Private Shared ReadOnly souteze As String = Path.Combine(Slozka, "..", "souteze")
 
     ' 4 rounds, drop 1 worst and 1 best, a final of 2 flights for 3, recount to 1000, 2 decimals.
-    Private Const nastaveni As String = "<typ>F5J</typ><kola>3</kola><finale>2</finale><startovistfinale>2</startovistfinale><startovist>2</startovist>" &
+    Friend Const nastaveni As String = "<typ>F5J</typ><kola>3</kola><finale>2</finale><startovistfinale>2</startovistfinale><startovist>2</startovist>" &
         "<zakl_spatne_smazat>1</zakl_spatne_smazat><zakl_dobre_smazat>1</zakl_dobre_smazat><fin_spatne_smazat>0</fin_spatne_smazat><fin_dobre_smazat>0</fin_dobre_smazat>" &
         "<zaokrouhlovatna>2</zaokrouhlovatna><prepocitavatna1000>0</prepocitavatna1000><prepocitavatna1000celkove>0</prepocitavatna1000celkove><pricitatpremie>0</pricitatpremie>" &
         "<shodabodu1>0</shodabodu1><shodabodu2>0</shodabodu2><usefxj>True</usefxj><fxjvypinaci>200</fxjvypinaci><fxjnad>3</fxjnad><fxjpod>0,5</fxjpod><fxjstyl>0</fxjstyl>"
 
     ''' <summary>A competitor: name, age category, then element/value pairs of his results.</summary>
-    Private Shared Function Pilot(ByVal id As Integer, ByVal jmeno As String, ByVal kategorie As Integer, ByVal ParamArray vysledky() As String) As String
+    Friend Shared Function Pilot(ByVal id As Integer, ByVal jmeno As String, ByVal kategorie As Integer, ByVal ParamArray vysledky() As String) As String
         Dim s As String = "<uzivatel id=""" & id & """><id>" & id & "</id><jmeno>" & jmeno & "</jmeno><kategorie>" & kategorie & "</kategorie>"
         For i As Integer = 0 To vysledky.Length - 2 Step 2
             s &= "<vysledek_" & vysledky(i) & ">" & vysledky(i + 1) & "</vysledek_" & vysledky(i) & ">"
@@ -27,7 +27,7 @@ Public Class ResultsTests
     End Function
 
     ''' <summary>Six competitors, two of each age category, with a re-flight, penalties, an empty round and a final.</summary>
-    Private Shared ReadOnly piloti As String =
+    Friend Shared ReadOnly piloti As String =
         Pilot(1, "Aleš", 0, "z1", "9/0/1/", "z2", "8/20/3/210", "z3", "9/30/2/", "z4", "7/0//") &
         Pilot(2, "Bohdan", 0, "z1", "10/0/1/", "z2", "9/0/11/", "z3", "10/30/1/", "f1", "14/58/1/", "f2", "14/40/1/", "pf2", "20") &
         Pilot(3, "Cyril", 1, "z1", "8/0/2/", "z2", "9/10/1/", "z3", "11/5/1/", "z3_opravny", "9/50/4/", "z4", "9/20/5/", "pz4", "100", "f1", "15/0/1/", "f2", "13/20/2/") &
@@ -36,7 +36,7 @@ Public Class ResultsTests
         Pilot(6, "František", 2, "z1", "9/50/1/", "z2", "9/55/1/", "z4", "9/45/2/", "f1", "14/50/1/", "f2", "15/10/1/")
 
     ''' <summary>Writes the contest, opens it from the loader as a user would and returns the window.</summary>
-    Private Shared Function Otevri(ByVal jmeno As String, ByVal data As String, ByVal uzivatele As String) As core
+    Friend Shared Function Otevri(ByVal jmeno As String, ByVal data As String, ByVal uzivatele As String) As core
         Directory.CreateDirectory(souteze)
         File.WriteAllText(Path.Combine(souteze, jmeno & ".xml"), "<?xml version=""1.0"" encoding=""utf-8""?><sorgdata><data><desc>Test " & jmeno & "</desc>" & data & "</data>" & uzivatele & "</sorgdata>")
         Dim l = MyProject.Forms.loader
@@ -49,7 +49,7 @@ Public Class ResultsTests
         Return c
     End Function
 
-    Private Shared Sub Zavri(ByVal c As core, ByVal jmeno As String)
+    Friend Shared Sub Zavri(ByVal c As core, ByVal jmeno As String)
         c.Close()
         File.Delete(Path.Combine(souteze, jmeno & ".xml"))
     End Sub
