@@ -42,8 +42,9 @@ Partial Public Class core
 
     Private Sub casovac_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick, Timer2.Tick
         Dim ted As TimeSpan = stopky.Elapsed
-        posun_hodiny(ted - posledni)
+        Dim krok As TimeSpan = ted - posledni
         posledni = ted
+        posun_hodiny(krok)
     End Sub
 
     ''' <summary>

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The contest clock on core's "Čas" page. The timers' tick code (core.posun_hodiny) is driven in
-''' steps of one second, so no test waits on the wall clock.
+''' steps of one second; only the follow-up test runs the clock's own timer on the wall clock.
 ''' </summary>
 Public Class ClockTests
 
@@ -90,9 +90,25 @@ Public Class ClockTests
     End Sub
 
     ''' <summary>
-    ''' Each row is a setup saved in clocksetup: start, stop, after working time, after preparation
+    ''' Saves a setup in clocksetup as a user would: start, stop, after working time, after preparation
     ''' time (1 to 3 as its radio buttons), with the preparation time starting at working time 0:02,
-    ''' stopping at working time 0:04 or after 0:02 of its own; the working time lasts 0:05.
+    ''' stopping at working time 0:04 or after 0:02 of its own.
+    ''' </summary>
+    Private Shared Sub Nastav(ByVal setup As String)
+        Okna.core.Button_nastavenicasu.PerformClick()
+        Dim cs = Okna.clocksetup
+        For i As Integer = 0 To 3
+            CType(cs.Controls.Find({"start", "stop", "afterw", "afterp"}(i) & setup(i), True)(0), RadioButton).Checked = True
+        Next
+        cs.prepstartinsec.Value = 2
+        cs.preplensec.Value = 4
+        cs.prepstopaftersec.Value = 2
+        cs.Button2.PerformClick()
+        cs.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Each row is a setup (see Nastav); the working time lasts 0:05.
     ''' Actions: W/P start working/preparation time, w/p stop them, "." one second. After each
     ''' second: what runs (W, P, B = both, - = none) and the seconds shown on the clock.
     ''' </summary>
@@ -106,16 +122,7 @@ Public Class ClockTests
                    Otevri("0:05 0:05", False)
                    Try
                        Dim c = Okna.core
-                       c.Button_nastavenicasu.PerformClick()
-                       Dim cs = Okna.clocksetup
-                       For i As Integer = 0 To 3
-                           CType(cs.Controls.Find({"start", "stop", "afterw", "afterp"}(i) & setup(i), True)(0), RadioButton).Checked = True
-                       Next
-                       cs.prepstartinsec.Value = 2
-                       cs.preplensec.Value = 4
-                       cs.prepstopaftersec.Value = 2
-                       cs.Button2.PerformClick()
-                       cs.Close()
+                       Nastav(setup)
                        Dim zaznam As New List(Of String)
                        For Each a As Char In akce
                            Select Case a
@@ -132,6 +139,37 @@ Public Class ClockTests
                        Next
                        Assert.Equal(ocekavano, String.Join(" ", zaznam))
                        Assert.Equal(setup(0), INIAccess.INIRead(Path.Combine(souteze, "ct_soutez_data.ini"), "base", "prepstart", "?"))
+                   Finally
+                       Zavri()
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The follow-ups that the clock starts itself from a full stop, run by its own timer in real time:
+    ''' working time 0:02 and preparation time stopping after 0:02 (setup as in Nastav), counting down.
+    ''' What runs (W working, P preparation) and the seconds shown, each change once.
+    ''' </summary>
+    <Theory>
+    <InlineData("3222", "W", "W2 W1 P2 P1 W2 W1")>
+    <InlineData("3211", "W", "W2 W1 W2 W1")>
+    <InlineData("3211", "P", "P2 P1 P2 P1")>
+    Public Sub A_follow_up_that_the_clock_starts_itself_runs_from_its_full_length(ByVal setup As String, ByVal start As String, ByVal ocekavano As String)
+        UI.Run(Sub()
+                   Otevri("0:02 0:02", True)
+                   Try
+                       Dim c = Okna.core
+                       Nastav(setup)
+                       If start = "W" Then c.pracovni_start_z.PerformClick() Else c.pripravny_start_z.PerformClick()
+                       Dim zaznam As New List(Of String)
+                       Dim hodinky = Stopwatch.StartNew()
+                       While zaznam.Count < ocekavano.Split(" "c).Length AndAlso hodinky.Elapsed.TotalSeconds < 10
+                           Application.DoEvents()
+                           Dim stav As String = If(c.pracovni_bezi, "W", "P") & CInt(c.Label979.Text.Substring(3))
+                           If zaznam.LastOrDefault() <> stav Then zaznam.Add(stav)
+                           Threading.Thread.Sleep(20)
+                       End While
+                       Assert.Equal(ocekavano, String.Join(" ", zaznam))
                    Finally
                        Zavri()
                    End Try
