@@ -75,9 +75,12 @@ Public Module INIAccess
         File.WriteAllLines(soubor, radky.ToArray())
     End Sub
 
-    ''' <summary>Points for the printed sheets: cut down (never up) to two decimal places.</summary>
-    Public Function roundDown(ByVal hodnota As Double) As String
-        Return CStr(Math.Floor(hodnota * 100 + 0.000001) / 100)
+    ''' <summary>
+    ''' Points for the printed sheets: cut down (never up) to two decimal places of the value as the
+    ''' caller holds it (a Single sum by its own digits, a text as written).
+    ''' </summary>
+    Public Function roundDown(ByVal hodnota As Object) As String
+        Return CStr(Math.Floor(CDec(hodnota) * 100) / 100)
     End Function
 
 End Module

@@ -40,5 +40,8 @@ Public Class INIAccessTests
         Assert.Equal("12,34", INIAccess.roundDown("12,349"))
         Assert.Equal("1000", INIAccess.roundDown(999.996 + 0.004))
         Assert.Equal("0,29", INIAccess.roundDown(0.29))
+        ' The sheets' bonus sums are Singles: 972.97 + 30 is 1002.96997… as a Double.
+        Assert.Equal("1002,97", INIAccess.roundDown(972.97F + 30.0F))
+        Assert.Equal("1002,97", INIAccess.roundDown(1002.979F))
     End Sub
 End Class
