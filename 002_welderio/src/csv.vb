@@ -40,9 +40,7 @@ Public Class csv
 
         If System.IO.File.Exists(fileinput) Then
 
-            ' Split with a string uses only its first character, so lines break at the carriage
-            ' return and each later line keeps a leading line feed.
-            Dim Lines() As String = IO.File.OpenText(fileinput).ReadToEnd.Split(Environment.NewLine) ' open and read the file to a string
+            Dim Lines() As String = IO.File.ReadAllLines(fileinput) ' the file's lines, whatever their line ends
             Dim Strings() As String
 
             rows = UBound(Lines)
@@ -58,8 +56,7 @@ Public Class csv
             For rowscount = 0 To rows
                 Strings = Lines(rowscount).Split(";")
                 For colscount = 0 To columns
-                    ' Removes the line feed left at the start of each line by the split above.
-                    CSV_array(rowscount, colscount) = Strings(colscount).Replace(vbLf, "")
+                    CSV_array(rowscount, colscount) = Strings(colscount)
                 Next
             Next
 

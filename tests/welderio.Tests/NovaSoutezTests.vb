@@ -218,21 +218,28 @@ Public Class NovaSoutezTests
                    End Sub, "Alfa", "Beta")
     End Sub
 
+    ''' <summary>
+    ''' "import CSV >>" with a file chosen in the file dialog, then the csv window's own add button with a
+    ''' second file; both end with a line break, one in LF and one in CRLF form.
+    ''' </summary>
     <Fact>
-    Public Sub A_csv_file_of_pilots_opens_in_the_csv_grid()
-        Dim soubor As String = Path.Combine(Slozka, "nt_piloti.csv")
-        File.WriteAllText(soubor, "id;jmeno;klub;stat" & vbCrLf & "1;Alfa;LMK Brno;CZE")
+    Public Sub Csv_files_chosen_in_the_file_dialog_show_their_rows_in_the_csv_grid()
+        Dim lf As String = Path.Combine(Slozka, "nt_piloti.csv"), crlf As String = Path.Combine(Slozka, "nt_piloti2.csv")
+        File.WriteAllText(lf, "id;jmeno;klub;stat" & vbLf & "1;Alfa;LMK Brno;CZE" & vbLf & "2;Beta;RC Žilina;SVK" & vbLf)
+        File.WriteAllText(crlf, "id;jmeno;klub;stat" & vbCrLf & "3;Gama;LMK Praha;CZE" & vbCrLf)
         Try
             SRegistrem(Sub()
-                           Dim n = Otevri(Function(l) l.btnseznam)
-                           n.ReadCSVFileToArray("seznam", soubor)
+                           Dim n = Otevri(Function(l) l.btnnova)
+                           n.TabControl1.SelectedTab = n.TabPage2
+                           UI.VyberSoubor(lf, Sub() n.Button14.PerformClick())
+                           UI.VyberSoubor(crlf, Sub() MyProject.Forms.csv.Button14.PerformClick())
                            Dim mrizka = MyProject.Forms.csv.DataGridView1
-                           Assert.True(MyProject.Forms.csv.Visible)
-                           Assert.Equal("Alfa", mrizka.Rows(1).Cells(0).Value)
-                           Assert.Equal("LMK Brno", mrizka.Rows(1).Cells(1).Value)
+                           Assert.Equal({"jmeno|klub|stat", "Alfa|LMK Brno|CZE", "Beta|RC Žilina|SVK", "jmeno|klub|stat", "Gama|LMK Praha|CZE"},
+                                        mrizka.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Select(Function(b) b.Value))))
                        End Sub, "Alfa")
         Finally
-            File.Delete(soubor)
+            File.Delete(lf)
+            File.Delete(crlf)
         End Try
     End Sub
 

@@ -131,20 +131,11 @@ Public Class PrintTests
         File.Delete(kopie)
         UI.Run(Sub()
                    Dim c = Spocitana("pt_smcr")
-                   ' The save dialog (Mono's own form): type the file name and press its Save button.
-                   Dim casovac As New Windows.Forms.Timer With {.Interval = 100}
-                   AddHandler casovac.Tick, Sub()
-                                                For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Name = "DialogForm").ToList()
-                                                    f.Controls.OfType(Of ComboBox).First(Function(x) x.DropDownStyle = ComboBoxStyle.DropDown).Text = kopie
-                                                    CType(f.AcceptButton, Button).PerformClick()
-                                                Next
-                                            End Sub
-                   casovac.Start()
-                   Dim otazky = UI.Odpovidej(DialogResult.No, Sub()
-                                                                  c.btn_tisk_smcr.PerformClick()
-                                                                  MyProject.Forms.tiskovy_formular_8.Button2.PerformClick()
-                                                              End Sub)
-                   casovac.Dispose()
+                   Dim otazky As List(Of String) = Nothing
+                   UI.VyberSoubor(kopie, Sub() otazky = UI.Odpovidej(DialogResult.No, Sub()
+                                                                                         c.btn_tisk_smcr.PerformClick()
+                                                                                         MyProject.Forms.tiskovy_formular_8.Button2.PerformClick()
+                                                                                     End Sub))
                    Assert.Equal({"Otevřít soubor?"}, otazky)
                    Assert.True(c.Button51.Enabled)
                    Dim html As String = List("pt_smcr", MyProject.Forms.loader.lng_html1)

@@ -65,6 +65,26 @@ Public Module UI
         Return texty
     End Function
 
+    ''' <summary>
+    ''' Answers the file dialogs (Mono's own form) that the program shows while the given body runs, as
+    ''' a user would: types the path into the file name box and presses its Open/Save button.
+    ''' </summary>
+    Public Sub VyberSoubor(ByVal cesta As String, ByVal telo As Action)
+        Dim casovac As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler casovac.Tick, Sub()
+                                     For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType().Name = "DialogForm").ToList()
+                                         f.Controls.OfType(Of ComboBox).First(Function(x) x.DropDownStyle = ComboBoxStyle.DropDown).Text = cesta
+                                         CType(f.AcceptButton, Button).PerformClick()
+                                     Next
+                                 End Sub
+        casovac.Start()
+        Try
+            telo()
+        Finally
+            casovac.Dispose()
+        End Try
+    End Sub
+
     ''' <summary>The program folder as the program sees it.</summary>
     Public ReadOnly Property Slozka As String
         Get
