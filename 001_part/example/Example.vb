@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Example for csMusicMedia: runs its jobs on the files given and prints what the class reports.
 ''' Usage: csMusicMediaExample.exe SONG.wav SONG.mp3 RECORDING.wav
-''' (SONG.mp3 with an ID3 v1.1 tag; RECORDING.wav is written.) Off Windows it runs on the winmm.dll
+''' (SONG.mp3 with an ID3 v1.1 tag or none; RECORDING.wav is written.) Off Windows it runs on the winmm.dll
 ''' stand-in from stubs/winmm, which the build puts beside the program as libwinmm.so.
 ''' </summary>
 Module Example
@@ -36,7 +36,7 @@ Module Example
             m.duration(ms), m.mp3Bitrate(csMusicMedia.bitrateType.kBits))
         Dim tag As New csMusicMedia.ID3v1Tag
         m.extractID3tag(args(1), csMusicMedia.ID3Version.tagVersion11, tag)
-        Dim t = Function(s As String) s.Trim(Chr(0), " "c)
+        Dim t = Function(s As String) If(s, "").Trim(Chr(0), " "c)
         Console.WriteLine("ID3 tag: song ""{0}"", artist ""{1}"", album ""{2}"", year {3}, comment ""{4}"", track {5}, genre {6}",
             t(tag.song), t(tag.artist), t(tag.album), tag.year, t(tag.comment), tag.trackNumberForVersion11, tag.genre)
 

@@ -3,7 +3,8 @@
 ''' (Timer1, Label979) or of the final (Timer2, Label17). The working time lasts
 ''' last10basem:last10bases (final: last10finm:last10fins); its colour follows the category's
 ''' z_/f_ zelena/oranzova/cervena odvteriny in definice_pravidel.ini (seconds elapsed). The
-''' preparation time starts and stops as set in clocksetup.
+''' preparation time starts and stops as set in clocksetup. With usemp3 "ano" the contest's sounds
+''' (mp3_1 to mp3_4, from the sounds folders beside the program) play through csMusicMedia.
 ''' </summary>
 Partial Public Class core
 
@@ -27,6 +28,8 @@ Partial Public Class core
     Private prahy() As Integer = {0, 0, 0}
     Private ReadOnly stopky As New Stopwatch
     Private posledni As TimeSpan
+    ''' <summary>The working time's sound plays under the alias "pracovni", the preparation time's under "pripravny".</summary>
+    Friend ReadOnly zvuk As New csMusicMedia
 
     ''' <summary>Reads the clock setup that clocksetup saved for this contest.</summary>
     Public Sub load_hodiny()
@@ -58,6 +61,8 @@ Partial Public Class core
         ukaz_cas()
         If pripravny_bezi AndAlso timemachine_stoptype = 2 AndAlso prepartimestopafter > TimeSpan.Zero AndAlso pripravny_ubehlo >= prepartimestopafter Then zastav_pripravny(True)
         If pracovni_bezel Then
+            Dim posledni10 As TimeSpan = pracovni_delka - TimeSpan.FromSeconds(10)
+            If pracovni_ubehlo >= posledni10 And pracovni_ubehlo - krok < posledni10 Then hraj("pracovni", "sounds\last10sec\", ComboBox_mp3_3)
             Dim ted As Integer = zobrazeny_pracovni()
             If ted <> pred Then
                 If pripravny_bezi AndAlso timemachine_stoptype = 1 AndAlso ted = prepartimestopin.TotalSeconds Then zastav_pripravny(True)
@@ -113,9 +118,11 @@ Partial Public Class core
         Dim kat As String = CStr(volbakategorie.SelectedItem)
         If kdemabezetcas = "finale" Then
             pracovni_delka = New TimeSpan(0, CInt(last10finm.Value), CInt(last10fins.Value))
+            hraj("pracovni", "sounds\", ComboBox_mp3_2)
             prahy = {CInt(INIRead(pravidla, kat, "f_zelenaodvteriny", "0")), CInt(INIRead(pravidla, kat, "f_oranzovaodvteriny", "600")), CInt(INIRead(pravidla, kat, "f_cervenaodvteriny", "840"))}
         Else
             pracovni_delka = New TimeSpan(0, CInt(last10basem.Value), CInt(last10bases.Value))
+            hraj("pracovni", "sounds\", ComboBox_mp3_1)
             prahy = {CInt(INIRead(pravidla, kat, "z_zelenaodvteriny", "0")), CInt(INIRead(pravidla, kat, "z_oranzovaodvteriny", "480")), CInt(INIRead(pravidla, kat, "z_cervenaodvteriny", "560"))}
         End If
         pracovni_ubehlo = TimeSpan.Zero
@@ -129,6 +136,14 @@ Partial Public Class core
         pripravny_bezi = True
         nastav_casovace()
         ukaz_cas()
+        hraj("pripravny", "sounds\preparationtime\", ComboBox_mp3_4)
+    End Sub
+
+    ''' <summary>Plays the file chosen in seznam from slozka beside the program, if the contest uses its sounds.</summary>
+    Private Sub hraj(ByVal kanal As String, ByVal slozka As String, ByVal seznam As ComboBox)
+        If usemp3.SelectedIndex <> 1 Or seznam.SelectedItem Is Nothing Then Return
+        zvuk.fileToLoadAndPlay(kanal) = loader.startuppath & slozka & seznam.SelectedItem
+        zvuk.playMusic(kanal)
     End Sub
 
     ''' <summary>
@@ -139,6 +154,7 @@ Partial Public Class core
         pracovni_bezi = False
         nastav_casovace()
         ukaz_cas()
+        If Not samo Then zvuk.stopPlay("pracovni")
         If Not samo Then Return
         If timemachine_starttype = 2 AndAlso Not pripravny_bezi Then spust_pripravny()
         Select Case timemachine_afterwtype
@@ -152,6 +168,7 @@ Partial Public Class core
         pripravny_bezi = False
         nastav_casovace()
         ukaz_cas()
+        If Not samo Then zvuk.stopPlay("pripravny")
         If Not samo Then Return
         Select Case timemachine_afterptype
             Case 1 : spust_pripravny()

@@ -8,7 +8,8 @@
  * setaudio / status / capability / sysinfo.
  *   - A file is read when opened: a RIFF WAVE file gives its format and length from
  *     the header (device type waveaudio); an MPEG audio file (.mp3) gives its length
- *     from its frames (device type mpegvideo).
+ *     from its frames (device type mpegvideo). Backslashes in its path are read as
+ *     slashes, as Windows does (the program builds its paths with "\").
  *   - Position comes from the wall time played, times speed / 1000; when it reaches
  *     the end, the mode turns to stopped.
  *   - "open new type waveaudio" is a recording buffer: its microphone records
@@ -223,6 +224,7 @@ static int open_device(char w[][1024], int n)
         nd.is_new = 1; nd.fmt_tag = 1; nd.channels = 1; nd.rate = 11025; nd.bits = 8;
         set_format(&nd);
     } else {
+        for (char *p = w[1]; *p; p++) if (*p == '\\') *p = '/';
         FILE *f = fopen(element, "rb");
         if (!f) return MCIERR_FILE_NOT_FOUND;
         fseek(f, 0, SEEK_END);

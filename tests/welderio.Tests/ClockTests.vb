@@ -14,14 +14,14 @@ Public Class ClockTests
 
     ''' <summary>
     ''' Writes the contest ct_soutez (F5J, working time base m:s / final m:s) and, if given, its clock
-    ''' setup in ct_soutez_data.ini, then opens it from the loader as a user would.
+    ''' setup in ct_soutez_data.ini and further data elements, then opens it from the loader as a user would.
     ''' </summary>
-    Private Shared Sub Otevri(ByVal cas As String, ByVal odpocet As Boolean, Optional ByVal setup As String = Nothing)
+    Private Shared Sub Otevri(ByVal cas As String, ByVal odpocet As Boolean, Optional ByVal setup As String = Nothing, Optional ByVal data As String = "")
         Directory.CreateDirectory(souteze)
         Dim t() As String = cas.Split(" "c, ":"c)
         File.WriteAllText(Path.Combine(souteze, "ct_soutez.xml"), "<?xml version=""1.0"" encoding=""utf-8""?><sorgdata><data><desc>Hodiny</desc><typ>F5J</typ>" &
             $"<last10basem>{t(0)}</last10basem><last10bases>{t(1)}</last10bases><last10finm>{t(2)}</last10finm><last10fins>{t(3)}</last10fins>" &
-            $"<reversetime>{odpocet}</reversetime></data><uzivatel id=""1""><id>1</id><jmeno>Pilot</jmeno></uzivatel></sorgdata>")
+            $"<reversetime>{odpocet}</reversetime>{data}</data><uzivatel id=""1""><id>1</id><jmeno>Pilot</jmeno></uzivatel></sorgdata>")
         If setup IsNot Nothing Then
             Dim k() As String = {"prepstart", "prepstop", "afterw", "afterp"}
             File.WriteAllLines(Path.Combine(souteze, "ct_soutez_data.ini"), {"[base]"}.Concat(k.Select(Function(x, i) x & "=" & setup(i))).ToArray())
@@ -134,6 +134,48 @@ Public Class ClockTests
                        Assert.Equal(setup(0), INIAccess.INIRead(Path.Combine(souteze, "ct_soutez_data.ini"), "base", "prepstart", "?"))
                    Finally
                        Zavri()
+                   End Try
+               End Sub)
+    End Sub
+
+    ''' <summary>The contest's chosen sounds (usemp3 "ano", mp3_1 to mp3_4) in the folders beside the program.</summary>
+    <Fact>
+    Public Sub Chosen_sounds_play_at_the_working_time_its_last_10_seconds_and_the_preparation_time_and_stop_by_the_button()
+        Dim zvuky() As String = {"sounds/z.mp3", "sounds/f.mp3", "sounds/last10sec/l.mp3", "sounds/preparationtime/p.mp3"}
+        For Each z In zvuky
+            File.WriteAllBytes(Path.Combine(Slozka, z), Enumerable.Repeat(New Byte() {&HFF, &HFB, &H10, &HC0}.Concat(New Byte(99) {}), 400).SelectMany(Function(b) b).ToArray())
+        Next
+        UI.Run(Sub()
+                   Otevri("0:15 0:15", False, "3333", "<usemp3>1</usemp3><mp3_1>z.mp3</mp3_1><mp3_2>f.mp3</mp3_2><mp3_3>l.mp3</mp3_3><mp3_4>p.mp3</mp3_4>")
+                   Try
+                       Dim c = Okna.core
+                       Dim hraje = Function(kanal As String) c.zvuk.getSelectedFilenameNoPath & " " & c.zvuk.mediaPlayStatus(kanal)
+                       c.usemp3.SelectedIndex = 0
+                       c.pracovni_start_z.PerformClick()
+                       Assert.Null(c.zvuk.getSelectedPathAndFilename)
+                       c.pracovni_stop_z.PerformClick()
+                       c.usemp3.SelectedIndex = 1
+                       c.pracovni_start_z.PerformClick()
+                       Assert.Equal("z.mp3 playing", hraje("pracovni"))
+                       c.posun_hodiny(TimeSpan.FromSeconds(4))
+                       Assert.Equal("z.mp3 playing", hraje("pracovni"))
+                       c.posun_hodiny(TimeSpan.FromSeconds(1))
+                       Assert.Equal("l.mp3 playing", hraje("pracovni"))
+                       c.pracovni_stop_z.PerformClick()
+                       Assert.Equal("l.mp3 stopped", hraje("pracovni"))
+                       c.pripravny_start_z.PerformClick()
+                       Assert.Equal("p.mp3 playing", hraje("pripravny"))
+                       c.pripravny_stop_z.PerformClick()
+                       Assert.Equal("p.mp3 stopped", hraje("pripravny"))
+                       c.pracovni_start_f.PerformClick()
+                       Assert.Equal("f.mp3 playing", hraje("pracovni"))
+                       c.pracovni_stop_f.PerformClick()
+                       Assert.Equal("f.mp3 stopped", hraje("pracovni"))
+                   Finally
+                       Zavri()
+                       For Each z In zvuky
+                           File.Delete(Path.Combine(Slozka, z))
+                       Next
                    End Try
                End Sub)
     End Sub
