@@ -235,6 +235,9 @@ Public Class core
         last10finm.Value = CDec(nastaveni("last10finm", "last10finm", "0"))
         last10fins.Value = CDec(nastaveni("last10fins", "last10fins", "0"))
         bonuspoints = nastaveni("bonuspoints", "bonuspoints", "")
+        For i As Integer = 21 To 33
+            TabPage3.Controls("TextBox" & i).Text = nastaveni("TextBox" & i, "", "")
+        Next
         casovenastaveni.SelectedIndex = CInt(nastaveni("cas", "cas", "1"))
         pauzameziskupinama.SelectedIndex = CInt(nastaveni("pauza", "pauza", "1"))
         pauzamezikolama.SelectedIndex = CInt(nastaveni("pauzamezikolama", "pauzamezikolama", "0"))

@@ -84,6 +84,12 @@ Public Class savovaci_form_nastaveni
             ' SelectedIndex is stored as text, with -1 when nothing is selected. Checked values
             ' are stored as "True" or "False".
             save_xml_actualcontest("sorgdata", "data", 8888, "identifikator", core.identifikator, False)
+            ' A contest switched to F3K holds the F3K task position 0 for each round, as a new F3K contest does.
+            If core.isF3K() And core.actual_contest_xml.SelectSingleNode("sorgdata/data/typ").InnerText <> core.volbakategorie.SelectedItem Then
+                For i As Integer = 1 To 10
+                    save_xml_actualcontest("sorgdata", "data", 8888, "letovaulohakola_" & i, "0", False)
+                Next
+            End If
             save_xml_actualcontest("sorgdata", "data", 8888, "typ", core.volbakategorie.SelectedItem, False)
             ProgressBar1.Value = 2
             save_xml_actualcontest("sorgdata", "data", 8888, "kola", core.volbakol.SelectedIndex, False)
@@ -132,6 +138,10 @@ Public Class savovaci_form_nastaveni
             save_xml_actualcontest("sorgdata", "data", 8888, "last10finm", core.last10finm.Value, False)
             save_xml_actualcontest("sorgdata", "data", 8888, "last10fins", core.last10fins.Value, False)
             save_xml_actualcontest("sorgdata", "data", 8888, "bonuspoints", core.bonuspoints, False)
+            ' The contest header fields that the result sheets print.
+            For i As Integer = 21 To 33
+                save_xml_actualcontest("sorgdata", "data", 8888, "TextBox" & i, core.TabPage3.Controls("TextBox" & i).Text, False)
+            Next
 
             ProgressBar1.Value = 14
             save_xml_actualcontest("sorgdata", "data", 8888, "cas", core.casovenastaveni.SelectedIndex, False)

@@ -63,11 +63,15 @@ Public Class CoreTests
     End Sub
 
     <Fact>
-    Public Sub Setting_saved_through_save_nastaveni_is_in_the_file_and_shows_after_reopening()
+    Public Sub Settings_and_contest_header_fields_saved_are_in_the_file_and_show_after_reopening()
         Dim soubor As String = Soutez("ct_save")
         Try
             UI.Run(Sub()
                        Dim c = Otevri("ct_save")
+                       c.TabControl1.SelectedTab = c.TabPage3
+                       c.TextBox25.Text = "Letiště Medlánky"
+                       c.TextBox27.Text = "15.6.2024"
+                       c.TextBox22.Text = "Ing. Pavel Říha"
                        c.TabControl1.SelectedTab = c.TabPage2
                        c.volbakol.SelectedIndex = 7
                        c.rseadress.Text = "http://127.0.0.1/jinde"
@@ -78,6 +82,7 @@ Public Class CoreTests
                        c = Otevri("ct_save")
                        Assert.Equal(7, c.volbakol.SelectedIndex)
                        Assert.Equal("http://127.0.0.1/jinde", c.rseadress.Text)
+                       Assert.Equal({"Ing. Pavel Říha", "", "", "Letiště Medlánky", "", "15.6.2024"}, {c.TextBox22.Text, c.TextBox23.Text, c.TextBox24.Text, c.TextBox25.Text, c.TextBox26.Text, c.TextBox27.Text})
                        c.Close()
                    End Sub)
         Finally
@@ -99,6 +104,31 @@ Public Class CoreTests
                        ulohy.Button1.PerformClick()
                        Assert.Equal("Čas", Prvek(soubor, "sorgdata/data/letovaulohakola_1"))
                        Assert.Equal("Přesnost", Prvek(soubor, "sorgdata/data/letovaulohakola_3"))
+                       c.Close()
+                   End Sub)
+        Finally
+            File.Delete(soubor)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub A_contest_switched_to_F3K_opens_again_with_an_F3K_task_for_each_round()
+        Dim soubor As String = Soutez("ct_f3k")
+        Try
+            UI.Run(Sub()
+                       Dim c = Otevri("ct_f3k")
+                       c.TabControl1.SelectedTab = c.TabPage2
+                       c.volbakategorie.SelectedItem = "F3K"
+                       c.btn_ulozitnastaveni.PerformClick()
+                       c.Close()
+                       c = Otevri("ct_f3k")
+                       Assert.Equal("F3K", c.volbakategorie.SelectedItem)
+                       c.TabControl1.SelectedTab = c.TabPage2
+                       c.btn_letoveulohy.PerformClick()
+                       Dim ulohy = MyProject.Forms.editaceletulohy
+                       Assert.Equal(c.f3ktasknames(1), ulohy.ComboBox1.SelectedItem)
+                       Assert.Equal(c.f3ktasknames(1), ulohy.ComboBox10.SelectedItem)
+                       ulohy.Close()
                        c.Close()
                    End Sub)
         Finally
