@@ -16,13 +16,13 @@ Partial Public Class nova_soutez
 
 
     ''' <summary>
-    ''' Reloads the pilot register from the active XML file into databaze_uzivatel and refills the
-    ''' list box. The databaze_uzivatel array is not sized here, so it must already hold at least as
-    ''' many entries as there are uzivatel nodes. vyberindex is the list box row to select
-    ''' afterwards.
+    ''' Reloads the pilot register from the active XML file into databaze_uzivatel, emptied first so
+    ''' that it holds only the file's pilots, and refills the list box. vyberindex is the list box
+    ''' row to select afterwards.
     ''' </summary>
     Private Sub nacti_z_xml_uzivatele(ByVal vyberindex As Single)
         Dim velikost_pole As Single = 0
+        ReDim databaze_uzivatel(1000)
 
         ' Cleared first so that calling this again replaces the list instead of appending a second
         ' copy of every pilot.
@@ -156,8 +156,7 @@ Partial Public Class nova_soutez
                 If item.Name = "veskupine" Then databaze_uzivatel(z).veskupine = item.InnerText
                 ' Empty round results become "///", and so do their opravny counterparts and the F
                 ' results. The PZ, PZ opravny and PF values below default to "0" instead. A
-                ' uzivatel node with no child elements skips this loop entirely and keeps its
-                ' previous values.
+                ' uzivatel node with no child elements skips this loop entirely and stays empty.
                 If databaze_uzivatel(z).vysledek_Z1 = "" Then databaze_uzivatel(z).vysledek_Z1 = "///"
                 If databaze_uzivatel(z).vysledek_Z2 = "" Then databaze_uzivatel(z).vysledek_Z2 = "///"
                 If databaze_uzivatel(z).vysledek_Z3 = "" Then databaze_uzivatel(z).vysledek_Z3 = "///"

@@ -331,6 +331,7 @@ Partial Public Class nova_soutez
         Dim ReceiveStream5 As System.IO.Stream = myWebResponse5.GetResponseStream()
         Dim readStream5 As New System.IO.StreamReader(ReceiveStream5)
         Dim data5 As String = readStream5.ReadToEnd
+        readStream5.Close() : myWebResponse5.Close()
         Dim delimeters(2) As String
         ' The reply must contain STARTHERE. Only the text after the first STARTHERE is used, up to
         ' the next ENDHERE or STARTHERE. Without STARTHERE there is no element 1 and the indexing

@@ -84,6 +84,25 @@ Public Class NovaSoutezTests
     End Sub
 
     <Fact>
+    Public Sub After_a_delete_a_changed_pilot_shows_his_new_data_and_a_deleted_one_can_be_created_again()
+        SRegistrem(Sub()
+                       Dim n = Otevri(Function(l) l.btnseznam)
+                       n.ListBox1_databaze.SelectedItem = "Alfa"
+                       Odpovidej(DialogResult.Yes, Sub() n.Button8.PerformClick())
+                       n.ListBox1_databaze.SelectedItem = "Gama"
+                       n.TextBox1_database_klub.Text = "RC Brno"
+                       Odpovidej(DialogResult.Yes, Sub() n.Button9.PerformClick())
+                       n.ListBox1_databaze.SelectedItem = "Gama"
+                       Assert.Equal("RC Brno", n.TextBox1_database_klub.Text)
+                       Odpovidej(DialogResult.Yes, Sub() n.Button8.PerformClick())
+                       n.Button7.PerformClick()
+                       n.TextBox1_database_jmeno.Text = "Gama"
+                       Odpovidej(DialogResult.Yes, Sub() n.Button10.PerformClick())
+                       Assert.Equal({"Beta", "Gama"}, Polozky(n.ListBox1_databaze))
+                   End Sub, "Alfa", "Beta", "Gama")
+    End Sub
+
+    <Fact>
     Public Sub Pilots_move_to_the_entry_list_one_by_one_all_and_back()
         SRegistrem(Sub()
                        Dim n = Otevri(Function(l) l.btnnova)

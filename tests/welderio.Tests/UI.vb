@@ -41,16 +41,17 @@ Public Module UI
 
     ''' <summary>
     ''' Answers the message boxes the program shows while the given body runs, as a user would:
-    ''' gives each box the given result and returns the texts shown.
+    ''' gives each box the given result (after pockej ms, as a user reading it) and returns the texts shown.
     ''' Must be called on the UI thread (inside UI.Run).
     ''' </summary>
-    Public Function Odpovidej(ByVal odpoved As DialogResult, ByVal telo As Action) As List(Of String)
+    Public Function Odpovidej(ByVal odpoved As DialogResult, ByVal telo As Action, Optional ByVal pockej As Integer = 0) As List(Of String)
         Dim texty As New List(Of String)
         Dim casovac As New Windows.Forms.Timer With {.Interval = 50}
         AddHandler casovac.Tick, Sub()
                                      For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                                          If f.GetType().Name.Contains("MessageBox") Then
                                              texty.Add(CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                                             Thread.Sleep(pockej)
                                              f.DialogResult = odpoved
                                          End If
                                      Next
