@@ -9,13 +9,20 @@ dotnet build tests/welderio.Tests/welderio.Tests.vbproj -c Release -nologo -v q
 out=tests/welderio.Tests/bin/Release/net48
 export MONO_IOMAP=all
 cd "$out"
-status=0
-rm -f results.xml
-xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe welderio.Tests.dll -noshadow -parallel none -xml results.xml "$@" || status=$?
+# A run that had no display (Xvfb did not start) or wrote no results (Mono hung or ended before the
+# end) is tried again, up to three times.
+for try in 1 2 3; do
+  rm -f results.xml
+  status=0
+  timeout -k 10 300 xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe welderio.Tests.dll -noshadow -parallel none -xml results.xml "$@" 2>&1 | tee run.log || status=${PIPESTATUS[0]}
+  [ -f results.xml ] && ! grep -q "Could not open display" run.log && break
+done
+[ -f results.xml ] || { echo "the test runner wrote no results (exit $status)"; exit 1; }
+[ $status -eq 0 ] || echo "the test runner ended with exit $status"
 python3 - <<'PY'
-import xml.etree.ElementTree as ET
+import sys, xml.etree.ElementTree as ET
 a = ET.parse("results.xml").getroot().find("assembly")
 t, f, e = int(a.get("total")), int(a.get("failed")), int(a.get("errors"))
 print(f"{t - f - int(a.get('skipped'))} passed, {f + e} failed, {a.get('skipped')} skipped")
+sys.exit(1 if f + e else 0)
 PY
-exit $status

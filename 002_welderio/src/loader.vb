@@ -20,6 +20,7 @@ Public Class loader
     Public system_distance As String = ""
     Public system_cuts As String = ""
     Private pracuji_okno As pracuji
+    Private pracuji_vlakno As System.Threading.Thread
 
     Public lng_10br As String = ""
     Public lng_10sp As String = ""
@@ -353,11 +354,14 @@ Public Class loader
             Dim okno As New pracuji
             pracuji_okno = okno
             Dim vlakno As New System.Threading.Thread(Sub() okno.pocitam())
+            pracuji_vlakno = vlakno
             vlakno.SetApartmentState(System.Threading.ApartmentState.STA)
             vlakno.IsBackground = True
             vlakno.Start()
         ElseIf pracuji_okno IsNot Nothing Then
             pracuji_okno.pracujici = False
+            ' The window is gone before the caller goes on: under a message box it would stay.
+            pracuji_vlakno.Join()
         End If
     End Sub
 

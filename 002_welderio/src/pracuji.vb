@@ -10,7 +10,7 @@ Public Class pracuji
                 Threading.Thread.Sleep(100)
                 Application.DoEvents()
             End While
-            Me.Dispose()
+            Me.Close()
         Catch ex As Exception
 
         End Try
