@@ -16,11 +16,13 @@
 #define _GNU_SOURCE
 #include <dirent.h>
 #include <errno.h>
+#include <fcntl.h>
 #include <libgen.h>
 #include <limits.h>
 #include <stdio.h>
 #include <stdlib.h>
 #include <string.h>
+#include <sys/file.h>
 #include <sys/stat.h>
 #include <unistd.h>
 
@@ -100,6 +102,11 @@ int main(int argc, char **argv)
         snprintf(spool, sizeof spool, "%s/spool", dirname(self));
     }
     mkdir(spool, 0777);
+    /* Two lpr started at once take their job numbers one after the other. */
+    char lock[PATH_MAX];
+    snprintf(lock, sizeof lock, "%s/.lock", spool);
+    int lock_fd = open(lock, O_CREAT | O_RDWR, 0666);
+    if (lock_fd >= 0) flock(lock_fd, LOCK_EX);
 
     if (optind >= argc) return spool_job(NULL, printer, copies, title) ? 0 : 1;
     int status = 0;

@@ -235,7 +235,8 @@ Public Class PrintTests
                                          End Sub)
                    Dim skupina As String = List("pt_skup", "vysledky_skupiny")
                    Dim vsechny As String = List("pt_skup", "vysledky_vsech_skupin")
-                   Assert.Equal({skupina, vsechny}, uloha)
+                   ' Each sheet goes to its own lpr, started at once: the jobs come in either order.
+                   Assert.Equal({skupina, vsechny}.OrderBy(Function(h) h), uloha.OrderBy(Function(h) h))
                    Assert.Contains("2 " & MyProject.Forms.loader.lng_round & "  - skupina 2</p>", skupina)
                    Assert.DoesNotContain("skupina 1", skupina)
                    Assert.Contains("skupina 1</p>", vsechny)
