@@ -155,8 +155,10 @@ Partial Public Class core
         pracovni_bezi = False
         nastav_casovace()
         ukaz_cas()
-        If Not samo Then zvuk.stopPlay("pracovni")
-        If Not samo Then Return
+        If Not samo Then
+            zvuk.stopPlay("pracovni")
+            Return
+        End If
         If timemachine_starttype = 2 AndAlso Not pripravny_bezi Then spust_pripravny()
         Select Case timemachine_afterwtype
             Case 1 : spust_pracovni()
@@ -169,8 +171,10 @@ Partial Public Class core
         pripravny_bezi = False
         nastav_casovace()
         ukaz_cas()
-        If Not samo Then zvuk.stopPlay("pripravny")
-        If Not samo Then Return
+        If Not samo Then
+            zvuk.stopPlay("pripravny")
+            Return
+        End If
         Select Case timemachine_afterptype
             Case 1 : spust_pripravny()
             Case 2 : If Not pracovni_bezi Then spust_pracovni()
