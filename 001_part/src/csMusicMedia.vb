@@ -695,7 +695,6 @@ Public Class csMusicMedia
                     ' The enum member name itself is sent as the MCI type, for example: open
                     ' "C:\a.mp3" type MPEGVideo alias song.
                     cmd = deviceDriver.ToString
-                    MsgBox(cmd)
                     'Open the media with a specific device driver, if you want to       
                     sCmd = "open " & _fileToPlay & " type " & cmd & " alias " & customAlias
                     sRet = Nothing
@@ -706,13 +705,13 @@ Public Class csMusicMedia
                 If _muteOutput = True Then
                     ' Mute settings belonged to the device closed above, so the stored flags are
                     ' sent again after every open.
-                    muteSoundOutput(volumeChannel.both, "song") = True
+                    muteSoundOutput(volumeChannel.both, customAlias) = True
                 End If
                 If _muteLeft = True Then
-                    muteSoundOutput(volumeChannel.left, "song") = True
+                    muteSoundOutput(volumeChannel.left, customAlias) = True
                 End If
                 If _muteRight = True Then
-                    muteSoundOutput(volumeChannel.right, "song") = True
+                    muteSoundOutput(volumeChannel.right, customAlias) = True
                 End If
 
             Catch ex As System.Exception
@@ -933,9 +932,9 @@ Public Class csMusicMedia
                 Dim bitrate As Integer
                 Dim bitlength As Long
 
-                ' EndsWith is case-sensitive, so a name ending in ".MP3" returns 0. If no file has
+                ' The extension matches in any letter case, so ".MP3" counts too. If no file has
                 ' been loaded, x is Nothing; the call throws and ends in the catch.
-                If x.EndsWith("mp3") Then
+                If x.EndsWith("mp3", StringComparison.OrdinalIgnoreCase) Then
                     bitlength = My.Computer.FileSystem.GetFileInfo(x).Length * 8
 
                     ' This is an average over the whole file, tag and headers included. For
@@ -1031,6 +1030,7 @@ Public Class csMusicMedia
                 Select Case channel
 
                     Case 3
+                        _muteOutput = Value
                         If Value = True Then
                             Dim sCmd1 As String = "set " & customAlias & " audio all off"
                             Dim sRet1 As String = Nothing
@@ -1041,6 +1041,7 @@ Public Class csMusicMedia
                             mciSendString(sCmd, sRet, Nothing, Nothing)
                         End If
                     Case 1
+                        _muteLeft = Value
                         If Value = True Then
                             Dim sCmd As String = "set " & customAlias & " audio left off"
                             Dim sRet As String = Nothing
@@ -1051,6 +1052,7 @@ Public Class csMusicMedia
                             mciSendString(sCmd, sRet, Nothing, Nothing)
                         End If
                     Case 2
+                        _muteRight = Value
                         If Value = True Then
                             Dim sCmd As String = "set " & customAlias & " audio right off"
                             Dim sRet As String = Nothing
@@ -1594,10 +1596,10 @@ Public Class csMusicMedia
             Dim sCmd As String
             Dim sRet As String
 
-            ' The path is appended without quotes, unlike the open in fileToLoadAndPlay. The file
-            ' receives the waveaudio buffer as recorded; the extension in the path does not choose
-            ' the encoding. Call recordingStop before saving.
-            sCmd = "save " & customAlias & " " & recordingFileAndPAth
+            ' The path is enclosed in quotes, as in the open in fileToLoadAndPlay, so a path with
+            ' spaces stays one word. The file receives the waveaudio buffer as recorded; the
+            ' extension in the path does not choose the encoding. Call recordingStop before saving.
+            sCmd = "save " & customAlias & " " & Chr(34) & recordingFileAndPAth & Chr(34)
             sRet = Nothing
 
             mciSendString(sCmd, sRet, Nothing, Nothing)
@@ -1894,10 +1896,11 @@ Public Class csMusicMedia
         Try
             'retrieve the last 128 characters/bytes or a set of 3
             'characters of data at a time.  Pass all data on to the struct
-            Dim mp3Stream As FileStream = New FileStream(fileToRead, _
+            Using mp3Stream As FileStream = New FileStream(fileToRead, _
                          FileMode.Open, FileAccess.Read)
 
-            Dim mp3reader As BinaryReader = New BinaryReader(mp3Stream)
+            ' ID3 v1 text is ISO-8859-1, one byte a character.
+            Dim mp3reader As BinaryReader = New BinaryReader(mp3Stream, System.Text.Encoding.GetEncoding(28591))
 
             Dim MP3fileData As FileInfo = New FileInfo(fileToRead)
             ' This offset is also stored as xTagLocation. For example, a 4,000,000-byte file gives
@@ -1937,10 +1940,8 @@ Public Class csMusicMedia
             'Cleanse the local stuff out of memory
             MP3fileData = Nothing
 
-            ' BinaryReader decodes with UTF-8 by default, so ReadChars can use more bytes than
-            ' characters when a field holds non-ASCII bytes. Setting Position before every field
-            ' keeps each read on its fixed offset: title at 3, artist at 33, album at 63, year at
-            ' 93 and comment at 97.
+            ' Setting Position before every field keeps each read on its fixed offset: title at 3,
+            ' artist at 33, album at 63, year at 93 and comment at 97.
             mp3Stream.Position = thisPos + 3 'go to after tag
             ' Fields come back exactly as stored, including trailing zero bytes or spaces that pad
             ' them to 30 characters; nothing is trimmed here.
@@ -1982,6 +1983,7 @@ Public Class csMusicMedia
             Else
                 tagStructure.genre = tGenre.ToString
             End If
+            End Using
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, " Internal Error", MessageBoxButtons.OK, MessageBoxIcon.Error)

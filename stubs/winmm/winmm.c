@@ -403,18 +403,7 @@ unsigned int mciSendStringA(const char *cmd, char *ret, unsigned int ret_len, vo
     if (!cmd) return MCIERR_MISSING_PARAMETER;
     int n = split(cmd, w, 16);
     if (n == 0) return MCIERR_UNRECOGNIZED_COMMAND;
-    int err;
-    if (is(w[0], "save") && n > 2) {
-        /* the class appends the path unquoted: the path is the rest of the line */
-        const char *p = cmd;
-        for (int i = 0; i < 2; i++) { while (isspace((unsigned char)*p)) p++; while (*p && !isspace((unsigned char)*p)) p++; }
-        while (isspace((unsigned char)*p)) p++;
-        snprintf(w[2], sizeof w[2], "%s", p);
-        size_t k = strlen(w[2]);
-        while (k && isspace((unsigned char)w[2][k - 1])) w[2][--k] = 0;
-        if (w[2][0] == '"' && k > 1 && w[2][k - 1] == '"') { w[2][k - 1] = 0; memmove(w[2], w[2] + 1, k - 1); }
-    }
-    err = command(w, n, out);
+    int err = command(w, n, out);
     if (!err) reply(ret, ret_len, out);
     return err;
 }

@@ -5,7 +5,7 @@
 Public Class MusicMediaTests
     Private ReadOnly wav As String = Path.Combine(Path.GetTempPath(), "welderio_music_test.wav")
     Private ReadOnly mp3 As String = Path.Combine(Path.GetTempPath(), "welderio_music_test.mp3")
-    Private ReadOnly nahravka As String = Path.Combine(Path.GetTempPath(), "welderio_music_rec.wav")
+    Private ReadOnly nahravka As String = Path.Combine(Path.GetTempPath(), "welderio music rec.wav")
     Private ReadOnly ms As csMusicMedia.timeType = csMusicMedia.timeType.milliSeconds
 
     Private Sub Tiche(ByVal telo As Action)
@@ -43,6 +43,8 @@ Public Class MusicMediaTests
                          Assert.Equal("2500", m.duration(ms))
                          Assert.Equal("00:00:02.5000000", m.duration(csMusicMedia.timeType.structuredWithMilliSeconds))
                          Assert.Equal("waveaudio", m.deviceType.Trim)
+                         m.fileToLoadAndPlay("song", csMusicMedia.mciDeviceDriver.WaveAudio) = wav
+                         Assert.Equal("2500", m.duration(ms))
                      End Sub)
     End Sub
 
@@ -111,12 +113,12 @@ Public Class MusicMediaTests
     <Fact>
     Public Sub Mp3_duration_comes_from_its_frames_and_the_id3_tag_is_read()
         ' 192 MPEG-1 layer III frames (32 kbit/s, 44.1 kHz, mono, 104 bytes, 1152 samples each), then an ID3 v1.1 tag.
-        Dim pole = Function(s As String, n As Integer) Text.Encoding.ASCII.GetBytes(s.PadRight(n, Chr(0)))
+        Dim pole = Function(s As String, n As Integer) Text.Encoding.GetEncoding(28591).GetBytes(s.PadRight(n, Chr(0)))
         Using w As New BinaryWriter(File.Create(mp3))
             For i As Integer = 1 To 192
                 w.Write(New Byte() {&HFF, &HFB, &H10, &HC0}) : w.Write(New Byte(99) {})
             Next
-            w.Write(pole("TAG", 3)) : w.Write(pole("Thermal", 30)) : w.Write(pole("Glider Band", 30)) : w.Write(pole("Contest", 30))
+            w.Write(pole("TAG", 3)) : w.Write(pole("Thermal", 30)) : w.Write(pole("Glider Bänd", 30)) : w.Write(pole("Contest", 30))
             w.Write(pole("2024", 4)) : w.Write(pole("final round", 28)) : w.Write(New Byte() {0, 7, 13})
         End Using
         Prehraj(mp3, Sub(m)
@@ -126,12 +128,14 @@ Public Class MusicMediaTests
                          m.extractID3tag(mp3, csMusicMedia.ID3Version.tagVersion11, tag)
                          Assert.True(tag.xIsTagPresent)
                          Assert.Equal("Thermal", tag.song.TrimEnd(Chr(0)))
-                         Assert.Equal("Glider Band", tag.artist.TrimEnd(Chr(0)))
+                         Assert.Equal("Glider Bänd", tag.artist.TrimEnd(Chr(0)))
                          Assert.Equal("Contest", tag.album.TrimEnd(Chr(0)))
                          Assert.Equal("2024", tag.year)
                          Assert.Equal("final round", tag.comment.TrimEnd(Chr(0)))
                          Assert.Equal(7, tag.trackNumberForVersion11)
                          Assert.Equal("Pop", tag.genre)
+                         Using New FileStream(mp3, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+                         End Using
                      End Sub)
     End Sub
 End Class
