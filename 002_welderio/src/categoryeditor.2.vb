@@ -21,9 +21,8 @@ Partial Public Class categoryeditor
             End If
             a = a + 1
         Loop Until a > 20
-        ' Needs at least one defined category; on an empty list, setting index 0 raises
-        ' ArgumentOutOfRangeException.
-        nova_soutez.volbakategorie.SelectedIndex = 0
+        ' With every category deleted the list stays empty and nothing is selected.
+        If nova_soutez.volbakategorie.Items.Count > 0 Then nova_soutez.volbakategorie.SelectedIndex = 0
     End Sub
 
     ''' <summary>

@@ -200,10 +200,10 @@ Partial Public Class categoryeditor
         ' With a three-letter extension, GetFiles also matches longer extensions that begin with
         ' .mp3.
         Dim searchpattern As String = "*.mp3"
-        ' These folder paths are relative, so they resolve against the current working directory
-        ' and not loader.startuppath. If a folder is missing, GetFiles throws
-        ' DirectoryNotFoundException and the rest of this method does not run.
-        Dim dirinfo_main As New IO.DirectoryInfo("sounds")
+        ' The sounds folders shipped beside the program, wherever it was started from. If a folder
+        ' is missing, GetFiles throws DirectoryNotFoundException and the rest of this method does
+        ' not run.
+        Dim dirinfo_main As New IO.DirectoryInfo(loader.startuppath & loader.fileseparator & "sounds")
         Dim fileinfos_main As IO.FileInfo() = dirinfo_main.GetFiles(searchpattern)
         Dim fileinfo_main As IO.FileInfo
 
@@ -222,14 +222,14 @@ Partial Public Class categoryeditor
 
         ' fileinfos_main is reused for each folder. Each loop must finish with one folder's files
         ' before the next GetFiles call replaces the array.
-        dirinfo_last10sec = New IO.DirectoryInfo("sounds\last10sec")
+        dirinfo_last10sec = New IO.DirectoryInfo(loader.startuppath & loader.fileseparator & "sounds" & loader.fileseparator & "last10sec")
         fileinfos_main = dirinfo_last10sec.GetFiles(searchpattern)
 
         For Each fileinfo_last10sec In fileinfos_main
             ComboBox_mp3_3.Items.Add(fileinfo_last10sec.Name)
         Next
 
-        dirinfo_preparationtime = New IO.DirectoryInfo("sounds\preparationtime")
+        dirinfo_preparationtime = New IO.DirectoryInfo(loader.startuppath & loader.fileseparator & "sounds" & loader.fileseparator & "preparationtime")
         fileinfos_main = dirinfo_preparationtime.GetFiles(searchpattern)
 
         For Each fileinfo_preparationtime As IO.FileInfo In fileinfos_main

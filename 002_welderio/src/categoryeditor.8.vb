@@ -14,9 +14,9 @@ Partial Public Class categoryeditor
     Private Sub Button8_Click(sender As Object, e As EventArgs) Handles Button8.Click
         Dim k
         ' The current value is the default, so OK keeps it unchanged; Cancel returns an empty
-        ' string, which then replaces the stored bonus points.
+        ' string and keeps the stored bonus points.
         k = InputBox("bonuspoints ? sepparated by comma ;", "bonus points", bonuspoints)
-        bonuspoints = k
+        If k <> "" Then bonuspoints = k
     End Sub
 
     Private Sub cat5_CheckedChanged(sender As Object, e As EventArgs) Handles cat5.CheckedChanged

@@ -46,8 +46,8 @@ Public Class csv
             rows = UBound(Lines)
 
             Strings = Lines(0).Split(";")
-            ' The first line fixes the width for every row, so each row needs at least that many
-            ' fields. Four fields give columns = 3.
+            ' The first line fixes the width for every row; a row with fewer fields leaves the
+            ' rest empty. Four fields give columns = 3.
             columns = UBound(Strings)
             ReDim CSV_array(rows, columns)
 
@@ -56,7 +56,7 @@ Public Class csv
             For rowscount = 0 To rows
                 Strings = Lines(rowscount).Split(";")
                 For colscount = 0 To columns
-                    CSV_array(rowscount, colscount) = Strings(colscount)
+                    If colscount <= UBound(Strings) Then CSV_array(rowscount, colscount) = Strings(colscount)
                 Next
             Next
 
@@ -65,9 +65,8 @@ Public Class csv
             DataGridView1.Columns(0).SortMode = DataGridViewColumnSortMode.NotSortable
 
             For rowscount = 0 To rows
-                ' Shows fields 1 to 3 and skips field 0, filling the three grid columns a
-                ' four-field header produces.
-                row = New String() {CSV_array(rowscount, 1), CSV_array(rowscount, 2), CSV_array(rowscount, 3)}
+                ' Shows fields 1 onward and skips field 0, one field to each grid column.
+                row = Enumerable.Range(1, CInt(columns)).Select(Function(c) CSV_array(rowscount, c)).ToArray()
                 DataGridView1.Rows.Add(row)
                 For colscount = 0 To columns
 

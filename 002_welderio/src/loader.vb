@@ -135,6 +135,7 @@ Public Class loader
     Public lng_fcontestctel As String = ""
     Public lng_fcontestdate As String = ""
     Public lng_fcontestjury As String = ""
+    Public lng_fcontestnumber As String = ""
     Public lng_fcontestorg As String = ""
     Public lng_fcontestplace As String = ""
     Public lng_fcontestweather As String = ""

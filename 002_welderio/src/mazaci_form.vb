@@ -85,6 +85,7 @@ Public Class mazaci_form
                     core.savedoXML(CSng(objekt.Attributes("id").Value), "vysledek_f1_opravny", "///", False)
                     core.savedoXML(CSng(objekt.Attributes("id").Value), "vysledek_f2_opravny", "///", False)
                     core.savedoXML(CSng(objekt.Attributes("id").Value), "vysledek_f3_opravny", "///", False)
+                    ProgressBar1.Increment(1)
                 Next
                 ' The prompted path saves only once, after every contestant is cleared. An
                 ' exception inside the loop therefore leaves the file as it was.
@@ -165,6 +166,7 @@ Public Class mazaci_form
                 ' contestants the file is written 30 times. The file on disk then already holds
                 ' every contestant cleared so far if the loop stops partway.
                 core.actual_contest_xml.Save(core.contest_xml_name)
+                ProgressBar1.Increment(1)
                 Me.Refresh()
             Next
             core.load_zavodniku_XML_click(0)

@@ -75,8 +75,9 @@ Partial Public Class nova_soutez
                     If item.Name = "kanal" Then databaze_uzivatel(z).kanal = item.InnerText
                     If item.Name = "kanal2" Then databaze_uzivatel(z).kanal2 = item.InnerText
                     ' A single-channel set uses the same channel for both fields. For example,
-                    ' kanal "35" with no kanal2 gives kanal2 "35".
-                    If databaze_uzivatel(z).kanal2 = "" Then databaze_uzivatel(z).kanal2 = databaze_uzivatel(z).kanal
+                    ' kanal "35" with no kanal2 gives kanal2 "35"; the "00" forced before the
+                    ' frekvence element counts as no kanal2.
+                    If databaze_uzivatel(z).kanal2 = "" Or databaze_uzivatel(z).kanal2 = "00" Then databaze_uzivatel(z).kanal2 = databaze_uzivatel(z).kanal
                 End If
 
 

@@ -121,10 +121,9 @@ Partial Public Class nova_soutez
                 volbakatint.Items.Add(j)
             End If
         Next
-        ' The rules file must define at least one category; with an empty list, selecting index 0
-        ' throws ArgumentOutOfRangeException.
-        volbakategorie.SelectedIndex = 0
-        volbakatint.SelectedIndex = 0
+        ' With no category in the rules file both lists stay empty and nothing is selected.
+        If volbakategorie.Items.Count > 0 Then volbakategorie.SelectedIndex = 0
+        If volbakatint.Items.Count > 0 Then volbakatint.SelectedIndex = 0
         ' Runs before the mode layout, so the title and tab text set for the "seznam" mode below
         ' replace the ones set here.
         apply_language()
@@ -196,7 +195,7 @@ Partial Public Class nova_soutez
         files = dirs.GetFiles(strFilter)
         For Each fInfo As System.IO.FileInfo In files
             strParts = Split(fInfo.Name, ".xml")
-            Using xmlR As XmlReader = Xml.XmlReader.Create(loader.startuppath & "..\souteze\" & fInfo.Name)
+            Using xmlR As XmlReader = Xml.XmlReader.Create(fInfo.FullName)
                 ' Each desc element in each file adds one entry, so a file with several desc
                 ' elements adds several descriptions.
                 While xmlR.Read

@@ -307,7 +307,9 @@ Partial Public Class nova_soutez
 
         Dim debug As Boolean = False
         ' Paired with the call after the loop. Any new exit path in between must make that call as
-        ' well.
+        ' well; a failure on the way (network, HTTP status, a reply without STARTHERE) makes it at
+        ' selhani.
+        On Error GoTo selhani
         loader.thread_pracuji(True)
 
         web.Headers.Add("Content-Type", "application/x-www-form-urlencoded")
@@ -326,7 +328,7 @@ Partial Public Class nova_soutez
         myWebRequest5.Proxy.Credentials = System.Net.CredentialCache.DefaultCredentials
         myWebRequest5.Credentials = System.Net.CredentialCache.DefaultCredentials
         ' An HTTP error status or a network failure throws here as a WebException, before the
-        ' roster file is touched.
+        ' roster file is touched, and goes to selhani.
         Dim myWebResponse5 As System.Net.WebResponse = myWebRequest5.GetResponse()
         Dim ReceiveStream5 As System.IO.Stream = myWebResponse5.GetResponseStream()
         Dim readStream5 As New System.IO.StreamReader(ReceiveStream5)
@@ -335,7 +337,7 @@ Partial Public Class nova_soutez
         Dim delimeters(2) As String
         ' The reply must contain STARTHERE. Only the text after the first STARTHERE is used, up to
         ' the next ENDHERE or STARTHERE. Without STARTHERE there is no element 1 and the indexing
-        ' throws.
+        ' throws, which goes to selhani.
         delimeters = Strings.Split(data5, "STARTHERE")
         Dim delimeters2(2) As String
         delimeters2 = Strings.Split(delimeters(1), "ENDHERE")
@@ -398,7 +400,10 @@ Partial Public Class nova_soutez
         nacti_z_xml_uzivatele(0)
         loader.thread_pracuji(False)
         MsgBox(loader.lng_done)
-
+        Exit Sub
+selhani:
+        loader.thread_pracuji(False)
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
     End Sub
     ''' <summary>
     ''' Maps each character through two parallel strings of equal length (36). The character at

@@ -37,7 +37,7 @@ Public Class tiskovy_formular_16
             ' StreamWriter(String) overwrites an existing file and writes UTF-8, which matches the
             ' charset declared below. It throws if the tisk folder reached through "..\tisk\" does
             ' not exist.
-            Dim writer As New System.IO.StreamWriter(core.path_save & loader.fileseparator & "..\tisk\" & loader.loader_soutezname & "_" & loader.lng_html3 & ".html")
+            Using writer As New System.IO.StreamWriter(core.path_save & loader.fileseparator & "..\tisk\" & loader.loader_soutezname & "_" & loader.lng_html3 & ".html")
 
             writer.WriteLine("<html>")
             writer.WriteLine("<head>")
@@ -63,7 +63,7 @@ Public Class tiskovy_formular_16
             writer.WriteLine("<br><br><p align='center'><big><b><u>Výsledková listina</u></b></big></p>")
 
             writer.WriteLine("<table border='0' >")
-            writer.WriteLine("<tr><td width='200px' align='right'>" & loader.lng_fcontestcname & "</td><td width='500px'>" & core.TextBox28.Text & "</td></tr>")
+            writer.WriteLine("<tr><td width='200px' align='right'>" & loader.lng_fcontestnumber & "</td><td width='500px'>" & core.TextBox28.Text & "</td></tr>")
             writer.WriteLine("<tr><td width='200px' align='right'>" & loader.lng_fcontestdate & "</td><td width='500px'>" & core.TextBox27.Text & "</td></tr>")
             writer.WriteLine("<tr><td width='200px' align='right'>" & loader.lng_fcontestcategory & "</td><td width='500px'>" & core.TextBox26.Text & "</td></tr>")
             writer.WriteLine("<tr><td width='200px' align='right'>" & loader.lng_fcontestplace & "</td><td width='500px'>" & core.TextBox25.Text & "</td></tr>")
@@ -119,9 +119,9 @@ Public Class tiskovy_formular_16
                     color_B = core.jensenioriarr(0, i).BackColor.B.ToString
 
                     If Hex(color_R) = "0" Then
-                        Hexa = "&" & Hex(color_R) & Hex(color_G) & Hex(color_B)
+                        Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
                     Else
-                        Hexa = Hex(color_R) & Hex(color_G) & Hex(color_B)
+                        Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
                     End If
 
                     ' In the category tables both branches write the same cell. Only the overall
@@ -161,18 +161,17 @@ Public Class tiskovy_formular_16
                         color_G = core.jensenioriarr(sloupec + 1, i).BackColor.G.ToString
                         color_B = core.jensenioriarr(sloupec + 1, i).BackColor.B.ToString
 
-                        ' Each round cell must hold two lines separated by vbCrLf, or
-                        ' text_array(1) throws IndexOutOfRangeException. The two lines are written
-                        ' one above the other with <br>.
-                        text_array = Split(core.jensenioriarr(sloupec + 1, i).Text, vbCrLf)
+                        ' Each round cell holds two lines separated by vbCrLf; a missing second line
+                        ' is empty. The two lines are written one above the other with <br>.
+                        text_array = Split(core.jensenioriarr(sloupec + 1, i).Text & vbCrLf, vbCrLf)
 
                         napr = text_array(0)
                         Body = napr & "<br>" & text_array(1)
 
                         If Hex(color_R) = "0" Then
-                            Hexa = "&" & Hex(color_R) & Hex(color_G) & Hex(color_B)
+                            Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
                         Else
-                            Hexa = Hex(color_R) & Hex(color_G) & Hex(color_B)
+                            Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
                         End If
 
                         If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
@@ -203,9 +202,9 @@ Public Class tiskovy_formular_16
                     color_G2 = core.jensenioriarr(core.pocetzaklkol + 2, i).BackColor.G.ToString
                     color_B2 = core.jensenioriarr(core.pocetzaklkol + 2, i).BackColor.B.ToString
                     If Hex(color_R2) = "0" Then
-                        Hexa2 = "&" & Hex(color_R2) & Hex(color_G2) & Hex(color_B2)
+                        Hexa2 = Hex(color_R2).PadLeft(2, "0"c) & Hex(color_G2).PadLeft(2, "0"c) & Hex(color_B2).PadLeft(2, "0"c)
                     Else
-                        Hexa2 = Hex(color_R2) & Hex(color_G2) & Hex(color_B2)
+                        Hexa2 = Hex(color_R2).PadLeft(2, "0"c) & Hex(color_G2).PadLeft(2, "0"c) & Hex(color_B2).PadLeft(2, "0"c)
                     End If
                     If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                         writer.WriteLine("<td align='center' width='20px' bgcolor='#" & Hexa2 & "'>" & napr & " </td>")
@@ -251,9 +250,9 @@ Public Class tiskovy_formular_16
                     color_G3 = core.jensenioriarr(core.pocetzaklkol + 3, i).BackColor.G.ToString
                     color_B3 = core.jensenioriarr(core.pocetzaklkol + 3, i).BackColor.B.ToString
                     If Hex(color_R3) = "0" Then
-                        Hexa3 = "&" & Hex(color_R3) & Hex(color_G3) & Hex(color_B3)
+                        Hexa3 = Hex(color_R3).PadLeft(2, "0"c) & Hex(color_G3).PadLeft(2, "0"c) & Hex(color_B3).PadLeft(2, "0"c)
                     Else
-                        Hexa3 = Hex(color_R3) & Hex(color_G3) & Hex(color_B3)
+                        Hexa3 = Hex(color_R3).PadLeft(2, "0"c) & Hex(color_G3).PadLeft(2, "0"c) & Hex(color_B3).PadLeft(2, "0"c)
                     End If
                     If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                         writer.WriteLine("<td align='center' width='20px' bgcolor='#" & Hexa3 & "'>" & napr & " </td>")
@@ -294,9 +293,9 @@ Public Class tiskovy_formular_16
                     color_B = core.jenjunioriazaciarr(0, i).BackColor.B.ToString
 
                     If Hex(color_R) = "0" Then
-                        Hexa = "&" & Hex(color_R) & Hex(color_G) & Hex(color_B)
+                        Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
                     Else
-                        Hexa = Hex(color_R) & Hex(color_G) & Hex(color_B)
+                        Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
                     End If
 
                     If i < core.pocetstartovistfinale Then 'oddelovac
@@ -340,15 +339,15 @@ Public Class tiskovy_formular_16
                         color_G = core.jenjunioriazaciarr(sloupec + 1, i).BackColor.G.ToString
                         color_B = core.jenjunioriazaciarr(sloupec + 1, i).BackColor.B.ToString
 
-                        text_array = Split(core.jenjunioriazaciarr(sloupec + 1, i).Text, vbCrLf)
+                        text_array = Split(core.jenjunioriazaciarr(sloupec + 1, i).Text & vbCrLf, vbCrLf)
 
                         napr = text_array(0)
                         Body = napr & "<br>" & text_array(1)
 
                         If Hex(color_R) = "0" Then
-                            Hexa = "&" & Hex(color_R) & Hex(color_G) & Hex(color_B)
+                            Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
                         Else
-                            Hexa = Hex(color_R) & Hex(color_G) & Hex(color_B)
+                            Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
                         End If
 
                         If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
@@ -373,9 +372,9 @@ Public Class tiskovy_formular_16
                     color_G2 = core.jenjunioriazaciarr(core.pocetzaklkol + 2, i).BackColor.G.ToString
                     color_B2 = core.jenjunioriazaciarr(core.pocetzaklkol + 2, i).BackColor.B.ToString
                     If Hex(color_R2) = "0" Then
-                        Hexa2 = "&" & Hex(color_R2) & Hex(color_G2) & Hex(color_B2)
+                        Hexa2 = Hex(color_R2).PadLeft(2, "0"c) & Hex(color_G2).PadLeft(2, "0"c) & Hex(color_B2).PadLeft(2, "0"c)
                     Else
-                        Hexa2 = Hex(color_R2) & Hex(color_G2) & Hex(color_B2)
+                        Hexa2 = Hex(color_R2).PadLeft(2, "0"c) & Hex(color_G2).PadLeft(2, "0"c) & Hex(color_B2).PadLeft(2, "0"c)
                     End If
                     If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                         writer.WriteLine("<td align='center' width='20px' bgcolor='#" & Hexa2 & "'>" & napr & " </td>")
@@ -408,9 +407,9 @@ Public Class tiskovy_formular_16
                     color_G3 = core.jenjunioriazaciarr(core.pocetzaklkol + 3, i).BackColor.G.ToString
                     color_B3 = core.jenjunioriazaciarr(core.pocetzaklkol + 3, i).BackColor.B.ToString
                     If Hex(color_R3) = "0" Then
-                        Hexa3 = "&" & Hex(color_R3) & Hex(color_G3) & Hex(color_B3)
+                        Hexa3 = Hex(color_R3).PadLeft(2, "0"c) & Hex(color_G3).PadLeft(2, "0"c) & Hex(color_B3).PadLeft(2, "0"c)
                     Else
-                        Hexa3 = Hex(color_R3) & Hex(color_G3) & Hex(color_B3)
+                        Hexa3 = Hex(color_R3).PadLeft(2, "0"c) & Hex(color_G3).PadLeft(2, "0"c) & Hex(color_B3).PadLeft(2, "0"c)
                     End If
                     If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                         writer.WriteLine("<td align='center' width='20px' bgcolor='#" & Hexa3 & "'>" & napr & " </td>")
@@ -446,9 +445,9 @@ Public Class tiskovy_formular_16
                     color_B = core.jenjunioriarr(0, i).BackColor.B.ToString
 
                     If Hex(color_R) = "0" Then
-                        Hexa = "&" & Hex(color_R) & Hex(color_G) & Hex(color_B)
+                        Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
                     Else
-                        Hexa = Hex(color_R) & Hex(color_G) & Hex(color_B)
+                        Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
                     End If
 
                     If i < core.pocetstartovistfinale Then 'oddelovac
@@ -481,15 +480,15 @@ Public Class tiskovy_formular_16
                         color_G = core.jenjunioriarr(sloupec + 1, i).BackColor.G.ToString
                         color_B = core.jenjunioriarr(sloupec + 1, i).BackColor.B.ToString
 
-                        text_array = Split(core.jenjunioriarr(sloupec + 1, i).Text, vbCrLf)
+                        text_array = Split(core.jenjunioriarr(sloupec + 1, i).Text & vbCrLf, vbCrLf)
 
                         napr = text_array(0)
                         Body = napr & "<br>" & text_array(1)
 
                         If Hex(color_R) = "0" Then
-                            Hexa = "&" & Hex(color_R) & Hex(color_G) & Hex(color_B)
+                            Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
                         Else
-                            Hexa = Hex(color_R) & Hex(color_G) & Hex(color_B)
+                            Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
                         End If
 
                         If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
@@ -515,9 +514,9 @@ Public Class tiskovy_formular_16
                     color_G2 = core.jenjunioriarr(core.pocetzaklkol + 2, i).BackColor.G.ToString
                     color_B2 = core.jenjunioriarr(core.pocetzaklkol + 2, i).BackColor.B.ToString
                     If Hex(color_R2) = "0" Then
-                        Hexa2 = "&" & Hex(color_R2) & Hex(color_G2) & Hex(color_B2)
+                        Hexa2 = Hex(color_R2).PadLeft(2, "0"c) & Hex(color_G2).PadLeft(2, "0"c) & Hex(color_B2).PadLeft(2, "0"c)
                     Else
-                        Hexa2 = Hex(color_R2) & Hex(color_G2) & Hex(color_B2)
+                        Hexa2 = Hex(color_R2).PadLeft(2, "0"c) & Hex(color_G2).PadLeft(2, "0"c) & Hex(color_B2).PadLeft(2, "0"c)
                     End If
                     If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                         writer.WriteLine("<td align='center' width='20px' bgcolor='#" & Hexa2 & "'>" & napr & " </td>")
@@ -551,9 +550,9 @@ Public Class tiskovy_formular_16
                     color_G3 = core.jenjunioriarr(core.pocetzaklkol + 3, i).BackColor.G.ToString
                     color_B3 = core.jenjunioriarr(core.pocetzaklkol + 3, i).BackColor.B.ToString
                     If Hex(color_R3) = "0" Then
-                        Hexa3 = "&" & Hex(color_R3) & Hex(color_G3) & Hex(color_B3)
+                        Hexa3 = Hex(color_R3).PadLeft(2, "0"c) & Hex(color_G3).PadLeft(2, "0"c) & Hex(color_B3).PadLeft(2, "0"c)
                     Else
-                        Hexa3 = Hex(color_R3) & Hex(color_G3) & Hex(color_B3)
+                        Hexa3 = Hex(color_R3).PadLeft(2, "0"c) & Hex(color_G3).PadLeft(2, "0"c) & Hex(color_B3).PadLeft(2, "0"c)
                     End If
                     If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                         writer.WriteLine("<td align='center' width='20px' bgcolor='#" & Hexa3 & "'>" & napr & " </td>")
@@ -588,9 +587,9 @@ Public Class tiskovy_formular_16
                     color_B = core.jenzaciarr(0, i).BackColor.B.ToString
 
                     If Hex(color_R) = "0" Then
-                        Hexa = "&" & Hex(color_R) & Hex(color_G) & Hex(color_B)
+                        Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
                     Else
-                        Hexa = Hex(color_R) & Hex(color_G) & Hex(color_B)
+                        Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
                     End If
 
                     If i < core.pocetstartovistfinale Then 'oddelovac
@@ -623,15 +622,15 @@ Public Class tiskovy_formular_16
                         color_G = core.jenzaciarr(sloupec + 1, i).BackColor.G.ToString
                         color_B = core.jenzaciarr(sloupec + 1, i).BackColor.B.ToString
 
-                        text_array = Split(core.jenzaciarr(sloupec + 1, i).Text, vbCrLf)
+                        text_array = Split(core.jenzaciarr(sloupec + 1, i).Text & vbCrLf, vbCrLf)
 
                         napr = text_array(0)
                         Body = napr & "<br>" & text_array(1)
 
                         If Hex(color_R) = "0" Then
-                            Hexa = "&" & Hex(color_R) & Hex(color_G) & Hex(color_B)
+                            Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
                         Else
-                            Hexa = Hex(color_R) & Hex(color_G) & Hex(color_B)
+                            Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
                         End If
 
                         If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
@@ -656,9 +655,9 @@ Public Class tiskovy_formular_16
                     color_G2 = core.jenzaciarr(core.pocetzaklkol + 2, i).BackColor.G.ToString
                     color_B2 = core.jenzaciarr(core.pocetzaklkol + 2, i).BackColor.B.ToString
                     If Hex(color_R2) = "0" Then
-                        Hexa2 = "&" & Hex(color_R2) & Hex(color_G2) & Hex(color_B2)
+                        Hexa2 = Hex(color_R2).PadLeft(2, "0"c) & Hex(color_G2).PadLeft(2, "0"c) & Hex(color_B2).PadLeft(2, "0"c)
                     Else
-                        Hexa2 = Hex(color_R2) & Hex(color_G2) & Hex(color_B2)
+                        Hexa2 = Hex(color_R2).PadLeft(2, "0"c) & Hex(color_G2).PadLeft(2, "0"c) & Hex(color_B2).PadLeft(2, "0"c)
                     End If
                     If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                         writer.WriteLine("<td align='center' width='20px' bgcolor='#" & Hexa2 & "'>" & napr & " </td>")
@@ -692,9 +691,9 @@ Public Class tiskovy_formular_16
                     color_G3 = core.jenzaciarr(core.pocetzaklkol + 3, i).BackColor.G.ToString
                     color_B3 = core.jenzaciarr(core.pocetzaklkol + 3, i).BackColor.B.ToString
                     If Hex(color_R3) = "0" Then
-                        Hexa3 = "&" & Hex(color_R3) & Hex(color_G3) & Hex(color_B3)
+                        Hexa3 = Hex(color_R3).PadLeft(2, "0"c) & Hex(color_G3).PadLeft(2, "0"c) & Hex(color_B3).PadLeft(2, "0"c)
                     Else
-                        Hexa3 = Hex(color_R3) & Hex(color_G3) & Hex(color_B3)
+                        Hexa3 = Hex(color_R3).PadLeft(2, "0"c) & Hex(color_G3).PadLeft(2, "0"c) & Hex(color_B3).PadLeft(2, "0"c)
                     End If
                     If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                         writer.WriteLine("<td align='center' width='20px' bgcolor='#" & Hexa3 & "'>" & napr & " </td>")
@@ -725,9 +724,9 @@ Public Class tiskovy_formular_16
                     color_B = core.pozice(i).BackColor.B.ToString
 
                     If Hex(color_R) = "0" Then
-                        Hexa = "&" & Hex(color_R) & Hex(color_G) & Hex(color_B)
+                        Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
                     Else
-                        Hexa = Hex(color_R) & Hex(color_G) & Hex(color_B)
+                        Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
                     End If
 
                     ' The position written is i + 1, not the stored position text. Rows with i <
@@ -759,9 +758,9 @@ Public Class tiskovy_formular_16
                         color_B3 = core.finalovaarruz(sloupec + 1, i).BackColor.B.ToString
 
                         If Hex(color_R3) = "0" Then
-                            Hexa3 = "&" & Hex(color_R3) & Hex(color_G3) & Hex(color_B3)
+                            Hexa3 = Hex(color_R3).PadLeft(2, "0"c) & Hex(color_G3).PadLeft(2, "0"c) & Hex(color_B3).PadLeft(2, "0"c)
                         Else
-                            Hexa3 = Hex(color_R3) & Hex(color_G3) & Hex(color_B3)
+                            Hexa3 = Hex(color_R3).PadLeft(2, "0"c) & Hex(color_G3).PadLeft(2, "0"c) & Hex(color_B3).PadLeft(2, "0"c)
                         End If
 
                         Dim napr3 As String
@@ -769,11 +768,11 @@ Public Class tiskovy_formular_16
 
                         'Prvni rozdeleni mista a casu
 
-                        mystr3 = Split(core.finalovaarruz(sloupec + 1, i).Text, vbCrLf)  ' split the text
+                        mystr3 = Split(core.finalovaarruz(sloupec + 1, i).Text & vbCrLf, vbCrLf)  ' split the text
 
                         Dim celk3 As Single
                         ' CSng reformats the first line as a number, so "07" becomes "7".
-                        ' Non-numeric text throws. mystr3(1) also needs a vbCrLf in the cell text.
+                        ' Non-numeric text throws. mystr3(1) is empty in a one-line cell.
                         celk3 = CSng(mystr3(0))
                         napr3 = celk3 & "<br>" & mystr3(1)
 
@@ -800,9 +799,9 @@ Public Class tiskovy_formular_16
                     color_B4 = core.finalovasectvys(i).BackColor.B.ToString
 
                     If Hex(color_R4) = "0" Then
-                        Hexa4 = "&" & Hex(color_R4) & Hex(color_G4) & Hex(color_B4)
+                        Hexa4 = Hex(color_R4).PadLeft(2, "0"c) & Hex(color_G4).PadLeft(2, "0"c) & Hex(color_B4).PadLeft(2, "0"c)
                     Else
-                        Hexa4 = Hex(color_R4) & Hex(color_G4) & Hex(color_B4)
+                        Hexa4 = Hex(color_R4).PadLeft(2, "0"c) & Hex(color_G4).PadLeft(2, "0"c) & Hex(color_B4).PadLeft(2, "0"c)
                     End If
                     Dim napr4 As String
                     ' The total is copied as it stands, without rounding.
@@ -819,9 +818,9 @@ Public Class tiskovy_formular_16
                     color_G5 = core.finalovasectvys_prep(i).BackColor.G.ToString
                     color_B5 = core.finalovasectvys_prep(i).BackColor.B.ToString
                     If Hex(color_R5) = "0" Then
-                        Hexa5 = "&" & Hex(color_R5) & Hex(color_G5) & Hex(color_B5)
+                        Hexa5 = Hex(color_R5).PadLeft(2, "0"c) & Hex(color_G5).PadLeft(2, "0"c) & Hex(color_B5).PadLeft(2, "0"c)
                     Else
-                        Hexa5 = Hex(color_R5) & Hex(color_G5) & Hex(color_B5)
+                        Hexa5 = Hex(color_R5).PadLeft(2, "0"c) & Hex(color_G5).PadLeft(2, "0"c) & Hex(color_B5).PadLeft(2, "0"c)
                     End If
                     Dim napr5 As String
                     ' Same "a + b = c" handling as in the category tables: the value after " = "
@@ -871,9 +870,9 @@ Public Class tiskovy_formular_16
             writer.WriteLine(" </body>")
             writer.WriteLine(" </html>")
 
-            ' Close flushes the buffered text. The file is incomplete on disk until this runs, and
-            ' both button handlers read it only after printhtml returns.
-            writer.Close()
+            ' End Using closes the writer and flushes the buffered text, also when a line above
+            ' throws. Both button handlers read the file only after printhtml returns.
+            End Using
 
         Else
             ' Shown instead of writing when kontrola2 is false. Any file from an earlier run is
@@ -888,6 +887,7 @@ Public Class tiskovy_formular_16
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click   'html ulozeni a printing
         printhtml()
+        If Not core.kontrola2 Then Me.Close() : Exit Sub
         ' This path must match the one printhtml writes to.
         core.prepareprint(core.path_save & loader.fileseparator & "..\tisk\" & loader.loader_soutezname & "_" & loader.lng_html3 & ".html")
         Me.Close()
@@ -898,6 +898,7 @@ Public Class tiskovy_formular_16
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click 'html ulozeni
         printhtml()
+        If Not core.kontrola2 Then Me.Close() : Exit Sub
         core.preparesave(core.path_save & loader.fileseparator & "..\tisk\" & loader.loader_soutezname & "_" & loader.lng_html3 & ".html")
         Me.Close()
         ' Me.Close does not end this handler. The question appears after the dialog is gone, and

@@ -34,12 +34,12 @@ Public Class tiskovy_formular_4
     Private Sub printhtml()
         Dim i As Object
         ' When kontrola2 is False, only a message is shown and no file is written. The callers
-        ' still go on to use the path afterwards.
+        ' then close the form without printing, saving or opening anything.
         If core.kontrola2 = True Then
             ' This path is built again in both button handlers, and all three must stay identical
             ' or the handlers open a different file. StreamWriter(path) overwrites any existing
             ' file and writes UTF-8, which matches the charset declared in the page head.
-            Dim strOutputWriter As New StreamWriter(core.path_save & loader.fileseparator & "..\tisk\" & loader.loader_soutezname & "_" & loader.lng_html10 & ".html")
+            Using strOutputWriter As New StreamWriter(core.path_save & loader.fileseparator & "..\tisk\" & loader.loader_soutezname & "_" & loader.lng_html10 & ".html")
             Dim s As String
             strOutputWriter.WriteLine("<html>")
             strOutputWriter.WriteLine("<head>")
@@ -112,7 +112,7 @@ Public Class tiskovy_formular_4
                 s3 = core.pozice(i).BackColor.B.ToString
                 ' s is rebuilt from each label's own back colour just before that label's cell is
                 ' written, so a colour cell always carries the colour of the value it prints.
-                If Hex(s1) = "0" Then : s = "&" & Hex(s1) & Hex(s2) & Hex(s3) : Else : s = Hex(s1) & Hex(s2) & Hex(s3) : End If
+                If Hex(s1) = "0" Then : s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c) : Else : s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c) : End If
 
                 ' Rows with an index below pocetstartovistfinale get an asterisk after the
                 ' position, but only when volbafinale has index 1 or more.
@@ -176,7 +176,7 @@ Public Class tiskovy_formular_4
                 s2 = core.sectvys_prep(i).BackColor.G.ToString
                 s3 = core.sectvys_prep(i).BackColor.B.ToString
 
-                If Hex(s1) = "0" Then : s = "&" & Hex(s1) & Hex(s2) & Hex(s3) : Else : s = Hex(s1) & Hex(s2) & Hex(s3) : End If
+                If Hex(s1) = "0" Then : s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c) : Else : s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c) : End If
                 ' This uses the same condition as the recount header, so the header and the cells
                 ' stay aligned.
                 If core.ComboBox_prepocitavatna1000.SelectedIndex = 0 Then
@@ -192,7 +192,7 @@ Public Class tiskovy_formular_4
                 s2 = core.sectvys(i).BackColor.G.ToString
                 s3 = core.sectvys(i).BackColor.B.ToString
 
-                If Hex(s1) = "0" Then : s = "&" & Hex(s1) & Hex(s2) & Hex(s3) : Else : s = Hex(s1) & Hex(s2) & Hex(s3) : End If
+                If Hex(s1) = "0" Then : s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c) : Else : s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c) : End If
                 If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                     strOutputWriter.WriteLine("<td align='center' width='20px' bgcolor='#" & s & "'>" & core.sectvys(i).Text & " </td>")
                 Else
@@ -205,7 +205,7 @@ Public Class tiskovy_formular_4
                 s2 = core.postuplabel(i).BackColor.G.ToString
                 s3 = core.postuplabel(i).BackColor.B.ToString
 
-                If Hex(s1) = "0" Then : s = "&" & Hex(s1) & Hex(s2) & Hex(s3) : Else : s = Hex(s1) & Hex(s2) & Hex(s3) : End If
+                If Hex(s1) = "0" Then : s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c) : Else : s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c) : End If
                 If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                     strOutputWriter.WriteLine("<td align='center' width='20px' bgcolor='#" & s & "'>" & core.postuplabel(i).Text & " </td>")
                 Else
@@ -221,7 +221,7 @@ Public Class tiskovy_formular_4
                     s2 = core.arruz(1 + k, i).BackColor.G.ToString
                     s3 = core.arruz(1 + k, i).BackColor.B.ToString
 
-                    If Hex(s1) = "0" Then : s = "&" & Hex(s1) & Hex(s2) & Hex(s3) : Else : s = Hex(s1) & Hex(s2) & Hex(s3) : End If
+                    If Hex(s1) = "0" Then : s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c) : Else : s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c) : End If
                     Dim sex() As String
                     Dim result_l As String
                     ' Option 1 keeps only the first line of the cell. Otherwise the second line is
@@ -232,10 +232,8 @@ Public Class tiskovy_formular_4
                     Else
                         result_l = core.arruz(1 + k, i).Text
 
-                        ' When points only is unchecked, the cell text must contain a line break,
-                        ' or sex(1) throws IndexOutOfRangeException and the file stays partly
-                        ' written.
-                        sex = Split(core.arruz(1 + k, i).Text, vbNewLine)
+                        ' A cell without a line break gets an empty second line.
+                        sex = Split(core.arruz(1 + k, i).Text & vbNewLine, vbNewLine)
                         result_l = sex(0) & "<br>"
                         result_l = result_l & core.niceresults(sex(1))
                     End If
@@ -265,7 +263,7 @@ Public Class tiskovy_formular_4
                 s2 = core.pen(i).BackColor.G.ToString
                 s3 = core.pen(i).BackColor.B.ToString
 
-                If Hex(s1) = "0" Then : s = "&" & Hex(s1) & Hex(s2) & Hex(s3) : Else : s = Hex(s1) & Hex(s2) & Hex(s3) : End If
+                If Hex(s1) = "0" Then : s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c) : Else : s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c) : End If
 
                 If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                     strOutputWriter.WriteLine("<td align='center' width='50px' bgcolor='#" & s & "'>" & core.pen(i).Text & " </td>")
@@ -285,7 +283,7 @@ Public Class tiskovy_formular_4
             strOutputWriter.WriteLine("</table>")
             strOutputWriter.WriteLine(" </body>")
             strOutputWriter.WriteLine(" </html>")
-            strOutputWriter.Close()
+            End Using
 
         Else
             MsgBox(loader.lng_notrozl, vbInformation)
@@ -294,6 +292,7 @@ Public Class tiskovy_formular_4
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         printhtml()
+        If Not core.kontrola2 Then Me.Close() : Exit Sub
         core.prepareprint(core.path_save & loader.fileseparator & "..\tisk\" & loader.loader_soutezname & "_" & loader.lng_html10 & ".html")
         Me.Close()
     End Sub
@@ -304,6 +303,7 @@ Public Class tiskovy_formular_4
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         printhtml()
+        If Not core.kontrola2 Then Me.Close() : Exit Sub
         core.preparesave(core.path_save & loader.fileseparator & "..\tisk\" & loader.loader_soutezname & "_" & loader.lng_html10 & ".html")
         ' The form closes before the question is asked, so the message box is shown with no owner
         ' window.

@@ -51,7 +51,7 @@ Public Class tiskovy_formular_7
             ' so all three must be kept identical. The "..\tisk\" part puts the file in a tisk
             ' folder beside path_save, not inside it. An existing file with the same contest name
             ' and variant is overwritten.
-            Dim writer As New IO.StreamWriter(core.path_save & loader.fileseparator & "..\tisk\" & loader.loader_soutezname & "_" & htmlout & ".html")
+            Using writer As New IO.StreamWriter(core.path_save & loader.fileseparator & "..\tisk\" & loader.loader_soutezname & "_" & htmlout & ".html")
             writer.WriteLine("<html>")
             writer.WriteLine("<head>")
             ' StreamWriter writes UTF-8 by default, which matches this charset declaration.
@@ -84,7 +84,7 @@ Public Class tiskovy_formular_7
 
             If tf7sofiko.Text = "1" Then
                 writer.WriteLine("<table border='0' >")
-                writer.WriteLine("<tr><td width='200px' align='right'>" & loader.lng_fcontestcname & "</td><td width='500px'>" & core.TextBox28.Text & "</td></tr>")
+                writer.WriteLine("<tr><td width='200px' align='right'>" & loader.lng_fcontestnumber & "</td><td width='500px'>" & core.TextBox28.Text & "</td></tr>")
                 writer.WriteLine("<tr><td width='200px' align='right'>" & loader.lng_fcontestdate & "</td><td width='500px'>" & core.TextBox27.Text & "</td></tr>")
                 writer.WriteLine("<tr><td width='200px' align='right'>" & loader.lng_fcontestcategory & "</td><td width='500px'>" & core.TextBox26.Text & "</td></tr>")
                 writer.WriteLine("<tr><td width='200px' align='right'>" & loader.lng_fcontestplace & "</td><td width='500px'>" & core.TextBox25.Text & "</td></tr>")
@@ -173,9 +173,9 @@ Public Class tiskovy_formular_7
                         barvav2 = core.superfinalovapozice(i).BackColor.G.ToString
                         barvav3 = core.superfinalovapozice(i).BackColor.B.ToString
                         If Hex(barvav1) = "0" Then
-                            barvacontrol1 = "&" & Hex(barvav1) & Hex(barvav2) & Hex(barvav3)
+                            barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
                         Else
-                            barvacontrol1 = Hex(barvav1) & Hex(barvav2) & Hex(barvav3)
+                            barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
 
 
                         End If
@@ -196,9 +196,9 @@ Public Class tiskovy_formular_7
                             barvav2 = core.prep_superfinale(i).BackColor.G.ToString
                             barvav3 = core.prep_superfinale(i).BackColor.B.ToString
                             If Hex(barvav1) = "0" Then
-                                barvacontrol1 = "&" & Hex(barvav1) & Hex(barvav2) & Hex(barvav3)
+                                barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
                             Else
-                                barvacontrol1 = Hex(barvav1) & Hex(barvav2) & Hex(barvav3)
+                                barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
 
 
                             End If
@@ -220,9 +220,9 @@ Public Class tiskovy_formular_7
                         barvav2 = core.finalova_vysledektextbox(0, i).BackColor.G.ToString
                         barvav3 = core.finalova_vysledektextbox(0, i).BackColor.B.ToString
                         If Hex(barvav1) = "0" Then
-                            barvacontrol1 = "&" & Hex(barvav1) & Hex(barvav2) & Hex(barvav3)
+                            barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
                         Else
-                            barvacontrol1 = Hex(barvav1) & Hex(barvav2) & Hex(barvav3)
+                            barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
 
 
                         End If
@@ -264,12 +264,12 @@ Public Class tiskovy_formular_7
 
                             End If
 
-                            ' Formatted results replaces whatever the two steps above produced. It
-                            ' needs at least two lines in the cell, because Arr7(1) is passed to
-                            ' niceresults and a one-line cell throws. With points only also
-                            ' checked, just the formatted second line is written.
+                            ' Formatted results replaces whatever the two steps above produced.
+                            ' Arr7(1) is passed to niceresults; a one-line cell gets an empty second
+                            ' line. With points only also checked, just the formatted second line is
+                            ' written.
                             If CheckedListBox1.GetItemCheckState(3) = 1 Then
-                                Arr7 = Split(core.finalova_vysledektextbox(n, i).Text, vbNewLine)
+                                Arr7 = Split(core.finalova_vysledektextbox(n, i).Text & vbNewLine, vbNewLine)
                                 Dim Naic342 As String
                                 If CheckedListBox1.GetItemCheckState(2) = 1 Then
                                     Naic342 = ""
@@ -284,9 +284,9 @@ Public Class tiskovy_formular_7
                             ' Each of R, G and B is turned into hex digits and the results are
                             ' joined. Example: 255, 160, 122 gives FFA07A.
                             If Hex(barvav1) = "0" Then
-                                barvacontrol1 = "&" & Hex(barvav1) & Hex(barvav2) & Hex(barvav3)
+                                barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
                             Else
-                                barvacontrol1 = Hex(barvav1) & Hex(barvav2) & Hex(barvav3)
+                                barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
 
 
                             End If
@@ -303,9 +303,9 @@ Public Class tiskovy_formular_7
                         barvav2 = core.pensf(i).BackColor.G.ToString
                         barvav3 = core.pensf(i).BackColor.B.ToString
                         If Hex(barvav1) = "0" Then
-                            barvacontrol1 = "&" & Hex(barvav1) & Hex(barvav2) & Hex(barvav3)
+                            barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
                         Else
-                            barvacontrol1 = Hex(barvav1) & Hex(barvav2) & Hex(barvav3)
+                            barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
 
 
                         End If
@@ -330,9 +330,9 @@ Public Class tiskovy_formular_7
                 barvav2 = core.finalovapozice(i).BackColor.G.ToString
                 barvav3 = core.finalovapozice(i).BackColor.B.ToString
                 If Hex(barvav1) = "0" Then
-                    barvacontrol1 = "&" & Hex(barvav1) & Hex(barvav2) & Hex(barvav3)
+                    barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
                 Else
-                    barvacontrol1 = Hex(barvav1) & Hex(barvav2) & Hex(barvav3)
+                    barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
 
                 End If
                 ' The first pocetstartovistfinale rows are marked with an asterisk as the
@@ -365,9 +365,9 @@ Public Class tiskovy_formular_7
                 barvav2 = core.finalovasectvys_prep(i).BackColor.G.ToString
                 barvav3 = core.finalovasectvys_prep(i).BackColor.B.ToString
                 If Hex(barvav1) = "0" Then
-                    barvacontrol1 = "&" & Hex(barvav1) & Hex(barvav2) & Hex(barvav3)
+                    barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
                 Else
-                    barvacontrol1 = Hex(barvav1) & Hex(barvav2) & Hex(barvav3)
+                    barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
 
 
                 End If
@@ -386,9 +386,9 @@ Public Class tiskovy_formular_7
                 barvav2 = core.finalovasectvys(i).BackColor.G.ToString
                 barvav3 = core.finalovasectvys(i).BackColor.B.ToString
                 If Hex(barvav1) = "0" Then
-                    barvacontrol1 = "&" & Hex(barvav1) & Hex(barvav2) & Hex(barvav3)
+                    barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
                 Else
-                    barvacontrol1 = Hex(barvav1) & Hex(barvav2) & Hex(barvav3)
+                    barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
 
 
                 End If
@@ -420,11 +420,11 @@ Public Class tiskovy_formular_7
 
                     End If
 
-                    ' Same rule as in the final flights. The cell must have at least two lines,
+                    ' Same rule as in the final flights: a one-line cell gets an empty second line,
                     ' and this result overrides the points-only and line-break output.
                     If CheckedListBox1.GetItemCheckState(3) = 1 Then
                         Dim Arr4() As String
-                        Arr4 = Split(core.finalovaarruz(u1 + 1, i).Text, vbNewLine)
+                        Arr4 = Split(core.finalovaarruz(u1 + 1, i).Text & vbNewLine, vbNewLine)
                         Dim Naic1 As String
                         If CheckedListBox1.GetItemCheckState(2) = 1 Then
                             Naic1 = ""
@@ -437,9 +437,9 @@ Public Class tiskovy_formular_7
                     barvav2 = core.finalovaarruz(u1 + 1, i).BackColor.G.ToString
                     barvav3 = core.finalovaarruz(u1 + 1, i).BackColor.B.ToString
                     If Hex(barvav1) = "0" Then
-                        barvacontrol1 = "&" & Hex(barvav1) & Hex(barvav2) & Hex(barvav3)
+                        barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
                     Else
-                        barvacontrol1 = Hex(barvav1) & Hex(barvav2) & Hex(barvav3)
+                        barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
 
 
                     End If
@@ -474,9 +474,9 @@ Public Class tiskovy_formular_7
                 barvav2 = core.penf(i).BackColor.G.ToString
                 barvav3 = core.penf(i).BackColor.B.ToString
                 If Hex(barvav1) = "0" Then
-                    barvacontrol1 = "&" & Hex(barvav1) & Hex(barvav2) & Hex(barvav3)
+                    barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
                 Else
-                    barvacontrol1 = Hex(barvav1) & Hex(barvav2) & Hex(barvav3)
+                    barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
 
 
                 End If
@@ -502,7 +502,7 @@ Public Class tiskovy_formular_7
             writer.WriteLine("</table>")
             writer.WriteLine(" </body>")
             writer.WriteLine(" </html>")
-            writer.Close()
+            End Using
         Else
             ' Nothing is written in this case, and htmlout keeps whatever value it had before.
             MsgBox(loader.lng_notrozl, MsgBoxStyle.Information)
@@ -516,6 +516,8 @@ Public Class tiskovy_formular_7
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
 
         printhtml()
+
+        If Not core.kontrola2 Then Close() : Exit Sub
         core.prepareprint(core.path_save & loader.fileseparator & "..\tisk\" & loader.loader_soutezname & "_" & htmlout & ".html")
         Close()
     End Sub
@@ -551,6 +553,7 @@ Public Class tiskovy_formular_7
     ''' </summary>
     Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
         printhtml()
+        If Not core.kontrola2 Then Close() : Exit Sub
         core.preparesave(core.path_save & loader.fileseparator & "..\tisk\" & loader.loader_soutezname & "_" & htmlout & ".html")
         Close()
 

@@ -13,8 +13,8 @@ Public Class tiskovy_formular_8
 
         Dim delkacasovky2 As String
 
-        ' Without totalled results nothing is written. The callers still go on to print or save
-        ' the path afterwards.
+        ' Without totalled results nothing is written, and the callers close the form without
+        ' printing or saving.
         If core.kontrola2 = True Then
             delkacasovky2 = 1
             core.Button51.Enabled = True
@@ -22,7 +22,7 @@ Public Class tiskovy_formular_8
             ' StreamWriter replaces any existing file and writes UTF-8, which matches the charset
             ' declared in the page header. Button1_Click and Button2_Click build this same path
             ' and must stay in step with it.
-            Dim writer As New System.IO.StreamWriter(core.path_save & loader.fileseparator & "..\tisk\" & loader.loader_soutezname & "_" & loader.lng_html1 & ".html")
+            Using writer As New System.IO.StreamWriter(core.path_save & loader.fileseparator & "..\tisk\" & loader.loader_soutezname & "_" & loader.lng_html1 & ".html")
             writer.WriteLine("<html>")
             writer.WriteLine("<head>")
             writer.WriteLine("<META http-equiv='Content-Type' content='text/html; charset=utf-8'>")
@@ -105,12 +105,12 @@ Public Class tiskovy_formular_8
 
 
                 Dim hodnota_hex As String
-                ' Hex turns each decimal component string into hex text without padding, for
-                ' example 255, 128, 64 gives FF8040.
+                ' Hex turns each decimal component string into hex text, padded to two digits, for
+                ' example 255, 128, 0 gives FF8000.
                 If Hex(hodnotaR) = "0" Then
-                    hodnota_hex = "&" & Hex(hodnotaR) & Hex(hodnotaG) & Hex(hodnotaB)
+                    hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
                 Else
-                    hodnota_hex = Hex(hodnotaR) & Hex(hodnotaG) & Hex(hodnotaB)
+                    hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
                 End If
 
 
@@ -148,16 +148,15 @@ Public Class tiskovy_formular_8
                     hodnotaG = core.finalovaarruz(a + 1, i).BackColor.G.ToString()
                     hodnotaB = core.finalovaarruz(a + 1, i).BackColor.B.ToString()
                     If Hex(hodnotaR) = "0" Then
-                        hodnota_hex = "&" & Hex(hodnotaR) & Hex(hodnotaG) & Hex(hodnotaB)
+                        hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
                     Else
-                        hodnota_hex = Hex(hodnotaR) & Hex(hodnotaG) & Hex(hodnotaB)
+                        hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
                     End If
 
                     Dim foto__rgb22() As String = New String(2) {}
-                    ' A round cell must hold two lines separated by CR LF. A missing second line
-                    ' fails at foto__rgb22(1), and a first line that is not numeric fails the
-                    ' Single conversion.
-                    foto__rgb22 = Split(core.finalovaarruz(a + 1, i).Text, vbCrLf)
+                    ' A round cell holds two lines separated by CR LF; a missing second line is
+                    ' empty. A first line that is not numeric fails the Single conversion.
+                    foto__rgb22 = Split(core.finalovaarruz(a + 1, i).Text & vbCrLf, vbCrLf)
                     ' Passing the first line through Single normalizes how the number is printed,
                     ' for example "012.50" becomes "12.5" under the current culture.
                     Dim input As Single = CType(foto__rgb22(0), Single)
@@ -190,9 +189,9 @@ Public Class tiskovy_formular_8
                 hodnotaG = core.finalovasectvys(i).BackColor.G.ToString()
                 hodnotaB = core.finalovasectvys(i).BackColor.B.ToString()
                 If Hex(hodnotaR) = "0" Then
-                    hodnota_hex = "&" & Hex(hodnotaR) & Hex(hodnotaG) & Hex(hodnotaB)
+                    hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
                 Else
-                    hodnota_hex = Hex(hodnotaR) & Hex(hodnotaG) & Hex(hodnotaB)
+                    hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
                 End If
 
                 Dim vysledek As String = core.finalovasectvys(i).Text
@@ -207,9 +206,9 @@ Public Class tiskovy_formular_8
                 hodnotaG = core.finalovasectvys_prep(i).BackColor.G.ToString()
                 hodnotaB = core.finalovasectvys_prep(i).BackColor.B.ToString()
                 If Hex(hodnotaR) = "0" Then
-                    hodnota_hex = "&" & Hex(hodnotaR) & Hex(hodnotaG) & Hex(hodnotaB)
+                    hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
                 Else
-                    hodnota_hex = Hex(hodnotaR) & Hex(hodnotaG) & Hex(hodnotaB)
+                    hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
                 End If
                 If core.finalovasectvys_prep(i).Text.Contains("+") = True Then
 
@@ -256,9 +255,9 @@ Public Class tiskovy_formular_8
                         hodnotaB = core.finalova_vysledektextbox(0, i).BackColor.B.ToString
 
                         If Hex(hodnotaR) = "0" Then
-                            hodnota_hex = "&" & Hex(hodnotaR) & Hex(hodnotaG) & Hex(hodnotaB)
+                            hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
                         Else
-                            hodnota_hex = Hex(hodnotaR) & Hex(hodnotaG) & Hex(hodnotaB)
+                            hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
                         End If
 
                         If core.pocetfinkol > 2 Then
@@ -287,10 +286,10 @@ Public Class tiskovy_formular_8
                         End If
                         For a = 1 To core.pocetfinkol - 1
 
-                            ' Each final flight cell also needs two lines separated by CR LF.
+                            ' Each final flight cell also holds two lines separated by CR LF.
                             ' Index 0 of finalova_vysledektextbox holds the final result, so
                             ' flights start at 1.
-                            foto_FF = Split(core.finalova_vysledektextbox(a, i).Text, vbCrLf)
+                            foto_FF = Split(core.finalova_vysledektextbox(a, i).Text & vbCrLf, vbCrLf)
 
                             vysledek = foto_FF(0)
                             Dim cas1 As String
@@ -301,9 +300,9 @@ Public Class tiskovy_formular_8
                             hodnotaG = core.finalova_vysledektextbox(a, i).BackColor.G.ToString()
                             hodnotaB = core.finalova_vysledektextbox(a, i).BackColor.B.ToString()
                             If Hex(hodnotaR) = "0" Then
-                                hodnota_hex = "&" & Hex(hodnotaR) & Hex(hodnotaG) & Hex(hodnotaB)
+                                hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
                             Else
-                                hodnota_hex = Hex(hodnotaR) & Hex(hodnotaG) & Hex(hodnotaB)
+                                hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
                             End If
                             If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
 
@@ -343,7 +342,7 @@ Public Class tiskovy_formular_8
 
             writer.WriteLine(" </body>")
             writer.WriteLine(" </html>")
-            writer.Close()
+            End Using
         Else
             MsgBox(" nejsou posčítané výsledky, nelze tisknout", MsgBoxStyle.Information)
             Exit Sub
@@ -355,7 +354,7 @@ Public Class tiskovy_formular_8
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         printhtml()
-        ' This call runs even when printhtml returned without writing.
+        If Not core.kontrola2 Then Me.Close() : Exit Sub
         core.prepareprint(core.path_save & loader.fileseparator & "..\tisk\" & loader.loader_soutezname & "_" & loader.lng_html1 & ".html")
         Me.Close()
     End Sub
@@ -366,6 +365,7 @@ Public Class tiskovy_formular_8
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         printhtml()
+        If Not core.kontrola2 Then Me.Close() : Exit Sub
         core.preparesave(core.path_save & loader.fileseparator & "..\tisk\" & loader.loader_soutezname & "_" & loader.lng_html1 & ".html")
         ' The form closes before the question is asked, so the prompt appears on its own.
         Me.Close()

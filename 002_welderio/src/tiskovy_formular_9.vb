@@ -21,14 +21,14 @@ Public Class tiskovy_formular_9
 
     End Sub
     Private Sub printhtml()
-        ' When kontrola2 is False no file is written, but both button handlers still go on to use
-        ' the path.
+        ' When kontrola2 is False no file is written, and both button handlers close the form
+        ' without using the path.
         If core.kontrola2 = True Then
             Dim cyklus As Object
             ' This path is built the same way in Button1_Click and Button2_Click; all three must
             ' stay identical or the printed, saved or opened file will not be the one just
             ' written.
-            Dim sw As New System.IO.StreamWriter(core.path_save & loader.fileseparator & "..\tisk\" & loader.loader_soutezname & "_" & loader.lng_html12 & ".html")
+            Using sw As New System.IO.StreamWriter(core.path_save & loader.fileseparator & "..\tisk\" & loader.loader_soutezname & "_" & loader.lng_html12 & ".html")
 
             sw.WriteLine("<html>")
             sw.WriteLine("<head>")
@@ -87,9 +87,9 @@ Public Class tiskovy_formular_9
 
                 ' Example: a back colour of 255, 192, 203 gives "FFC0CB".
                 If Hex(r) = "0" Then
-                    barva = "&" & Hex(r) & Hex(g) & Hex(b)
+                    barva = Hex(r).PadLeft(2, "0"c) & Hex(g).PadLeft(2, "0"c) & Hex(b).PadLeft(2, "0"c)
                 Else
-                    barva = Hex(r) & Hex(g) & Hex(b)
+                    barva = Hex(r).PadLeft(2, "0"c) & Hex(g).PadLeft(2, "0"c) & Hex(b).PadLeft(2, "0"c)
                 End If
                 ' Rows below pocetstartovistfinale are the finalists and are marked with an
                 ' asterisk.
@@ -113,9 +113,9 @@ Public Class tiskovy_formular_9
                     g = core.Panel13.Controls("age_finalovasectvys_prep_" & cyklus).BackColor.G.ToString
                     b = core.Panel13.Controls("age_finalovasectvys_prep_" & cyklus).BackColor.B.ToString
                     If Hex(r) = "0" Then
-                        barva = "&" & Hex(r) & Hex(g) & Hex(b)
+                        barva = Hex(r).PadLeft(2, "0"c) & Hex(g).PadLeft(2, "0"c) & Hex(b).PadLeft(2, "0"c)
                     Else
-                        barva = Hex(r) & Hex(g) & Hex(b)
+                        barva = Hex(r).PadLeft(2, "0"c) & Hex(g).PadLeft(2, "0"c) & Hex(b).PadLeft(2, "0"c)
                     End If
                     If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                         sw.WriteLine("<td align='center' width='20px' bgcolor='#" & barva & "'>" & core.Panel13.Controls("age_finalovasectvys_prep_" & cyklus).Text & " </td>")
@@ -127,9 +127,9 @@ Public Class tiskovy_formular_9
                 g = core.Panel13.Controls("age_finalovasectvys_" & cyklus).BackColor.G.ToString
                 b = core.Panel13.Controls("age_finalovasectvys_" & cyklus).BackColor.B.ToString
                 If Hex(r) = "0" Then
-                    barva = "&" & Hex(r) & Hex(g) & Hex(b)
+                    barva = Hex(r).PadLeft(2, "0"c) & Hex(g).PadLeft(2, "0"c) & Hex(b).PadLeft(2, "0"c)
                 Else
-                    barva = Hex(r) & Hex(g) & Hex(b)
+                    barva = Hex(r).PadLeft(2, "0"c) & Hex(g).PadLeft(2, "0"c) & Hex(b).PadLeft(2, "0"c)
                 End If
 
                 If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
@@ -146,9 +146,9 @@ Public Class tiskovy_formular_9
                     g = core.Panel13.Controls("age_finalovaarruz_" & rundacyklus & "_" & cyklus).BackColor.G.ToString
                     b = core.Panel13.Controls("age_finalovaarruz_" & rundacyklus & "_" & cyklus).BackColor.B.ToString
                     If Hex(r) = "0" Then
-                        barva = "&" & Hex(r) & Hex(g) & Hex(b)
+                        barva = Hex(r).PadLeft(2, "0"c) & Hex(g).PadLeft(2, "0"c) & Hex(b).PadLeft(2, "0"c)
                     Else
-                        barva = Hex(r) & Hex(g) & Hex(b)
+                        barva = Hex(r).PadLeft(2, "0"c) & Hex(g).PadLeft(2, "0"c) & Hex(b).PadLeft(2, "0"c)
                     End If
 
                     If CheckedListBox1.GetItemCheckState(2) = CheckState.Checked Then
@@ -167,10 +167,10 @@ Public Class tiskovy_formular_9
                         radektext = radektext
                     End If
                     ' Formatted results replace whatever radektext was built above, including the
-                    ' <br> replacement. They read the second line of the cell text, so the cell
-                    ' must hold at least two lines.
+                    ' <br> replacement. They read the second line of the cell text, empty in a
+                    ' one-line cell.
                     If CheckedListBox1.GetItemCheckState(3) = CheckState.Checked Then
-                        radektextpolozka = Split(core.Panel13.Controls("age_finalovaarruz_" & rundacyklus & "_" & cyklus).Text, vbNewLine)
+                        radektextpolozka = Split(core.Panel13.Controls("age_finalovaarruz_" & rundacyklus & "_" & cyklus).Text & vbNewLine, vbNewLine)
                         Dim prepis As String
 
                         ' With points only, the cell shows just the formatted line. Otherwise it
@@ -217,7 +217,7 @@ Public Class tiskovy_formular_9
             sw.WriteLine(" </body>")
             sw.WriteLine(" </html>")
 
-            sw.Close()
+            End Using
         Else
             MsgBox(loader.lng_notrozl, MsgBoxStyle.Information)
         End If
@@ -226,12 +226,14 @@ Public Class tiskovy_formular_9
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         printhtml()
+        If Not core.kontrola2 Then Me.Close() : Exit Sub
         core.prepareprint(core.path_save & loader.fileseparator & "..\tisk\" & loader.loader_soutezname & "_" & loader.lng_html12 & ".html")
         Me.Close()
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         printhtml()
+        If Not core.kontrola2 Then Me.Close() : Exit Sub
         core.preparesave(core.path_save & loader.fileseparator & "..\tisk\" & loader.loader_soutezname & "_" & loader.lng_html12 & ".html")
         Me.Close()
         ' Me.Close does not end this method, so the question is still asked after the form has

@@ -31,8 +31,10 @@ Public Class velke_hodiny
 
         ' Font size follows window height, so a 400-pixel-high window gives a 100-point font.
         size = Me.Height / 4
+        Dim predchozi As Font = hodinovy
         hodinovy = New Font("Microsoft Sans Serif", size, FontStyle.Regular)
         Me.hodiny.Font = hodinovy
+        If predchozi IsNot Nothing Then predchozi.Dispose()
 
     End Sub
 

@@ -46,6 +46,7 @@ Public Class CategoryEditorTests
         INIAccess.INIWrite(vychozi, "CE_test", "hod", "8")
         INIAccess.INIWrite(vychozi, "CE_test", "fxjpod", "1,5")
         INIAccess.INIWrite(vychozi, "CE_test", "usefxj", "True")
+        INIAccess.INIWrite(pravidla, "CE_test", "bonuspoints", "30;20;10")
     End Sub
 
     <Fact>
@@ -133,6 +134,61 @@ Public Class CategoryEditorTests
                       Assert.False(ed.GroupBox3.Visible)
                       ed.Button2.PerformClick()
                       Assert.True(ed.GroupBox3.Visible)
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub With_every_category_deleted_both_windows_close_and_open_with_empty_lists()
+        Dim p As Byte() = File.ReadAllBytes(pravidla)
+        TestovaciKategorie()
+        For i As Integer = 1 To 19
+            INIAccess.INIWrite(pravidla, "categoryeditor", "cat" & i, "")
+        Next
+        Try
+            SEditorem(Sub(ed)
+                          ed.cat20.PerformClick()
+                          ed.Button5.PerformClick()
+                          ed.Close()
+                          Assert.Empty(MyProject.Forms.nova_soutez.volbakategorie.Items)
+                          MyProject.Forms.nova_soutez.Close()
+                          MyProject.Forms.loader.btnnova.PerformClick()
+                          Assert.Empty(MyProject.Forms.nova_soutez.volbakatint.Items)
+                      End Sub)
+        Finally
+            File.WriteAllBytes(pravidla, p)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Sounds_are_offered_from_the_program_folder_when_started_from_another_folder()
+        Dim zvuk As String = Path.Combine(Slozka, "sounds", "last10sec", "ce_test.mp3")
+        Dim puvodni As String = Environment.CurrentDirectory
+        File.WriteAllBytes(zvuk, {})
+        Environment.CurrentDirectory = Path.GetTempPath()
+        Try
+            SEditorem(Sub(ed) Assert.Contains("ce_test.mp3", ed.ComboBox_mp3_3.Items.Cast(Of String)))
+        Finally
+            Environment.CurrentDirectory = puvodni
+            File.Delete(zvuk)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Bonus_points_prompt_cancelled_keeps_the_bonus_points()
+        TestovaciKategorie()
+        SEditorem(Sub(ed)
+                      ed.cat20.PerformClick()
+                      Dim casovac As New Windows.Forms.Timer With {.Interval = 100}
+                      AddHandler casovac.Tick, Sub()
+                                                   For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Text = "bonus points").ToList()
+                                                       f.Controls.OfType(Of Button).Single(Function(b) b.Text = "Cancel").PerformClick()
+                                                   Next
+                                               End Sub
+                      casovac.Start()
+                      ed.Button8.PerformClick()
+                      casovac.Dispose()
+                      ed.Button4.PerformClick()
+                      Assert.Equal("30;20;10", INIAccess.INIRead(pravidla, "CE_test", "bonuspoints", ""))
                   End Sub)
     End Sub
 

@@ -1,6 +1,6 @@
 Imports welderio.My
 
-''' <summary>The national pilot list downloaded with nova_soutez's Button6 from the list service stand-in: three downloads in one run, no busy window left.</summary>
+''' <summary>The national pilot list downloaded with nova_soutez's Button6 from the list service stand-in: three downloads in one run, then one with the service gone; no busy window left.</summary>
 Public Class NationalListTests
 
     <Fact>
@@ -38,12 +38,19 @@ Public Class NationalListTests
                                Assert.Equal(Enumerable.Range(pred + 1, piloti.Count).Select(Function(i) CStr(i)).ToArray(), uzly.Select(Function(u) u.Attributes("id").Value).ToArray())
                                Assert.Equal(piloti.Select(Function(p) p(3)).ToArray(), uzly.Select(Function(u) u.SelectSingleNode("licencenat").InnerText).ToArray())
                            Next
+                           ' The service gone: the failure is reported and the busy window closed.
+                           sluzba.Kill()
+                           sluzba.WaitForExit()
+                           Dim chyba = UI.Odpovidej(DialogResult.OK, Sub() n.Button6.PerformClick(), 500)
+                           Assert.Single(chyba)
+                           Assert.NotEqual(MyProject.Forms.loader.lng_done, chyba(0))
+                           Assert.DoesNotContain("pracuji", Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name))
                        Finally
                            n.Close()
                        End Try
                    End Sub)
         Finally
-            sluzba.Kill()
+            If Not sluzba.HasExited Then sluzba.Kill()
             File.WriteAllText(vychozi, puvodniIni)
             File.WriteAllText(narodni, puvodniNarodni)
         End Try

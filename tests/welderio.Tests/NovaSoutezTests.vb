@@ -103,6 +103,39 @@ Public Class NovaSoutezTests
     End Sub
 
     <Fact>
+    Public Sub A_pilot_on_35_MHz_without_a_second_channel_shows_his_channel_as_the_second_one()
+        SRegistrem(Sub()
+                       File.WriteAllText(registr, "<?xml version='1.0' encoding='utf-8' ?><sorgdata><uzivatel id='10'><id>10</id><jmeno>Delta</jmeno>" &
+                                         "<frekvence>35 MHz</frekvence><kanal>63</kanal><kategorie>0</kategorie></uzivatel></sorgdata>")
+                       Dim n = Otevri(Function(l) l.btnseznam)
+                       n.ListBox1_databaze.SelectedItem = "Delta"
+                       Assert.Equal("63", n.ComboBox_database_kanal.SelectedItem)
+                       Assert.Equal("63", n.ComboBox_database_kanal2.SelectedItem)
+                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Contests_to_copy_are_listed_from_the_loaders_contest_folder()
+        Dim jinde As String = Path.Combine(Path.GetTempPath(), "nt_souteze")
+        Directory.CreateDirectory(jinde)
+        File.WriteAllText(Path.Combine(jinde, "nt_jinde_soutez.xml"), "<?xml version='1.0' encoding='utf-8'?><sorgdata><data><desc>nt Jinde</desc></data></sorgdata>")
+        Try
+            SRegistrem(Sub()
+                           Dim l = MyProject.Forms.loader
+                           Dim puvodni As String = l.txtDir.Text
+                           l.txtDir.Text = jinde
+                           Try
+                               Assert.Equal({"nt Jinde"}, Otevri(Function(x) x.btnnova).ComboBox1.Items.Cast(Of String))
+                           Finally
+                               l.txtDir.Text = puvodni
+                           End Try
+                       End Sub, "Alfa")
+        Finally
+            Directory.Delete(jinde, True)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Pilots_move_to_the_entry_list_one_by_one_all_and_back()
         SRegistrem(Sub()
                        Dim n = Otevri(Function(l) l.btnnova)
@@ -239,12 +272,12 @@ Public Class NovaSoutezTests
 
     ''' <summary>
     ''' "import CSV >>" with a file chosen in the file dialog, then the csv window's own add button with a
-    ''' second file; both end with a line break, one in LF and one in CRLF form.
+    ''' second file; both end with a line break, one in LF and one in CRLF form, and a short row has empty cells.
     ''' </summary>
     <Fact>
     Public Sub Csv_files_chosen_in_the_file_dialog_show_their_rows_in_the_csv_grid()
         Dim lf As String = Path.Combine(Slozka, "nt_piloti.csv"), crlf As String = Path.Combine(Slozka, "nt_piloti2.csv")
-        File.WriteAllText(lf, "id;jmeno;klub;stat" & vbLf & "1;Alfa;LMK Brno;CZE" & vbLf & "2;Beta;RC Žilina;SVK" & vbLf)
+        File.WriteAllText(lf, "id;jmeno;klub;stat" & vbLf & "1;Alfa;LMK Brno;CZE" & vbLf & "2;Beta;RC Žilina;SVK" & vbLf & "4;Delta" & vbLf)
         File.WriteAllText(crlf, "id;jmeno;klub;stat" & vbCrLf & "3;Gama;LMK Praha;CZE" & vbCrLf)
         Try
             SRegistrem(Sub()
@@ -253,7 +286,7 @@ Public Class NovaSoutezTests
                            UI.VyberSoubor(lf, Sub() n.Button14.PerformClick())
                            UI.VyberSoubor(crlf, Sub() MyProject.Forms.csv.Button14.PerformClick())
                            Dim mrizka = MyProject.Forms.csv.DataGridView1
-                           Assert.Equal({"jmeno|klub|stat", "Alfa|LMK Brno|CZE", "Beta|RC Žilina|SVK", "jmeno|klub|stat", "Gama|LMK Praha|CZE"},
+                           Assert.Equal({"jmeno|klub|stat", "Alfa|LMK Brno|CZE", "Beta|RC Žilina|SVK", "Delta||", "jmeno|klub|stat", "Gama|LMK Praha|CZE"},
                                         mrizka.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell).Select(Function(b) b.Value))))
                        End Sub, "Alfa")
         Finally
