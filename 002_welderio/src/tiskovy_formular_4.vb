@@ -161,12 +161,12 @@ Public Class tiskovy_formular_4
 
                 If CheckedListBox1.GetItemCheckState(2) = CheckState.Checked Then strOutputWriter.WriteLine("<td align='left' width='100 px'>" & core.uzivatel(core.najdi_uzivatele_dle_listboxjmena(core.arruz(1, i).Text)).klub & "</td>")
                 If CheckedListBox1.GetItemCheckState(3) = CheckState.Checked Then strOutputWriter.WriteLine("<td align='left' width='150 px'>" & core.uzivatel(core.najdi_uzivatele_dle_listboxjmena(core.arruz(1, i).Text)).licencenat & "</td>")
-                If CheckedListBox1.GetItemCheckState(8) = CheckState.Checked Then strOutputWriter.WriteLine("<td align='left' width='150 px'>" & core.uzivatel(core.najdi_uzivatele_dle_listboxjmena(core.arruz(1, i).Text)).licencefai & "</td>")
-                If CheckedListBox1.GetItemCheckState(9) = CheckState.Checked Then strOutputWriter.WriteLine("<td align='left' width='150 px'>" & core.uzivatel(core.najdi_uzivatele_dle_listboxjmena(core.arruz(1, i).Text)).faiid & "</td>")
                 If CheckedListBox1.GetItemCheckState(4) = CheckState.Checked Then strOutputWriter.WriteLine("<td align='left' width='100 px'>" & core.uzivatel(core.najdi_uzivatele_dle_listboxjmena(core.arruz(1, i).Text)).frekvence & "</td>")
                 If CheckedListBox1.GetItemCheckState(5) = CheckState.Checked Then strOutputWriter.WriteLine("<td align='left' width='100 px'>" & at & "</td>")
                 If CheckedListBox1.GetItemCheckState(6) = CheckState.Checked Then strOutputWriter.WriteLine("<td align='left' width='100 px'>" & gs4 & "</td>")
                 If CheckedListBox1.GetItemCheckState(7) = CheckState.Checked Then strOutputWriter.WriteLine("<td align='left' width='50 px'>" & core.uzivatel(core.najdi_uzivatele_dle_listboxjmena(core.arruz(1, i).Text)).stat & "</td>")
+                If CheckedListBox1.GetItemCheckState(8) = CheckState.Checked Then strOutputWriter.WriteLine("<td align='left' width='150 px'>" & core.uzivatel(core.najdi_uzivatele_dle_listboxjmena(core.arruz(1, i).Text)).licencefai & "</td>")
+                If CheckedListBox1.GetItemCheckState(9) = CheckState.Checked Then strOutputWriter.WriteLine("<td align='left' width='150 px'>" & core.uzivatel(core.najdi_uzivatele_dle_listboxjmena(core.arruz(1, i).Text)).faiid & "</td>")
 
 
                 '    '========Startovni poradi==================================

@@ -72,12 +72,17 @@ Public Class PrintTests
                    c.Button_prepocitat.PerformClick()
                    Dim uloha = Tiskni(1, Sub()
                                              c.btn_tisk_zakladni.PerformClick()
+                                             MyProject.Forms.tiskovy_formular_4.CheckedListBox1.SetItemChecked(7, True)
+                                             MyProject.Forms.tiskovy_formular_4.CheckedListBox1.SetItemChecked(8, True)
                                              MyProject.Forms.tiskovy_formular_4.Button1.PerformClick()
                                          End Sub)
                    Dim html As String = List("pt_zakl", MyProject.Forms.loader.lng_html10)
                    Assert.Equal({html}, uloha)
+                   Assert.True(html.IndexOf("'>" & MyProject.Forms.loader.lng_country & "</th>") < html.IndexOf("'>FAI LIC</th>"))
                    For i As Integer = 0 To c.pocetsoutezicich - 1
                        Dim r As String = Radek(html, c.arruz(1, i).Text)
+                       ' The country and FAI LIC cells in the order of their headings.
+                       Assert.InRange(r.IndexOf("<td align='left' width='50 px'>"), 0, r.IndexOf("<td align='left' width='150 px'>"))
                        Obsahuje(r, ">" & c.pozice(i).Text & If(i < c.pocetstartovistfinale, " *", " ") & "</td>", ">" & c.sectvys_prep(i).Text & " </td>", ">" & c.sectvys(i).Text & " </td>", ">" & c.pen(i).Text & " </td>")
                        For k As Integer = 1 To 4
                            Assert.Contains(Kolo(c.arruz(1 + k, i), AddressOf c.niceresults), r)
