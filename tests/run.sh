@@ -3,7 +3,7 @@
 # Extra arguments go to the xunit console runner (e.g. -class welderio.Tests.LoaderTests).
 set -euo pipefail
 cd "$(dirname "$0")/.."
-dotnet build 001_part/example/Example.vbproj -c Release -nologo -v q
+dotnet build csMusicMedia/example/Example.vbproj -c Release -nologo -v q
 dotnet build stubs/listservice/listservice.vbproj -c Release -nologo -v q
 dotnet build tests/welderio.Tests/welderio.Tests.vbproj -c Release -nologo -v q
 out=tests/welderio.Tests/bin/Release/net48

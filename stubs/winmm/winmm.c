@@ -2,7 +2,7 @@
  * Stand-in for Windows' winmm.dll (the MCI sound device) on Linux under Mono.
  *
  * It is not the Windows library and plays or records no sound. It exports
- * mciSendStringA, the only winmm function csMusicMedia (001_part) declares, keeps
+ * mciSendStringA, the only winmm function csMusicMedia declares, keeps
  * the state of each opened alias and answers the MCI command strings that class
  * sends: open / close / play / stop / pause / resume / seek / record / save / set /
  * setaudio / status / capability / sysinfo.
@@ -21,7 +21,7 @@
  * parses it with Convert.ToInt32 / Trim, so no NUL is written into it.
  * Errors return the MCIERR_* numbers of mmsystem.h and leave the buffer untouched.
  *
- * Built by 001_part/src/App.vbproj (target BuildWinmmStandIn) as libwinmm.so and
+ * Built by csMusicMedia/src/csMusicMedia.vbproj (target BuildWinmmStandIn) as libwinmm.so and
  * copied beside the program, where Mono finds it for "winmm.dll".
  */
 #define _GNU_SOURCE

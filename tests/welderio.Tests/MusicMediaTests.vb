@@ -1,5 +1,5 @@
 ''' <summary>
-''' csMusicMedia (001_part) through its public members, on the winmm.dll stand-in (stubs/winmm).
+''' csMusicMedia (csMusicMedia/src) through its public members, on the winmm.dll stand-in (stubs/winmm).
 ''' Every body runs through Tiche, which fails the test if the class shows a message box.
 ''' </summary>
 Public Class MusicMediaTests
