@@ -591,7 +591,7 @@ Public Class csMusicMedia
                 Dim sRet As String = Space(128)
                 sCmd = "status " & customAlias & " format tag"
                 mciSendString(sCmd, sRet, 128, Nothing)
-                Return sRet.ToString
+                Return sRet
 
             Catch
                 Return "n/a"
@@ -691,12 +691,10 @@ Public Class csMusicMedia
                     End If
 
                 Else
-                    Dim cmd As String
                     ' The enum member name itself is sent as the MCI type, for example: open
                     ' "C:\a.mp3" type MPEGVideo alias song.
-                    cmd = deviceDriver.ToString
                     'Open the media with a specific device driver, if you want to       
-                    sCmd = "open " & _fileToPlay & " type " & cmd & " alias " & customAlias
+                    sCmd = "open " & _fileToPlay & " type " & deviceDriver.ToString & " alias " & customAlias
                     sRet = Nothing
                     mciSendString(sCmd, sRet, Nothing, Nothing)
                 End If
@@ -736,12 +734,11 @@ Public Class csMusicMedia
                 Dim sWork As String = getSelectedPathAndFilename.Substring(getSelectedPathAndFilename.LastIndexOf("\") + 1)
 
                 If includeExtension = True Then
-                    Return sWork.ToString
+                    Return sWork
                 Else
-                    Dim place As Integer = sWork.LastIndexOf(".")
                     ' A name without a dot makes LastIndexOf return -1 and Substring throw, which
                     ' returns "n/a".
-                    Return sWork.Substring(0, sWork.LastIndexOf(".")).ToString
+                    Return sWork.Substring(0, sWork.LastIndexOf("."))
                 End If
             Catch ex As System.Exception
                 Return "n/a"
@@ -822,15 +819,15 @@ Public Class csMusicMedia
                 ' other value makes the getter return 0.
                 Select Case channel
 
-                    Case 3
+                    Case volumeChannel.both
                         sCmd = "status " & customAlias & " volume"
                         mciSendString(sCmd, sRet, 128, Nothing)
                         Return Convert.ToInt32(sRet)
-                    Case 1
+                    Case volumeChannel.left
                         sCmd = "status " & customAlias & " left volume"
                         mciSendString(sCmd, sRet, 128, Nothing)
                         Return Convert.ToInt32(sRet)
-                    Case 2
+                    Case volumeChannel.right
                         sCmd = "status " & customAlias & " right volume"
                         mciSendString(sCmd, sRet, 128, Nothing)
                         Return Convert.ToInt32(sRet)
@@ -847,15 +844,15 @@ Public Class csMusicMedia
                 ' sends nothing.
                 Select Case channel
 
-                    Case 3
+                    Case volumeChannel.both
                         Dim sCmd As String = "setaudio " & customAlias & " volume to " & Value
                         Dim sRet As String = Nothing
                         mciSendString(sCmd, sRet, Nothing, Nothing)
-                    Case 1
+                    Case volumeChannel.left
                         Dim sRet As String = Nothing
                         Dim sCmd As String = "setaudio " & customAlias & " left volume to " & Value
                         mciSendString(sCmd, sRet, Nothing, Nothing)
-                    Case 2
+                    Case volumeChannel.right
                         Dim sRet As String = Nothing
                         Dim sCmd As String = "setaudio " & customAlias & " right volume to " & Value
                         mciSendString(sCmd, sRet, Nothing, Nothing)
@@ -945,9 +942,9 @@ Public Class csMusicMedia
                     bitrate = Convert.ToInt32(bitlength / (durationInSec(customAlias)))
 
                     Select Case bitrateStyle
-                        Case 1
+                        Case bitrateType.bits
                             Return bitrate
-                        Case 2
+                        Case bitrateType.kBits
                             ' The Double quotient is rounded ties-to-even into the Integer result,
                             ' so 128,500 gives 128.
                             Return bitrate / 1000
@@ -1021,7 +1018,7 @@ Public Class csMusicMedia
     ''' Both (2=default if omitted) speaker volumes. </param>
     ''' <param name="customAlias"> an alias to your media [i.e. "song", "rec1", "vid1" ]. </param>
     ''' 
-    Public WriteOnly Property muteSoundOutput(Optional ByVal channel As volumeChannel = 3, Optional ByVal customAlias As String = "song") As Boolean
+    Public WriteOnly Property muteSoundOutput(Optional ByVal channel As volumeChannel = volumeChannel.both, Optional ByVal customAlias As String = "song") As Boolean
 
         Set(ByVal Value As Boolean)
             Try
@@ -1029,18 +1026,18 @@ Public Class csMusicMedia
                 ' other than 1 to 3 send nothing.
                 Select Case channel
 
-                    Case 3
+                    Case volumeChannel.both
                         _muteOutput = Value
                         If Value = True Then
-                            Dim sCmd1 As String = "set " & customAlias & " audio all off"
-                            Dim sRet1 As String = Nothing
-                            mciSendString(sCmd1, sRet1, Nothing, Nothing)
+                            Dim sCmd As String = "set " & customAlias & " audio all off"
+                            Dim sRet As String = Nothing
+                            mciSendString(sCmd, sRet, Nothing, Nothing)
                         Else
                             Dim sCmd As String = "set " & customAlias & " audio all on"
                             Dim sRet As String = Nothing
                             mciSendString(sCmd, sRet, Nothing, Nothing)
                         End If
-                    Case 1
+                    Case volumeChannel.left
                         _muteLeft = Value
                         If Value = True Then
                             Dim sCmd As String = "set " & customAlias & " audio left off"
@@ -1051,7 +1048,7 @@ Public Class csMusicMedia
                             Dim sRet As String = Nothing
                             mciSendString(sCmd, sRet, Nothing, Nothing)
                         End If
-                    Case 2
+                    Case volumeChannel.right
                         _muteRight = Value
                         If Value = True Then
                             Dim sCmd As String = "set " & customAlias & " audio right off"
@@ -1196,8 +1193,7 @@ Public Class csMusicMedia
                 ' This sets the alias's time format as a side effect; "ms" and "milliseconds"
                 ' select the same format.
                 sCmd = "set " & customAlias & " time format ms"
-                Dim sRet2 As String = ""
-                mciSendString(sCmd, sRet2, Nothing, Nothing)
+                mciSendString(sCmd, Nothing, Nothing, Nothing)
                 sCmd = "status " & customAlias & " length"
                 mciSendString(sCmd, sRet, 128, Nothing)
 
@@ -1338,27 +1334,27 @@ Public Class csMusicMedia
             Try
                 ' Any positionType other than normal (1) gives time remaining. A timeStyle outside
                 ' 1 to 4 returns Nothing.
-                If positionStyle = 1 Then
+                If positionStyle = positionType.normal Then
                     Select Case timeStyle
-                        Case 1
+                        Case timeType.milliSeconds
                             Return positionInMS(customAlias).ToString
-                        Case 2
+                        Case timeType.seconds
                             Return positionInSec(customAlias).ToString
-                        Case 3
+                        Case timeType.structured
                             Return TimeSpan.FromSeconds(positionInSec(customAlias)).ToString
-                        Case 4
+                        Case timeType.structuredWithMilliSeconds
                             Return TimeSpan.FromMilliseconds(positionInMS(customAlias)).ToString
                     End Select
 
                 Else
                     Select Case timeStyle
-                        Case 1
+                        Case timeType.milliSeconds
                             Return timeRemainingInMS(customAlias).ToString
-                        Case 2
+                        Case timeType.seconds
                             Return timeRemainingInSec(customAlias).ToString
-                        Case 3
+                        Case timeType.structured
                             Return TimeSpan.FromSeconds(timeRemainingInSec(customAlias)).ToString
-                        Case 4
+                        Case timeType.structuredWithMilliSeconds
                             Return TimeSpan.FromMilliseconds(timeRemainingInMS(customAlias)).ToString
                     End Select
                 End If
@@ -1409,7 +1405,7 @@ Public Class csMusicMedia
                 sCmd = "status " & customAlias & " mode"
                 mciSendString(sCmd, sRet, 128, Nothing)
 
-                Return sRet.ToString.Trim
+                Return sRet.Trim
             Catch
                 Return "n/a"
             End Try
@@ -1468,50 +1464,44 @@ Public Class csMusicMedia
                 Dim sRet As String = Space(128)
 
                 Select Case waveOnly
-                    Case 1
+                    Case waveOnlyStatistics.bitsPerSample
                         sCmd = "status " & customAlias & " bitspersample"
                         mciSendString(sCmd, sRet, 128, Nothing)
                         Return Convert.ToInt32(sRet)
 
-                    Case 2
+                    Case waveOnlyStatistics.blockAlignment
                         sCmd = "status " & customAlias & " alignment"
                         mciSendString(sCmd, sRet, 128, Nothing)
                         Return Convert.ToInt32(sRet)
 
-                    Case 3
+                    Case waveOnlyStatistics.bytesPerSecond
                         sCmd = "status " & customAlias & " bytespersec"
                         mciSendString(sCmd, sRet, 128, Nothing)
                         Return Convert.ToInt32(sRet)
 
-                    Case 4
+                    Case waveOnlyStatistics.channels
                         sCmd = "status " & customAlias & " channels"
                         mciSendString(sCmd, sRet, 128, Nothing)
                         Return Convert.ToInt32(sRet)
 
-                    Case 5
-                        Dim sCmd2 As String
-                        Dim sRet2 As String
+                    Case waveOnlyStatistics.lengthInBytes
                         ' This switches the alias to bytes time format and leaves it there.
                         ' Positions passed later to playMusic or currentPositionToPlay are read as
                         ' bytes until a millisecond getter runs again.
-                        sCmd2 = "set " & customAlias & " time format bytes"
-                        sRet2 = ""
-                        mciSendString(sCmd2, sRet2, Nothing, Nothing)
-                        sCmd2 = "status " & customAlias & " length"
-                        mciSendString(sCmd2, sRet, 128, Nothing)
+                        sCmd = "set " & customAlias & " time format bytes"
+                        mciSendString(sCmd, Nothing, Nothing, Nothing)
+                        sCmd = "status " & customAlias & " length"
+                        mciSendString(sCmd, sRet, 128, Nothing)
                         Return Convert.ToInt32(sRet)
 
-                    Case 6
-                        Dim sCmd2 As String
-                        Dim sRet2 As String
-                        sCmd2 = "set " & customAlias & " time format bytes"
-                        sRet2 = ""
-                        mciSendString(sCmd2, sRet2, Nothing, Nothing)
-                        sCmd2 = "status " & customAlias & " position"
-                        mciSendString(sCmd2, sRet, 128, Nothing)
+                    Case waveOnlyStatistics.positionInBytes
+                        sCmd = "set " & customAlias & " time format bytes"
+                        mciSendString(sCmd, Nothing, Nothing, Nothing)
+                        sCmd = "status " & customAlias & " position"
+                        mciSendString(sCmd, sRet, 128, Nothing)
                         Return Convert.ToInt32(sRet)
 
-                    Case 7
+                    Case waveOnlyStatistics.samplesPerSecond
                         sCmd = "status " & customAlias & " samplespersec"
                         mciSendString(sCmd, sRet, 128, Nothing)
                         Return Convert.ToInt32(sRet)
@@ -1533,19 +1523,19 @@ Public Class csMusicMedia
                 ' Only cases 1, 2, 3 and 7 can be set; channels, length and position are ignored
                 ' here.
                 Select Case waveOnly
-                    Case 1
+                    Case waveOnlyStatistics.bitsPerSample
                         sCmd = "set " & customAlias & " bitspersample " & Value
                         mciSendString(sCmd, Nothing, Nothing, Nothing)
 
-                    Case 2
+                    Case waveOnlyStatistics.blockAlignment
                         sCmd = "set " & customAlias & " alignment " & Value
                         mciSendString(sCmd, Nothing, Nothing, Nothing)
 
-                    Case 3
+                    Case waveOnlyStatistics.bytesPerSecond
                         sCmd = "set " & customAlias & " bytespersec " & Value
                         mciSendString(sCmd, Nothing, Nothing, Nothing)
 
-                    Case 7
+                    Case waveOnlyStatistics.samplesPerSecond
                         sCmd = "set " & customAlias & " samplespersec " & Value
                         mciSendString(sCmd, Nothing, Nothing, Nothing)
 
@@ -1576,7 +1566,7 @@ Public Class csMusicMedia
                 mciSendString(sCmd, sRet, 128, Nothing)
 
                 ' Returned untrimmed, like deviceType.
-                Return sRet.ToString
+                Return sRet
             Catch
                 Return "n/a"
             End Try
@@ -1978,7 +1968,7 @@ Public Class csMusicMedia
             ' ReadByte gives 0 to 255, but the enum ends at Synthpop = 147. ToString on an
             ' undefined enum value returns the bare number, so bytes above 147, such as 255, leave
             ' genre as Nothing instead.
-            If tGenre > 147 Then
+            If tGenre > genre.Synthpop Then
                 tagStructure.genre = Nothing
             Else
                 tagStructure.genre = tGenre.ToString
