@@ -305,7 +305,6 @@ Partial Public Class nova_soutez
 
     Private Sub Button6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button6.Click
 
-        Dim debug As Boolean = False
         ' Paired with the call after the loop. Any new exit path in between must make that call as
         ' well; a failure on the way (network, HTTP status, a reply without STARTHERE) makes it at
         ' selhani.
@@ -318,8 +317,6 @@ Partial Public Class nova_soutez
         web.Proxy.Credentials = System.Net.CredentialCache.DefaultCredentials
         web.Credentials = System.Net.CredentialCache.DefaultCredentials
 
-        Dim ua As String
-        Dim Data2 As [Byte]() = System.Text.Encoding.ASCII.GetBytes(Application.ProductVersion)
         ' rseuserlist.Text is the base address without a trailing slash. The country text is
         ' appended to the query unencoded. A country must be selected, because SelectedItem is
         ' read without a check.
@@ -395,8 +392,8 @@ Partial Public Class nova_soutez
             savedoSORGNOVE_XML(autoincrement, "id", autoincrement, True)
 
         Next
-        ' Set aktivniini before calling nacti_z_xml_uzivatele, as Button11 and Button12 also do.
-        aktivniini = "sorg_users_cz.xml"
+        ' Set aktivnixml before calling nacti_z_xml_uzivatele, as Button11 and Button12 also do.
+        aktivnixml = "sorg_users_cz.xml"
         nacti_z_xml_uzivatele(0)
         loader.thread_pracuji(False)
         MsgBox(loader.lng_done)
@@ -434,12 +431,12 @@ selhani:
 
 
     Private Sub Button11_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button11.Click
-        aktivniini = "local_users_cz.xml"
+        aktivnixml = "local_users_cz.xml"
         nacti_z_xml_uzivatele(0)
     End Sub
 
     Private Sub Button12_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button12.Click
-        aktivniini = "sorg_users_cz.xml"
+        aktivnixml = "sorg_users_cz.xml"
         nacti_z_xml_uzivatele(0)
     End Sub
 

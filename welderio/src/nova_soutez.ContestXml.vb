@@ -49,11 +49,11 @@ Partial Public Class nova_soutez
     End Sub
 
     ''' <summary>
-    ''' One field of the pilot with that id in the register file startuppath\aktivniini (the
+    ''' One field of the pilot with that id in the register file startuppath\aktivnixml (the
     ''' pilot is made when missing); the file is written when ulozit is True.
     ''' </summary>
     Public Sub savedoXML(ByVal id As Single, ByVal Vetev As String, ByVal Hodnota As String, ByVal ulozit As Boolean)
-        Dim soubor As String = loader.startuppath & loader.fileseparator & aktivniini
+        Dim soubor As String = loader.startuppath & loader.fileseparator & aktivnixml
         If registr_xml Is Nothing Then
             registr_xml = New Xml.XmlDocument
             registr_xml.Load(soubor)

@@ -18,14 +18,12 @@ Partial Public Class nova_soutez
 
         ListBox_Seznam_zavodniku.Items.Clear()
 
-        Dim tempString(100) As String
 
 
-        Dim dummy00 As String = loader.loader_loaddir
         ' The path is the load directory, the separator, the competition name and ".xml", so a
         ' competition named "cup" reads cup.xml from that directory. It is kept in xml_users_file
         ' so delete_uzivatele_XML saves back to the same file.
-        xml_users_file = dummy00 & loader.fileseparator & loader.loader_soutezname & ".xml"
+        xml_users_file = loader.loader_loaddir & loader.fileseparator & loader.loader_soutezname & ".xml"
 
         Dim i As Integer
         ' Every slot is reset, not just those about to be loaded, so records from a previously
@@ -297,10 +295,10 @@ Partial Public Class nova_soutez
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
 
-        ' -1 means nothing is selected. The string is converted to a number before comparing.
-        If Me.ListBox1_databaze.SelectedIndex = ("-1") Then
+        ' -1 means nothing is selected.
+        If Me.ListBox1_databaze.SelectedIndex = -1 Then
             MsgBox(loader.lng_noselect, MsgBoxStyle.Critical)
-        ElseIf Me.ListBox1_databaze.Items.Count = ("1") Then
+        ElseIf Me.ListBox1_databaze.Items.Count = 1 Then
             MsgBox(loader.lng_onemustbe, MsgBoxStyle.Critical)
         Else
             If MsgBox(loader.lng_doyoudelete & Me.TextBox1_database_jmeno.Text & " ?!", MsgBoxStyle.YesNo, "!! POZOR!!") = MsgBoxResult.Yes Then

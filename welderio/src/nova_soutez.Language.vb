@@ -99,7 +99,7 @@ Partial Public Class nova_soutez
     ''' and lays out the form for the mode held in loader.Label3.Text, then lists the descriptions
     ''' of existing contests for copying.
     ''' </summary>
-    Private Sub seznam_users_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub nova_soutez_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Numbers on this form are formatted and parsed as Czech with a comma decimal separator,
         ' whatever UI language is chosen.
         System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("cs-CZ")
@@ -127,7 +127,7 @@ Partial Public Class nova_soutez
         ' Runs before the mode layout, so the title and tab text set for the "seznam" mode below
         ' replace the ones set here.
         apply_language()
-        aktivniini = "local_users_cz.xml"
+        aktivnixml = "local_users_cz.xml"
         ' The mode is read from loader.Label3.Text; a value other than "seznam", "nova" or
         ' "include" keeps the designer layout and loads no users.
         If loader.Label3.Text = "seznam" Then
@@ -201,8 +201,6 @@ Partial Public Class nova_soutez
                 While xmlR.Read
                     If xmlR.IsStartElement Then
                         If xmlR.Name = "desc" Then
-                            Dim dummy As String
-                            dummy = xmlR.Item("desc")
                             ' The entry is the value of the node after the desc start tag; for an
                             ' empty desc element that node is not text and the entry is blank.
                             If xmlR.Read Then

@@ -28,11 +28,9 @@ Partial Public Class nova_soutez
         ' copy of every pilot.
         ListBox1_databaze.Items.Clear()
 
-        Dim pom(100) As String
-        Dim pomlist As New List(Of Integer)
-        ' The register file sits in the startup folder under the name held in aktivniini.
+        ' The register file sits in the startup folder under the name held in aktivnixml.
         ' users_doc must already exist before Load is called.
-        xml_users_file = loader.startuppath & loader.fileseparator & aktivniini
+        xml_users_file = loader.startuppath & loader.fileseparator & aktivnixml
         Dim poleid(1000) As Single
         users_doc.Load(xml_users_file)
 

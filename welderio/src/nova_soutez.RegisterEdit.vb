@@ -358,10 +358,9 @@ Partial Public Class nova_soutez
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
 
-        Dim przdzeno As String = TextBox1_database_licence.Text
         ' Saving is only allowed while the active register file is local_users_cz.xml. Other files
         ' are read-only on this screen.
-        If aktivniini <> "local_users_cz.xml" Then
+        If aktivnixml <> "local_users_cz.xml" Then
             MsgBox(loader.lng_cannotsavehere, MsgBoxStyle.OkOnly)
         Else
             If TextBox1_database_jmeno.Text = "" Then
@@ -375,7 +374,7 @@ Partial Public Class nova_soutez
                     savedoXML(k, "klub", TextBox1_database_klub.Text, False)
                     savedoXML(k, "stat", TextBox1_database_stat.Text, False)
 
-                    savedoXML(k, "licencenat", przdzeno, False)
+                    savedoXML(k, "licencenat", TextBox1_database_licence.Text, False)
 
                     savedoXML(k, "frekvence", ComboBox1__database_modul.SelectedItem, False)
                     savedoXML(k, "kanal", ComboBox_database_kanal.SelectedItem, False)
@@ -407,10 +406,9 @@ Partial Public Class nova_soutez
     End Sub
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
-        If aktivniini <> "local_users_cz.xml" Then
+        If aktivnixml <> "local_users_cz.xml" Then
             MsgBox(loader.lng_cannotsavehere, MsgBoxStyle.OkOnly)
         Else
-            Dim przdzeno As String = TextBox1_database_licence.Text
             For i = 0 To databaze_uzivatel.Count - 1
                 ' Names must be unique in the register, matched exactly. On a duplicate this jumps
                 ' to konek, which still reloads the register.
@@ -431,7 +429,7 @@ Partial Public Class nova_soutez
                 savedoXML(k, "jmeno", TextBox1_database_jmeno.Text, False)
                 savedoXML(k, "klub", TextBox1_database_klub.Text, False)
                 savedoXML(k, "stat", TextBox1_database_stat.Text, False)
-                savedoXML(k, "licencenat", przdzeno, False)
+                savedoXML(k, "licencenat", TextBox1_database_licence.Text, False)
 
                 savedoXML(k, "frekvence", ComboBox1__database_modul.SelectedItem, False)
                 savedoXML(k, "kanal", ComboBox_database_kanal.SelectedItem, False)
@@ -461,7 +459,7 @@ konek:
         nacti_z_xml_uzivatele(0)
     End Sub
 
-    Private Sub nova_soutez_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosed
+    Private Sub nova_soutez_FormClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosed
 
         ' In include mode, closing reloads the competitors from XML and marks the draw as needing
         ' to be redone, because the entry list may have changed. In other modes the loader window

@@ -67,7 +67,7 @@ Partial Public Class nova_soutez
     ''' </summary>
     Dim mysqlData As New DataTable
     Dim myConnString As String
-    Dim aktivniini As String ' toto zjisti aktuální prom akis je v aktivni zkateg
+    Dim aktivnixml As String ' toto zjisti aktuální prom akis je v aktivni zkateg
     ''' <summary>
     ''' With no As clause this field is Object. It stays Nothing until assigned, and each use of its
     ''' value is resolved at run time.
