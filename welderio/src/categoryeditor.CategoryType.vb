@@ -6,7 +6,7 @@ Partial Public Class categoryeditor
     ''' toggled, and setting Checked in code raises no Click, so clearing the other boxes does not
     ''' start these handlers again.
     ''' </summary>
-    Private Sub useheight_CheckedChanged(sender As Object, e As EventArgs) Handles useheight.Click
+    Private Sub useheight_Click(sender As Object, e As EventArgs) Handles useheight.Click
         ' Unticking changes nothing else, so at most one type is ticked and none is allowed.
         If useheight.Checked = True Then
             useaircombat.Checked = False
@@ -15,7 +15,7 @@ Partial Public Class categoryeditor
         End If
     End Sub
 
-    Private Sub useaircombat_CheckedChanged(sender As Object, e As EventArgs) Handles useaircombat.Click
+    Private Sub useaircombat_Click(sender As Object, e As EventArgs) Handles useaircombat.Click
         If useaircombat.Checked = True Then
             useheight.Checked = False
             useALES.Checked = False
@@ -41,7 +41,7 @@ Partial Public Class categoryeditor
 
     End Sub
 
-    Private Sub useALES_CheckedChanged(sender As Object, e As EventArgs) Handles useALES.Click
+    Private Sub useALES_Click(sender As Object, e As EventArgs) Handles useALES.Click
         If useALES.Checked = True Then
             useheight.Checked = False
             useaircombat.Checked = False

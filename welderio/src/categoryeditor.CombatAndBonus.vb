@@ -1,7 +1,7 @@
 Partial Public Class categoryeditor
     Inherits System.Windows.Forms.Form
 
-    Private Sub ComboBox6_SelectedIndexChanged(sender As Object, e As EventArgs) Handles combatpen6.SelectedIndexChanged
+    Private Sub combatpen6_SelectedIndexChanged(sender As Object, e As EventArgs) Handles combatpen6.SelectedIndexChanged
     End Sub
 
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click

@@ -5,7 +5,7 @@ Partial Public Class categoryeditor
     ''' Runs on Click of each of the twenty category buttons, so clicking the already selected one
     ''' reloads every field from disk. Any unsaved edits in the window are overwritten.
     ''' </summary>
-    Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cat20.Click, cat19.Click, cat18.Click, cat17.Click, cat16.Click, cat15.Click, cat14.Click, cat13.Click, cat12.Click, cat11.Click, cat10.Click, cat9.Click, cat8.Click, cat7.Click, cat6.Click, cat5.Click, cat4.Click, cat3.Click, cat2.Click, cat1.Click
+    Private Sub cat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cat20.Click, cat19.Click, cat18.Click, cat17.Click, cat16.Click, cat15.Click, cat14.Click, cat13.Click, cat12.Click, cat11.Click, cat10.Click, cat9.Click, cat8.Click, cat7.Click, cat6.Click, cat5.Click, cat4.Click, cat3.Click, cat2.Click, cat1.Click
         nazevkat.Text = CType(sender, RadioButton).Text
         ' The section for every read below is this text, so it must be set before the first
         ' INIRead. A renamed category button reads a different section.

@@ -19,27 +19,25 @@ Public Class pracuji
     Private IsDraggingForm As Boolean = False
     Private MousePos As Point = New Point(0, 0)
 
-    Private Sub Form1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown, PictureBox2.MouseDown, Label1.MouseDown
+    Private Sub pracuji_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown, PictureBox2.MouseDown, Label1.MouseDown
         If e.Button <> Windows.Forms.MouseButtons.Left Then Exit Sub
         IsDraggingForm = True
         MousePos = e.Location
     End Sub
 
-    Private Sub Form1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseUp, PictureBox2.MouseUp, Label1.MouseUp
+    Private Sub pracuji_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseUp, PictureBox2.MouseUp, Label1.MouseUp
         ' Set IsDraggingForm to false, so the form 
         ' won't be dragged until another MouseDown 
         If e.Button <> Windows.Forms.MouseButtons.Left Then Exit Sub
         IsDraggingForm = False
     End Sub
 
-    Private Sub Form1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseMove, PictureBox2.MouseMove, Label1.MouseMove
+    Private Sub pracuji_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseMove, PictureBox2.MouseMove, Label1.MouseMove
         If IsDraggingForm Then
             ' e.Location is relative to the pressed control, which moves with the form, so the
             ' form shifts by the pointer's offset from the press point. Pressed at (10,5), moved
             ' to (15,8): the form moves by (5,3).
-            Dim _point As Point = New Point(Me.Location + (e.Location - MousePos))
-            Me.Location = _point
-            _point = Nothing
+            Me.Location = New Point(Me.Location + (e.Location - MousePos))
         End If
     End Sub
 
