@@ -41,7 +41,7 @@ Public Module INIAccess
 
     Public Function INIRead(ByVal soubor As String, ByVal sekce As String, ByVal klic As String, ByVal vychozi As String) As String
         Dim radky As List(Of String) = NactiRadky(soubor)
-        Dim s As Integer = NajdiSekci(radky, CStr(sekce))
+        Dim s As Integer = NajdiSekci(radky, sekce)
         If s < 0 Then Return vychozi
         Dim k As Integer = NajdiKlic(radky, s, klic)
         If k < 0 Then Return vychozi
@@ -53,7 +53,7 @@ Public Module INIAccess
 
     Public Sub INIWrite(ByVal soubor As String, ByVal sekce As String, ByVal klic As String, ByVal hodnota As String)
         Dim radky As List(Of String) = NactiRadky(soubor)
-        Dim s As Integer = NajdiSekci(radky, CStr(sekce))
+        Dim s As Integer = NajdiSekci(radky, sekce)
         If s < 0 Then
             radky.Add("[" & sekce & "]")
             s = radky.Count - 1
@@ -69,7 +69,7 @@ Public Module INIAccess
 
     Public Sub INIDelete(ByVal soubor As String, ByVal sekce As String)
         Dim radky As List(Of String) = NactiRadky(soubor)
-        Dim s As Integer = NajdiSekci(radky, CStr(sekce))
+        Dim s As Integer = NajdiSekci(radky, sekce)
         If s < 0 Then Return
         radky.RemoveRange(s, KonecSekce(radky, s) - s)
         File.WriteAllLines(soubor, radky.ToArray())

@@ -44,16 +44,16 @@ Public Class about
             Dim pic As PictureBox = TryCast(sender, PictureBox)
             ' Takes the text from the fifth character of the control name, so "star3" gives 3;
             ' renaming the star controls breaks the score.
-            Dim temp As Single = Mid(pic.Name, 5)
-            score.Text = temp & " / 5"
+            Dim hvezdy As Single = Mid(pic.Name, 5)
+            score.Text = hvezdy & " / 5"
 
-            If temp = 0 Then
+            If hvezdy = 0 Then
                 For xx = 1 To 5
                     picstars(xx).Image = starbad.Image
                 Next
             End If
 
-            If temp = 5 Then
+            If hvezdy = 5 Then
                 For xx = 1 To 5
                     picstars(xx).Image = stargood.Image
                 Next
@@ -61,12 +61,12 @@ Public Class about
 
             ' For example, 3 makes stars 1 to 3 good and stars 4 and 5 bad; star0 keeps its own
             ' image.
-            If temp > 0 And temp < 5 Then
-                For xx = 1 To temp
+            If hvezdy > 0 And hvezdy < 5 Then
+                For xx = 1 To hvezdy
                     picstars(xx).Image = stargood.Image
                 Next
 
-                For xx = temp + 1 To 5
+                For xx = hvezdy + 1 To 5
                     picstars(xx).Image = starbad.Image
                 Next
             End If
@@ -91,9 +91,6 @@ Public Class about
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
         'reply dialog
-        Dim count As Integer = 0
-        Dim TxtBres(100) As String
-        Dim replardar(1000) As String
         Dim spath As String
         Dim objReader As IO.StreamReader
         Dim streamLine As String
@@ -133,9 +130,6 @@ Public Class about
     Public Sub checkandsend(silent As Boolean)
         ' Check if there is something in reply.txt, if yes - send it
         'reply dialog
-        Dim count As Integer = 0
-        Dim TxtBres(100) As String
-        Dim replardar(1000) As String
         Dim spath As String
         Dim objReader As IO.StreamReader
         Dim streamLine As String

@@ -60,11 +60,11 @@ Public Class editaceletulohy
         If core.isF3K() = True Then
             For i As Integer = 1 To 10
                 ' The list position is stored, not the name; picking f3ktasknames(3) saves 2.
-                savovaci_form_nastaveni.save_xml_actualcontest("sorgdata", "data", 8888, "letovaulohakola_" & i, combob(i).SelectedIndex, 0)
+                savovaci_form_nastaveni.save_xml_actualcontest("sorgdata", "data", 8888, "letovaulohakola_" & i, combob(i).SelectedIndex, False)
             Next
         Else
             For i As Integer = 1 To 10
-                savovaci_form_nastaveni.save_xml_actualcontest("sorgdata", "data", 8888, "letovaulohakola_" & i, textb(i).Text, 0)
+                savovaci_form_nastaveni.save_xml_actualcontest("sorgdata", "data", 8888, "letovaulohakola_" & i, textb(i).Text, False)
             Next
         End If
         savovaci_form_nastaveni.save_nastaveni()

@@ -350,15 +350,14 @@ Public Class loader
     ''' False closes that same window. The window is made before the thread starts, so a False that
     ''' comes at once still reaches it.
     ''' </summary>
-    Public Sub thread_pracuji(ByVal b As Boolean)
-        If b Then
+    Public Sub thread_pracuji(ByVal zobrazit As Boolean)
+        If zobrazit Then
             Dim okno As New pracuji
             pracuji_okno = okno
-            Dim vlakno As New System.Threading.Thread(Sub() okno.pocitam())
-            pracuji_vlakno = vlakno
-            vlakno.SetApartmentState(System.Threading.ApartmentState.STA)
-            vlakno.IsBackground = True
-            vlakno.Start()
+            pracuji_vlakno = New System.Threading.Thread(Sub() okno.pocitam())
+            pracuji_vlakno.SetApartmentState(System.Threading.ApartmentState.STA)
+            pracuji_vlakno.IsBackground = True
+            pracuji_vlakno.Start()
         ElseIf pracuji_okno IsNot Nothing Then
             pracuji_okno.pracujici = False
             ' The window is gone before the caller goes on: under a message box it would stay.
