@@ -1,6 +1,6 @@
 Imports welderio.My
 
-''' <summary>The contest window core, part 1: open a contest, its settings, round tasks, clearing results.</summary>
+''' <summary>The contest window core: open a contest, its settings, round tasks, clearing results.</summary>
 Public Class CoreTests
 
     Private Shared ReadOnly souteze As String = Path.Combine(Slozka, "..", "souteze")
