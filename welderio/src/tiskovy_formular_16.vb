@@ -5,15 +5,13 @@
 ''' first CheckedListBox1 item switches cell colours on or off.
 ''' </summary>
 Public Class tiskovy_formular_16
-    Private Sub Form3_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub tiskovy_formular_16_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' printhtml reads this item by index 0 as the colour switch, so adding any item before it
         ' would change what GetItemCheckState(0) refers to.
         CheckedListBox1.Items.Add("Barevně")
 
-        Dim old_selected As Integer
-        old_selected = CheckedListBox1.Items.Count - 1
         ' Every item starts checked, so colours are on unless the user unticks them.
-        For i As Integer = 0 To old_selected
+        For i As Integer = 0 To CheckedListBox1.Items.Count - 1
             CheckedListBox1.SetItemChecked(i, True)
         Next
     End Sub
@@ -27,8 +25,6 @@ Public Class tiskovy_formular_16
     Private Sub printhtml()
         If core.kontrola2 Then
 
-            Dim cnt As String
-            cnt = 1
             ' open file
 
             core.Button77.Enabled = True
@@ -97,7 +93,6 @@ Public Class tiskovy_formular_16
             writer.WriteLine("<th valign='top' width='75 px'>Celkové body</th>")
             writer.WriteLine("<th valign='top' width='75 px'>Přepočteno <br>do žebříčku</th>")
 
-            Dim celkove_vysledky_array(10) As String
             Dim text_array(3) As String
 
             ' Only the exact text "0" selects the per-category layout. The field's designer
@@ -118,11 +113,7 @@ Public Class tiskovy_formular_16
                     color_G = core.jensenioriarr(0, i).BackColor.G.ToString
                     color_B = core.jensenioriarr(0, i).BackColor.B.ToString
 
-                    If Hex(color_R) = "0" Then
-                        Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
-                    Else
-                        Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
-                    End If
+                    Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
 
                     ' In the category tables both branches write the same cell. Only the overall
                     ' ranking marks rows below pocetstartovistfinale, with an asterisk.
@@ -168,11 +159,7 @@ Public Class tiskovy_formular_16
                         napr = text_array(0)
                         Body = napr & "<br>" & text_array(1)
 
-                        If Hex(color_R) = "0" Then
-                            Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
-                        Else
-                            Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
-                        End If
+                        Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
 
                         If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                             ' ToString gives "Color [Name]" only for a Color created from a known
@@ -201,11 +188,7 @@ Public Class tiskovy_formular_16
                     color_R2 = core.jensenioriarr(core.pocetzaklkol + 2, i).BackColor.R.ToString
                     color_G2 = core.jensenioriarr(core.pocetzaklkol + 2, i).BackColor.G.ToString
                     color_B2 = core.jensenioriarr(core.pocetzaklkol + 2, i).BackColor.B.ToString
-                    If Hex(color_R2) = "0" Then
-                        Hexa2 = Hex(color_R2).PadLeft(2, "0"c) & Hex(color_G2).PadLeft(2, "0"c) & Hex(color_B2).PadLeft(2, "0"c)
-                    Else
-                        Hexa2 = Hex(color_R2).PadLeft(2, "0"c) & Hex(color_G2).PadLeft(2, "0"c) & Hex(color_B2).PadLeft(2, "0"c)
-                    End If
+                    Hexa2 = Hex(color_R2).PadLeft(2, "0"c) & Hex(color_G2).PadLeft(2, "0"c) & Hex(color_B2).PadLeft(2, "0"c)
                     If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                         writer.WriteLine("<td align='center' width='20px' bgcolor='#" & Hexa2 & "'>" & napr & " </td>")
                     Else
@@ -234,7 +217,7 @@ Public Class tiskovy_formular_16
                         ' A zero second value collapses the cell to the rounded sum alone, without
                         ' the " + 0 = " form.
                         If sin2 <> 0 Then
-                            napr = CStr(celk) & " + " & CStr(sin2) & " = " & INIAccess.roundDown(sin + sin2)
+                            napr = celk & " + " & CStr(sin2) & " = " & INIAccess.roundDown(sin + sin2)
                         Else
                             napr = INIAccess.roundDown(sin + sin2)
                         End If
@@ -249,11 +232,7 @@ Public Class tiskovy_formular_16
                     color_R3 = core.jensenioriarr(core.pocetzaklkol + 3, i).BackColor.R.ToString
                     color_G3 = core.jensenioriarr(core.pocetzaklkol + 3, i).BackColor.G.ToString
                     color_B3 = core.jensenioriarr(core.pocetzaklkol + 3, i).BackColor.B.ToString
-                    If Hex(color_R3) = "0" Then
-                        Hexa3 = Hex(color_R3).PadLeft(2, "0"c) & Hex(color_G3).PadLeft(2, "0"c) & Hex(color_B3).PadLeft(2, "0"c)
-                    Else
-                        Hexa3 = Hex(color_R3).PadLeft(2, "0"c) & Hex(color_G3).PadLeft(2, "0"c) & Hex(color_B3).PadLeft(2, "0"c)
-                    End If
+                    Hexa3 = Hex(color_R3).PadLeft(2, "0"c) & Hex(color_G3).PadLeft(2, "0"c) & Hex(color_B3).PadLeft(2, "0"c)
                     If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                         writer.WriteLine("<td align='center' width='20px' bgcolor='#" & Hexa3 & "'>" & napr & " </td>")
                     Else
@@ -292,11 +271,7 @@ Public Class tiskovy_formular_16
                     color_G = core.jenjunioriazaciarr(0, i).BackColor.G.ToString
                     color_B = core.jenjunioriazaciarr(0, i).BackColor.B.ToString
 
-                    If Hex(color_R) = "0" Then
-                        Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
-                    Else
-                        Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
-                    End If
+                    Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
 
                     If i < core.pocetstartovistfinale Then 'oddelovac
 
@@ -344,11 +319,7 @@ Public Class tiskovy_formular_16
                         napr = text_array(0)
                         Body = napr & "<br>" & text_array(1)
 
-                        If Hex(color_R) = "0" Then
-                            Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
-                        Else
-                            Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
-                        End If
+                        Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
 
                         If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                             If core.jenjunioriazaciarr(sloupec + 1, i).BackColor.ToString = "Color [PaleVioletRed]" Or core.jenjunioriazaciarr(sloupec + 1, i).BackColor.ToString = "Color [GreenYellow]" Then
@@ -371,11 +342,7 @@ Public Class tiskovy_formular_16
                     color_R2 = core.jenjunioriazaciarr(core.pocetzaklkol + 2, i).BackColor.R.ToString
                     color_G2 = core.jenjunioriazaciarr(core.pocetzaklkol + 2, i).BackColor.G.ToString
                     color_B2 = core.jenjunioriazaciarr(core.pocetzaklkol + 2, i).BackColor.B.ToString
-                    If Hex(color_R2) = "0" Then
-                        Hexa2 = Hex(color_R2).PadLeft(2, "0"c) & Hex(color_G2).PadLeft(2, "0"c) & Hex(color_B2).PadLeft(2, "0"c)
-                    Else
-                        Hexa2 = Hex(color_R2).PadLeft(2, "0"c) & Hex(color_G2).PadLeft(2, "0"c) & Hex(color_B2).PadLeft(2, "0"c)
-                    End If
+                    Hexa2 = Hex(color_R2).PadLeft(2, "0"c) & Hex(color_G2).PadLeft(2, "0"c) & Hex(color_B2).PadLeft(2, "0"c)
                     If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                         writer.WriteLine("<td align='center' width='20px' bgcolor='#" & Hexa2 & "'>" & napr & " </td>")
                     Else
@@ -393,7 +360,7 @@ Public Class tiskovy_formular_16
                         celk = CStr(sin)
                         celk = INIAccess.roundDown(celk)
                         If sin2 <> 0 Then
-                            napr = CStr(celk) & " + " & CStr(sin2) & " = " & INIAccess.roundDown(sin + sin2)
+                            napr = celk & " + " & CStr(sin2) & " = " & INIAccess.roundDown(sin + sin2)
                         Else
                             napr = INIAccess.roundDown(sin + sin2)
                         End If
@@ -406,11 +373,7 @@ Public Class tiskovy_formular_16
                     color_R3 = core.jenjunioriazaciarr(core.pocetzaklkol + 3, i).BackColor.R.ToString
                     color_G3 = core.jenjunioriazaciarr(core.pocetzaklkol + 3, i).BackColor.G.ToString
                     color_B3 = core.jenjunioriazaciarr(core.pocetzaklkol + 3, i).BackColor.B.ToString
-                    If Hex(color_R3) = "0" Then
-                        Hexa3 = Hex(color_R3).PadLeft(2, "0"c) & Hex(color_G3).PadLeft(2, "0"c) & Hex(color_B3).PadLeft(2, "0"c)
-                    Else
-                        Hexa3 = Hex(color_R3).PadLeft(2, "0"c) & Hex(color_G3).PadLeft(2, "0"c) & Hex(color_B3).PadLeft(2, "0"c)
-                    End If
+                    Hexa3 = Hex(color_R3).PadLeft(2, "0"c) & Hex(color_G3).PadLeft(2, "0"c) & Hex(color_B3).PadLeft(2, "0"c)
                     If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                         writer.WriteLine("<td align='center' width='20px' bgcolor='#" & Hexa3 & "'>" & napr & " </td>")
                     Else
@@ -444,11 +407,7 @@ Public Class tiskovy_formular_16
                     color_G = core.jenjunioriarr(0, i).BackColor.G.ToString
                     color_B = core.jenjunioriarr(0, i).BackColor.B.ToString
 
-                    If Hex(color_R) = "0" Then
-                        Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
-                    Else
-                        Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
-                    End If
+                    Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
 
                     If i < core.pocetstartovistfinale Then 'oddelovac
 
@@ -485,11 +444,7 @@ Public Class tiskovy_formular_16
                         napr = text_array(0)
                         Body = napr & "<br>" & text_array(1)
 
-                        If Hex(color_R) = "0" Then
-                            Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
-                        Else
-                            Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
-                        End If
+                        Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
 
                         If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                             If core.jenjunioriarr(sloupec + 1, i).BackColor.ToString = "Color [PaleVioletRed]" Or core.jenjunioriarr(sloupec + 1, i).BackColor.ToString = "Color [GreenYellow]" Then
@@ -513,11 +468,7 @@ Public Class tiskovy_formular_16
                     color_R2 = core.jenjunioriarr(core.pocetzaklkol + 2, i).BackColor.R.ToString
                     color_G2 = core.jenjunioriarr(core.pocetzaklkol + 2, i).BackColor.G.ToString
                     color_B2 = core.jenjunioriarr(core.pocetzaklkol + 2, i).BackColor.B.ToString
-                    If Hex(color_R2) = "0" Then
-                        Hexa2 = Hex(color_R2).PadLeft(2, "0"c) & Hex(color_G2).PadLeft(2, "0"c) & Hex(color_B2).PadLeft(2, "0"c)
-                    Else
-                        Hexa2 = Hex(color_R2).PadLeft(2, "0"c) & Hex(color_G2).PadLeft(2, "0"c) & Hex(color_B2).PadLeft(2, "0"c)
-                    End If
+                    Hexa2 = Hex(color_R2).PadLeft(2, "0"c) & Hex(color_G2).PadLeft(2, "0"c) & Hex(color_B2).PadLeft(2, "0"c)
                     If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                         writer.WriteLine("<td align='center' width='20px' bgcolor='#" & Hexa2 & "'>" & napr & " </td>")
                     Else
@@ -536,7 +487,7 @@ Public Class tiskovy_formular_16
                         celk = CStr(sin)
                         celk = INIAccess.roundDown(celk)
                         If sin2 <> 0 Then
-                            napr = CStr(celk) & " + " & CStr(sin2) & " = " & INIAccess.roundDown(sin + sin2)
+                            napr = celk & " + " & CStr(sin2) & " = " & INIAccess.roundDown(sin + sin2)
                         Else
                             napr = INIAccess.roundDown(sin + sin2)
                         End If
@@ -549,11 +500,7 @@ Public Class tiskovy_formular_16
                     color_R3 = core.jenjunioriarr(core.pocetzaklkol + 3, i).BackColor.R.ToString
                     color_G3 = core.jenjunioriarr(core.pocetzaklkol + 3, i).BackColor.G.ToString
                     color_B3 = core.jenjunioriarr(core.pocetzaklkol + 3, i).BackColor.B.ToString
-                    If Hex(color_R3) = "0" Then
-                        Hexa3 = Hex(color_R3).PadLeft(2, "0"c) & Hex(color_G3).PadLeft(2, "0"c) & Hex(color_B3).PadLeft(2, "0"c)
-                    Else
-                        Hexa3 = Hex(color_R3).PadLeft(2, "0"c) & Hex(color_G3).PadLeft(2, "0"c) & Hex(color_B3).PadLeft(2, "0"c)
-                    End If
+                    Hexa3 = Hex(color_R3).PadLeft(2, "0"c) & Hex(color_G3).PadLeft(2, "0"c) & Hex(color_B3).PadLeft(2, "0"c)
                     If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                         writer.WriteLine("<td align='center' width='20px' bgcolor='#" & Hexa3 & "'>" & napr & " </td>")
                     Else
@@ -586,11 +533,7 @@ Public Class tiskovy_formular_16
                     color_G = core.jenzaciarr(0, i).BackColor.G.ToString
                     color_B = core.jenzaciarr(0, i).BackColor.B.ToString
 
-                    If Hex(color_R) = "0" Then
-                        Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
-                    Else
-                        Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
-                    End If
+                    Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
 
                     If i < core.pocetstartovistfinale Then 'oddelovac
 
@@ -627,11 +570,7 @@ Public Class tiskovy_formular_16
                         napr = text_array(0)
                         Body = napr & "<br>" & text_array(1)
 
-                        If Hex(color_R) = "0" Then
-                            Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
-                        Else
-                            Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
-                        End If
+                        Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
 
                         If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                             If core.jenzaciarr(sloupec + 1, i).BackColor.ToString = "Color [PaleVioletRed]" Or core.jenzaciarr(sloupec + 1, i).BackColor.ToString = "Color [GreenYellow]" Then
@@ -654,11 +593,7 @@ Public Class tiskovy_formular_16
                     color_R2 = core.jenzaciarr(core.pocetzaklkol + 2, i).BackColor.R.ToString
                     color_G2 = core.jenzaciarr(core.pocetzaklkol + 2, i).BackColor.G.ToString
                     color_B2 = core.jenzaciarr(core.pocetzaklkol + 2, i).BackColor.B.ToString
-                    If Hex(color_R2) = "0" Then
-                        Hexa2 = Hex(color_R2).PadLeft(2, "0"c) & Hex(color_G2).PadLeft(2, "0"c) & Hex(color_B2).PadLeft(2, "0"c)
-                    Else
-                        Hexa2 = Hex(color_R2).PadLeft(2, "0"c) & Hex(color_G2).PadLeft(2, "0"c) & Hex(color_B2).PadLeft(2, "0"c)
-                    End If
+                    Hexa2 = Hex(color_R2).PadLeft(2, "0"c) & Hex(color_G2).PadLeft(2, "0"c) & Hex(color_B2).PadLeft(2, "0"c)
                     If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                         writer.WriteLine("<td align='center' width='20px' bgcolor='#" & Hexa2 & "'>" & napr & " </td>")
                     Else
@@ -677,7 +612,7 @@ Public Class tiskovy_formular_16
                         celk = CStr(sin)
                         celk = INIAccess.roundDown(celk)
                         If sin2 <> 0 Then
-                            napr = CStr(celk) & " + " & CStr(sin2) & " = " & INIAccess.roundDown(sin + sin2)
+                            napr = celk & " + " & CStr(sin2) & " = " & INIAccess.roundDown(sin + sin2)
                         Else
                             napr = INIAccess.roundDown(sin + sin2)
                         End If
@@ -690,11 +625,7 @@ Public Class tiskovy_formular_16
                     color_R3 = core.jenzaciarr(core.pocetzaklkol + 3, i).BackColor.R.ToString
                     color_G3 = core.jenzaciarr(core.pocetzaklkol + 3, i).BackColor.G.ToString
                     color_B3 = core.jenzaciarr(core.pocetzaklkol + 3, i).BackColor.B.ToString
-                    If Hex(color_R3) = "0" Then
-                        Hexa3 = Hex(color_R3).PadLeft(2, "0"c) & Hex(color_G3).PadLeft(2, "0"c) & Hex(color_B3).PadLeft(2, "0"c)
-                    Else
-                        Hexa3 = Hex(color_R3).PadLeft(2, "0"c) & Hex(color_G3).PadLeft(2, "0"c) & Hex(color_B3).PadLeft(2, "0"c)
-                    End If
+                    Hexa3 = Hex(color_R3).PadLeft(2, "0"c) & Hex(color_G3).PadLeft(2, "0"c) & Hex(color_B3).PadLeft(2, "0"c)
                     If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                         writer.WriteLine("<td align='center' width='20px' bgcolor='#" & Hexa3 & "'>" & napr & " </td>")
                     Else
@@ -723,11 +654,7 @@ Public Class tiskovy_formular_16
                     color_G = core.pozice(i).BackColor.G.ToString
                     color_B = core.pozice(i).BackColor.B.ToString
 
-                    If Hex(color_R) = "0" Then
-                        Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
-                    Else
-                        Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
-                    End If
+                    Hexa = Hex(color_R).PadLeft(2, "0"c) & Hex(color_G).PadLeft(2, "0"c) & Hex(color_B).PadLeft(2, "0"c)
 
                     ' The position written is i + 1, not the stored position text. Rows with i <
                     ' pocetstartovistfinale get an asterisk after the number.
@@ -757,11 +684,7 @@ Public Class tiskovy_formular_16
                         color_G3 = core.finalovaarruz(sloupec + 1, i).BackColor.G.ToString
                         color_B3 = core.finalovaarruz(sloupec + 1, i).BackColor.B.ToString
 
-                        If Hex(color_R3) = "0" Then
-                            Hexa3 = Hex(color_R3).PadLeft(2, "0"c) & Hex(color_G3).PadLeft(2, "0"c) & Hex(color_B3).PadLeft(2, "0"c)
-                        Else
-                            Hexa3 = Hex(color_R3).PadLeft(2, "0"c) & Hex(color_G3).PadLeft(2, "0"c) & Hex(color_B3).PadLeft(2, "0"c)
-                        End If
+                        Hexa3 = Hex(color_R3).PadLeft(2, "0"c) & Hex(color_G3).PadLeft(2, "0"c) & Hex(color_B3).PadLeft(2, "0"c)
 
                         Dim napr3 As String
                         Dim mystr3(2) As String
@@ -798,11 +721,7 @@ Public Class tiskovy_formular_16
                     color_G4 = core.finalovasectvys(i).BackColor.G.ToString
                     color_B4 = core.finalovasectvys(i).BackColor.B.ToString
 
-                    If Hex(color_R4) = "0" Then
-                        Hexa4 = Hex(color_R4).PadLeft(2, "0"c) & Hex(color_G4).PadLeft(2, "0"c) & Hex(color_B4).PadLeft(2, "0"c)
-                    Else
-                        Hexa4 = Hex(color_R4).PadLeft(2, "0"c) & Hex(color_G4).PadLeft(2, "0"c) & Hex(color_B4).PadLeft(2, "0"c)
-                    End If
+                    Hexa4 = Hex(color_R4).PadLeft(2, "0"c) & Hex(color_G4).PadLeft(2, "0"c) & Hex(color_B4).PadLeft(2, "0"c)
                     Dim napr4 As String
                     ' The total is copied as it stands, without rounding.
                     napr4 = core.finalovasectvys(i).Text
@@ -817,11 +736,7 @@ Public Class tiskovy_formular_16
                     color_R5 = core.finalovasectvys_prep(i).BackColor.R.ToString
                     color_G5 = core.finalovasectvys_prep(i).BackColor.G.ToString
                     color_B5 = core.finalovasectvys_prep(i).BackColor.B.ToString
-                    If Hex(color_R5) = "0" Then
-                        Hexa5 = Hex(color_R5).PadLeft(2, "0"c) & Hex(color_G5).PadLeft(2, "0"c) & Hex(color_B5).PadLeft(2, "0"c)
-                    Else
-                        Hexa5 = Hex(color_R5).PadLeft(2, "0"c) & Hex(color_G5).PadLeft(2, "0"c) & Hex(color_B5).PadLeft(2, "0"c)
-                    End If
+                    Hexa5 = Hex(color_R5).PadLeft(2, "0"c) & Hex(color_G5).PadLeft(2, "0"c) & Hex(color_B5).PadLeft(2, "0"c)
                     Dim napr5 As String
                     ' Same "a + b = c" handling as in the category tables: the value after " = "
                     ' is ignored and recomputed from a and b.

@@ -9,7 +9,7 @@ Imports System.Drawing.Color
 Public Class tiskovy_formular_4
    
 
-    Private Sub Form3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub tiskovy_formular_4_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Text = loader.lng_baseresults
 
         Button1.Text = loader.lng_printonprinters
@@ -95,7 +95,6 @@ Public Class tiskovy_formular_4
                                           i & " " & loader.lng_round & " " & core.nazvyletovychuloh(i) & "</th>")
             Next
             strOutputWriter.WriteLine("<th valign='top' width='75 px' >pen</th>")
-            Dim result(10) As String
             Dim s1 As String
             Dim s2 As String
             Dim s3 As String
@@ -112,7 +111,7 @@ Public Class tiskovy_formular_4
                 s3 = core.pozice(i).BackColor.B.ToString
                 ' s is rebuilt from each label's own back colour just before that label's cell is
                 ' written, so a colour cell always carries the colour of the value it prints.
-                If Hex(s1) = "0" Then : s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c) : Else : s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c) : End If
+                s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c)
 
                 ' Rows with an index below pocetstartovistfinale get an asterisk after the
                 ' position, but only when volbafinale has index 1 or more.
@@ -136,7 +135,7 @@ Public Class tiskovy_formular_4
                 ' below. The lookup is repeated for every field instead of being stored.
                 strOutputWriter.WriteLine("<td align='left' width='250px'><b>" & core.arruz(1, i).Text & " </b></td>")
 
-                Dim gs4 As String
+                Dim tym As String
 
 
                 ' A group number of "0" means the competitor is in no team and prints "-".
@@ -146,24 +145,24 @@ Public Class tiskovy_formular_4
                     ' last one's text is used.
                     Dim nodeList_2 As Xml.XmlNodeList = core.actual_contest_xml.GetElementsByTagName("team" & core.uzivatel(core.najdi_uzivatele_dle_listboxjmena(core.arruz(1, i).Text)).veskupine.ToString)
                     For Each node As XmlElement In nodeList_2
-                        gs4 = node.InnerText
+                        tym = node.InnerText
                     Next
                 Else
-                    gs4 = "-"
+                    tym = "-"
                 End If
 
-                Dim at As String
+                Dim vekovakat As String
 
                 ' kategorie 0, 1 and 2 map to lng_agecatsen, lng_agecatjun and lng_agecatpup.
-                If core.uzivatel(core.najdi_uzivatele_dle_listboxjmena(core.arruz(1, i).Text)).kategorie = 0 Then at = loader.lng_agecatsen
-                If core.uzivatel(core.najdi_uzivatele_dle_listboxjmena(core.arruz(1, i).Text)).kategorie = 1 Then at = loader.lng_agecatjun
-                If core.uzivatel(core.najdi_uzivatele_dle_listboxjmena(core.arruz(1, i).Text)).kategorie = 2 Then at = loader.lng_agecatpup
+                If core.uzivatel(core.najdi_uzivatele_dle_listboxjmena(core.arruz(1, i).Text)).kategorie = 0 Then vekovakat = loader.lng_agecatsen
+                If core.uzivatel(core.najdi_uzivatele_dle_listboxjmena(core.arruz(1, i).Text)).kategorie = 1 Then vekovakat = loader.lng_agecatjun
+                If core.uzivatel(core.najdi_uzivatele_dle_listboxjmena(core.arruz(1, i).Text)).kategorie = 2 Then vekovakat = loader.lng_agecatpup
 
                 If CheckedListBox1.GetItemCheckState(2) = CheckState.Checked Then strOutputWriter.WriteLine("<td align='left' width='100 px'>" & core.uzivatel(core.najdi_uzivatele_dle_listboxjmena(core.arruz(1, i).Text)).klub & "</td>")
                 If CheckedListBox1.GetItemCheckState(3) = CheckState.Checked Then strOutputWriter.WriteLine("<td align='left' width='150 px'>" & core.uzivatel(core.najdi_uzivatele_dle_listboxjmena(core.arruz(1, i).Text)).licencenat & "</td>")
                 If CheckedListBox1.GetItemCheckState(4) = CheckState.Checked Then strOutputWriter.WriteLine("<td align='left' width='100 px'>" & core.uzivatel(core.najdi_uzivatele_dle_listboxjmena(core.arruz(1, i).Text)).frekvence & "</td>")
-                If CheckedListBox1.GetItemCheckState(5) = CheckState.Checked Then strOutputWriter.WriteLine("<td align='left' width='100 px'>" & at & "</td>")
-                If CheckedListBox1.GetItemCheckState(6) = CheckState.Checked Then strOutputWriter.WriteLine("<td align='left' width='100 px'>" & gs4 & "</td>")
+                If CheckedListBox1.GetItemCheckState(5) = CheckState.Checked Then strOutputWriter.WriteLine("<td align='left' width='100 px'>" & vekovakat & "</td>")
+                If CheckedListBox1.GetItemCheckState(6) = CheckState.Checked Then strOutputWriter.WriteLine("<td align='left' width='100 px'>" & tym & "</td>")
                 If CheckedListBox1.GetItemCheckState(7) = CheckState.Checked Then strOutputWriter.WriteLine("<td align='left' width='50 px'>" & core.uzivatel(core.najdi_uzivatele_dle_listboxjmena(core.arruz(1, i).Text)).stat & "</td>")
                 If CheckedListBox1.GetItemCheckState(8) = CheckState.Checked Then strOutputWriter.WriteLine("<td align='left' width='150 px'>" & core.uzivatel(core.najdi_uzivatele_dle_listboxjmena(core.arruz(1, i).Text)).licencefai & "</td>")
                 If CheckedListBox1.GetItemCheckState(9) = CheckState.Checked Then strOutputWriter.WriteLine("<td align='left' width='150 px'>" & core.uzivatel(core.najdi_uzivatele_dle_listboxjmena(core.arruz(1, i).Text)).faiid & "</td>")
@@ -176,7 +175,7 @@ Public Class tiskovy_formular_4
                 s2 = core.sectvys_prep(i).BackColor.G.ToString
                 s3 = core.sectvys_prep(i).BackColor.B.ToString
 
-                If Hex(s1) = "0" Then : s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c) : Else : s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c) : End If
+                s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c)
                 ' This uses the same condition as the recount header, so the header and the cells
                 ' stay aligned.
                 If core.ComboBox_prepocitavatna1000.SelectedIndex = 0 Then
@@ -192,7 +191,7 @@ Public Class tiskovy_formular_4
                 s2 = core.sectvys(i).BackColor.G.ToString
                 s3 = core.sectvys(i).BackColor.B.ToString
 
-                If Hex(s1) = "0" Then : s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c) : Else : s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c) : End If
+                s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c)
                 If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                     strOutputWriter.WriteLine("<td align='center' width='20px' bgcolor='#" & s & "'>" & core.sectvys(i).Text & " </td>")
                 Else
@@ -205,7 +204,7 @@ Public Class tiskovy_formular_4
                 s2 = core.postuplabel(i).BackColor.G.ToString
                 s3 = core.postuplabel(i).BackColor.B.ToString
 
-                If Hex(s1) = "0" Then : s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c) : Else : s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c) : End If
+                s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c)
                 If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                     strOutputWriter.WriteLine("<td align='center' width='20px' bgcolor='#" & s & "'>" & core.postuplabel(i).Text & " </td>")
                 Else
@@ -221,21 +220,20 @@ Public Class tiskovy_formular_4
                     s2 = core.arruz(1 + k, i).BackColor.G.ToString
                     s3 = core.arruz(1 + k, i).BackColor.B.ToString
 
-                    If Hex(s1) = "0" Then : s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c) : Else : s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c) : End If
-                    Dim sex() As String
+                    s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c)
+                    Dim radky() As String
                     Dim result_l As String
                     ' Option 1 keeps only the first line of the cell. Otherwise the second line is
                     ' passed through niceresults and placed under the first.
                     If CheckedListBox1.GetItemCheckState(1) = CheckState.Checked Then
-                        sex = Split(core.arruz(1 + k, i).Text, vbNewLine)
-                        result_l = sex(0)
+                        radky = Split(core.arruz(1 + k, i).Text, vbNewLine)
+                        result_l = radky(0)
                     Else
-                        result_l = core.arruz(1 + k, i).Text
 
                         ' A cell without a line break gets an empty second line.
-                        sex = Split(core.arruz(1 + k, i).Text & vbNewLine, vbNewLine)
-                        result_l = sex(0) & "<br>"
-                        result_l = result_l & core.niceresults(sex(1))
+                        radky = Split(core.arruz(1 + k, i).Text & vbNewLine, vbNewLine)
+                        result_l = radky(0) & "<br>"
+                        result_l = result_l & core.niceresults(radky(1))
                     End If
                     ' Any line breaks left in the text become <br> so they survive in HTML.
                     result_l = Replace(result_l, vbNewLine, "<br>")
@@ -263,7 +261,7 @@ Public Class tiskovy_formular_4
                 s2 = core.pen(i).BackColor.G.ToString
                 s3 = core.pen(i).BackColor.B.ToString
 
-                If Hex(s1) = "0" Then : s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c) : Else : s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c) : End If
+                s = Hex(s1).PadLeft(2, "0"c) & Hex(s2).PadLeft(2, "0"c) & Hex(s3).PadLeft(2, "0"c)
 
                 If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                     strOutputWriter.WriteLine("<td align='center' width='50px' bgcolor='#" & s & "'>" & core.pen(i).Text & " </td>")

@@ -3,7 +3,7 @@ Public Class tiskovy_formular_7
     ''' Fills the four options in a fixed order. printhtml and the SelectedIndexChanged handler both
     ''' refer to them by index.
     ''' </summary>
-    Private Sub Form3_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub tiskovy_formular_7_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Me.Text = loader.lng_cmpltres
         kat.Text = core.volbakategorie.SelectedItem
         Button1.Text = loader.lng_savetohtml
@@ -31,11 +31,10 @@ Public Class tiskovy_formular_7
 
         If core.kontrola2 = True Then
 
-            Dim arruzky As String = 0
+            Dim arruzky As Integer = 0
 
             core.Button45.Enabled = True
             Dim barvacontrol1 As String
-            Dim barvacontrol2 As String
             ' The hidden box decides the variant. Text "1" picks lng_html13 as the title and
             ' file-name part and adds the contest details table further down. Any other text picks
             ' lng_html2 and leaves the table out.
@@ -106,10 +105,11 @@ Public Class tiskovy_formular_7
             writer.WriteLine(loader.lng_cmpltres & "<br>")
 
             ' This counts the columns to the left of the qualifying block that a non-finalist row
-            ' must span at 387. That is the complete total, pocetfinkol - 1 flights and the pen
+            ' must span in the colspan cells further down. That is the complete total,
+            ' pocetfinkol - 1 flights and the pen
             ' column, so pocetfinkol + 1. Example: pocetfinkol = 3 gives 4 (complete, 2 flights,
             ' pen), or 5 when the recount column is also shown. The position column is covered
-            ' separately at 388.
+            ' separately in the colspan cells further down.
             arruzky = core.pocetfinkol + 1
 
             ' The final header set and the final cells in each row appear only when pocetfinkol >
@@ -144,8 +144,6 @@ Public Class tiskovy_formular_7
 
             writer.WriteLine("<th valign='top' width='200 px'>pen</th>")
 
-            Dim Arr6() As String
-            ReDim Arr6(10)
             Dim kontrolnipromenna4 As Single
             ' In air combat modes every competitor gets the final cells. Otherwise only the first
             ' pocetstartovistfinale rows do, and the rest get placeholder cells.
@@ -172,18 +170,12 @@ Public Class tiskovy_formular_7
                         barvav1 = core.superfinalovapozice(i).BackColor.R.ToString
                         barvav2 = core.superfinalovapozice(i).BackColor.G.ToString
                         barvav3 = core.superfinalovapozice(i).BackColor.B.ToString
-                        If Hex(barvav1) = "0" Then
-                            barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
-                        Else
-                            barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
+                        barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
 
-
-                        End If
-
-                        ' A check state of 1 is CheckState.Checked. Item 0 is the colour option,
+                        ' Item 0 is the colour option,
                         ' item 1 line breaks, item 2 points only and item 3 formatted results. The
-                        ' indices follow the Add order in Form3_Load.
-                        If CheckedListBox1.GetItemCheckState(0) = 1 Then
+                        ' indices follow the Add order in tiskovy_formular_7_Load.
+                        If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                             writer.WriteLine("<td  align='center'bgcolor='#" & barvacontrol1 & "'>" & core.superfinalovapozice(i).Text & "</td>")
                         Else
                             writer.WriteLine("<td align='center'>" & core.superfinalovapozice(i).Text & "</td>")
@@ -195,17 +187,11 @@ Public Class tiskovy_formular_7
                             barvav1 = core.prep_superfinale(i).BackColor.R.ToString
                             barvav2 = core.prep_superfinale(i).BackColor.G.ToString
                             barvav3 = core.prep_superfinale(i).BackColor.B.ToString
-                            If Hex(barvav1) = "0" Then
-                                barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
-                            Else
-                                barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
-
-
-                            End If
+                            barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
 
                         End If
                         If core.ComboBox_prepna1000celkove.SelectedIndex = 0 Then
-                            If CheckedListBox1.GetItemCheckState(0) = 1 Then
+                            If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                                 writer.WriteLine("<td  align='center'  bgcolor='#" & barvacontrol1 & "'>" & core.prep_superfinale(i).Text & "</td>")
                             Else
                                 writer.WriteLine("<td align='center' >" & core.prep_superfinale(i).Text & "</td>")
@@ -219,15 +205,9 @@ Public Class tiskovy_formular_7
                         barvav1 = core.finalova_vysledektextbox(0, i).BackColor.R.ToString
                         barvav2 = core.finalova_vysledektextbox(0, i).BackColor.G.ToString
                         barvav3 = core.finalova_vysledektextbox(0, i).BackColor.B.ToString
-                        If Hex(barvav1) = "0" Then
-                            barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
-                        Else
-                            barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
-
-
-                        End If
+                        barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
                         If core.pocetfinkol > 1 Then
-                            If CheckedListBox1.GetItemCheckState(0) = 1 Then
+                            If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                                 writer.WriteLine("<td align='center'  bgcolor='#" & barvacontrol1 & "'>" & core.finalova_vysledektextbox(0, i).Text & "</td>")
                             Else
                                 writer.WriteLine("<td align='center' >" & core.finalova_vysledektextbox(0, i).Text & "</td>")
@@ -238,62 +218,53 @@ Public Class tiskovy_formular_7
 
                         Dim n As Single
                         For n = 1 To core.pocetfinkol - 1
-                            Dim Arr7() As String
-                            Dim Naic340 As String
-                            Dim Arr1() As String
+                            Dim radkybunky() As String
+                            Dim bunka As String
+                            Dim radky() As String
 
                             ' Points only keeps the first line of the cell text. Split on an empty
-                            ' text returns one empty element, so Arr1(0) exists even for a blank
+                            ' text returns one empty element, so radky(0) exists even for a blank
                             ' cell.
-                            If CheckedListBox1.GetItemCheckState(2) = 1 Then
+                            If CheckedListBox1.GetItemCheckState(2) = CheckState.Checked Then
                                 'novy code 13.07.2013
-                                Arr1 = Split(core.finalova_vysledektextbox(n, i).Text, vbNewLine)
-                                Naic340 = Arr1(0)
+                                radky = Split(core.finalova_vysledektextbox(n, i).Text, vbNewLine)
+                                bunka = radky(0)
                                 'end of novy code 13.07.2013
 
                             Else
-                                Naic340 = core.finalova_vysledektextbox(n, i).Text
+                                bunka = core.finalova_vysledektextbox(n, i).Text
                             End If
                             ' Without this, the line breaks inside a multi-line cell collapse into
                             ' spaces in the HTML.
-                            If CheckedListBox1.GetItemCheckState(1) = 1 Then
-                                Naic340 = Replace(Naic340, vbNewLine, "<br>")
-
-                            Else
-                                Naic340 = Naic340
+                            If CheckedListBox1.GetItemCheckState(1) = CheckState.Checked Then
+                                bunka = Replace(bunka, vbNewLine, "<br>")
 
                             End If
 
                             ' Formatted results replaces whatever the two steps above produced.
-                            ' Arr7(1) is passed to niceresults; a one-line cell gets an empty second
+                            ' radkybunky(1) is passed to niceresults; a one-line cell gets an empty second
                             ' line. With points only also checked, just the formatted second line is
                             ' written.
-                            If CheckedListBox1.GetItemCheckState(3) = 1 Then
-                                Arr7 = Split(core.finalova_vysledektextbox(n, i).Text & vbNewLine, vbNewLine)
-                                Dim Naic342 As String
-                                If CheckedListBox1.GetItemCheckState(2) = 1 Then
-                                    Naic342 = ""
+                            If CheckedListBox1.GetItemCheckState(3) = CheckState.Checked Then
+                                radkybunky = Split(core.finalova_vysledektextbox(n, i).Text & vbNewLine, vbNewLine)
+                                Dim prvniradek As String
+                                If CheckedListBox1.GetItemCheckState(2) = CheckState.Checked Then
+                                    prvniradek = ""
                                 Else
-                                    Naic342 = Arr7(0) & "<br>"
+                                    prvniradek = radkybunky(0) & "<br>"
                                 End If
-                                Naic340 = Naic342 & core.niceresults(Arr7(1))
+                                bunka = prvniradek & core.niceresults(radkybunky(1))
                             End If
                             barvav1 = core.finalova_vysledektextbox(n, i).BackColor.R.ToString
                             barvav2 = core.finalova_vysledektextbox(n, i).BackColor.G.ToString
                             barvav3 = core.finalova_vysledektextbox(n, i).BackColor.B.ToString
                             ' Each of R, G and B is turned into hex digits and the results are
                             ' joined. Example: 255, 160, 122 gives FFA07A.
-                            If Hex(barvav1) = "0" Then
-                                barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
+                            barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
+                            If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
+                                writer.WriteLine("<td align='center' bgcolor='#" & barvacontrol1 & "'>" & bunka & "</td>")
                             Else
-                                barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
-
-
-                            End If
-                            If CheckedListBox1.GetItemCheckState(0) = 1 Then
-                                writer.WriteLine("<td align='center' bgcolor='#" & barvacontrol1 & "'>" & Naic340 & "</td>")
-                            Else
-                                writer.WriteLine("<td align='center'>" & Naic340 & "</td>")
+                                writer.WriteLine("<td align='center'>" & bunka & "</td>")
                             End If
                         Next
 
@@ -302,14 +273,8 @@ Public Class tiskovy_formular_7
                         barvav1 = core.pensf(i).BackColor.R.ToString
                         barvav2 = core.pensf(i).BackColor.G.ToString
                         barvav3 = core.pensf(i).BackColor.B.ToString
-                        If Hex(barvav1) = "0" Then
-                            barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
-                        Else
-                            barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
-
-
-                        End If
-                        If CheckedListBox1.GetItemCheckState(0) = 1 Then
+                        barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
+                        If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                             writer.WriteLine("<td align='center' bgcolor='#" & barvacontrol1 & "'>" & core.pensf(i).Text & "</td>")
                         Else
                             writer.WriteLine("<td align='center'>" & core.pensf(i).Text & "</td>")
@@ -329,23 +294,18 @@ Public Class tiskovy_formular_7
                 barvav1 = core.finalovapozice(i).BackColor.R.ToString
                 barvav2 = core.finalovapozice(i).BackColor.G.ToString
                 barvav3 = core.finalovapozice(i).BackColor.B.ToString
-                If Hex(barvav1) = "0" Then
-                    barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
-                Else
-                    barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
-
-                End If
+                barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
                 ' The first pocetstartovistfinale rows are marked with an asterisk as the
                 ' competitors who start in the final.
                 If i < core.pocetstartovistfinale Then
-                    If CheckedListBox1.GetItemCheckState(0) = 1 Then
+                    If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                         writer.WriteLine("<td align='center'  bgcolor='#" & barvacontrol1 & "'>" & core.finalovapozice(i).Text & "* </td>")
                     Else
                         writer.WriteLine("<td align='center' >" & core.finalovapozice(i).Text & " *</td>")
                     End If
                 Else
 
-                    If CheckedListBox1.GetItemCheckState(0) = 1 Then
+                    If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                         writer.WriteLine("<td align='center'  bgcolor='#" & barvacontrol1 & "'>" & core.finalovapozice(i).Text & " </td>")
 
 
@@ -364,18 +324,12 @@ Public Class tiskovy_formular_7
                 barvav1 = core.finalovasectvys_prep(i).BackColor.R.ToString
                 barvav2 = core.finalovasectvys_prep(i).BackColor.G.ToString
                 barvav3 = core.finalovasectvys_prep(i).BackColor.B.ToString
-                If Hex(barvav1) = "0" Then
-                    barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
-                Else
-                    barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
+                barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
 
-
-                End If
-
-                ' The recount cell is written under the same condition as its header at 223,
+                ' The recount cell is written under the same condition as its header above,
                 ' keeping the columns aligned.
                 If core.ComboBox_prepna1000celkove.SelectedIndex = 0 Then
-                    If CheckedListBox1.GetItemCheckState(0) = 1 Then
+                    If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                         writer.WriteLine("<td align='center' width='20px' bgcolor='#" & barvacontrol1 & "'>" & core.finalovasectvys_prep(i).Text & "</td>")
                     Else
                         writer.WriteLine("<td align='center' width='20px' >" & core.finalovasectvys_prep(i).Text & " </td>")
@@ -385,14 +339,8 @@ Public Class tiskovy_formular_7
                 barvav1 = core.finalovasectvys(i).BackColor.R.ToString
                 barvav2 = core.finalovasectvys(i).BackColor.G.ToString
                 barvav3 = core.finalovasectvys(i).BackColor.B.ToString
-                If Hex(barvav1) = "0" Then
-                    barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
-                Else
-                    barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
-
-
-                End If
-                If CheckedListBox1.GetItemCheckState(0) = 1 Then
+                barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
+                If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                     writer.WriteLine("<td align='center' width='20px' bgcolor='#" & barvacontrol1 & "'>" & core.finalovasectvys(i).Text & " </td>")
                 Else
                     writer.WriteLine("<td align='center' width='20px' >" & core.finalovasectvys(i).Text & " </td>")
@@ -400,68 +348,59 @@ Public Class tiskovy_formular_7
                 Dim u1 As Single
                 ' Rounds run from 1 to pocetzaklkol, matching the round headers written earlier.
                 For u1 = 1 To core.pocetzaklkol
-                    Dim Arr5() As String
-                    Dim Naic As String
+                    Dim radky() As String
+                    Dim bunka As String
 
-                    If CheckedListBox1.GetItemCheckState(2) = 1 Then
+                    If CheckedListBox1.GetItemCheckState(2) = CheckState.Checked Then
                         'novy code 13.07.2013
-                        Arr5 = Split(core.finalovaarruz(u1 + 1, i).Text, vbNewLine)
-                        Naic = Arr5(0)
+                        radky = Split(core.finalovaarruz(u1 + 1, i).Text, vbNewLine)
+                        bunka = radky(0)
                         'end of novy code 13.07.2013
 
                     Else
-                        Naic = core.finalovaarruz(u1 + 1, i).Text
+                        bunka = core.finalovaarruz(u1 + 1, i).Text
                     End If
-                    If CheckedListBox1.GetItemCheckState(1) = 1 Then
-                        Naic = Replace(Naic, vbNewLine, "<br>")
-
-                    Else
-                        Naic = Naic
+                    If CheckedListBox1.GetItemCheckState(1) = CheckState.Checked Then
+                        bunka = Replace(bunka, vbNewLine, "<br>")
 
                     End If
 
                     ' Same rule as in the final flights: a one-line cell gets an empty second line,
                     ' and this result overrides the points-only and line-break output.
-                    If CheckedListBox1.GetItemCheckState(3) = 1 Then
-                        Dim Arr4() As String
-                        Arr4 = Split(core.finalovaarruz(u1 + 1, i).Text & vbNewLine, vbNewLine)
-                        Dim Naic1 As String
-                        If CheckedListBox1.GetItemCheckState(2) = 1 Then
-                            Naic1 = ""
+                    If CheckedListBox1.GetItemCheckState(3) = CheckState.Checked Then
+                        Dim radkybunky() As String
+                        radkybunky = Split(core.finalovaarruz(u1 + 1, i).Text & vbNewLine, vbNewLine)
+                        Dim prvniradek As String
+                        If CheckedListBox1.GetItemCheckState(2) = CheckState.Checked Then
+                            prvniradek = ""
                         Else
-                            Naic1 = Arr4(0) & "<br>"
+                            prvniradek = radkybunky(0) & "<br>"
                         End If
-                        Naic = Naic1 & core.niceresults(Arr4(1))
+                        bunka = prvniradek & core.niceresults(radkybunky(1))
                     End If
                     barvav1 = core.finalovaarruz(u1 + 1, i).BackColor.R.ToString
                     barvav2 = core.finalovaarruz(u1 + 1, i).BackColor.G.ToString
                     barvav3 = core.finalovaarruz(u1 + 1, i).BackColor.B.ToString
-                    If Hex(barvav1) = "0" Then
-                        barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
-                    Else
-                        barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
+                    barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
 
-
-                    End If
-
-                    If CheckedListBox1.GetItemCheckState(0) = 1 Then
+                    If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                         ' BackColor.ToString gives "Color [Name]" only for a named colour. A
                         ' colour built from the same ARGB values prints its components and does
                         ' not match. Cells in these two colours are struck through whether or not
                         ' the colour option is on.
                         If core.finalovaarruz(u1 + 1, i).BackColor.ToString = "Color [PaleVioletRed]" Or core.finalovaarruz(u1 + 1, i).BackColor.ToString = "Color [GreenYellow]" Then
-                            writer.WriteLine("<td align='center' width='20px' bgcolor='#" & barvacontrol1 & "'><span style='text-decoration: line-through'>" & Naic & "</span></td>")
+                            writer.WriteLine("<td align='center' width='20px' bgcolor='#" & barvacontrol1 & "'><span style='text-decoration: line-through'>" & bunka & "</span></td>")
                         Else
-                            writer.WriteLine("<td align='center' width='20px' bgcolor='#" & barvacontrol1 & "'><span style='text-decoration: none'>" & Naic & "</span></td>")
+                            writer.WriteLine("<td align='center' width='20px' bgcolor='#" & barvacontrol1 & "'><span style='text-decoration: none'>" & bunka & "</span></td>")
 
                         End If
                     Else
                         'novy blok 8.11.2014
 
                         If core.finalovaarruz(u1 + 1, i).BackColor.ToString = "Color [PaleVioletRed]" Or core.finalovaarruz(u1 + 1, i).BackColor.ToString = "Color [GreenYellow]" Then
-                            writer.WriteLine("<td align='center' width='20px'><span style='text-decoration: line-through'>" & Naic & "</span></td>")
+                            writer.WriteLine("<td align='center' width='20px'><span style='text-decoration: line-through'>" & bunka & "</span></td>")
                         Else
-                            writer.WriteLine("<td align='center' width='20px'><span style='text-decoration: none'>" & Naic & "</span></td>")
+                            writer.WriteLine("<td align='center' width='20px'><span style='text-decoration: none'>" & bunka & "</span></td>")
 
                         End If
 
@@ -473,15 +412,9 @@ Public Class tiskovy_formular_7
                 barvav1 = core.penf(i).BackColor.R.ToString
                 barvav2 = core.penf(i).BackColor.G.ToString
                 barvav3 = core.penf(i).BackColor.B.ToString
-                If Hex(barvav1) = "0" Then
-                    barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
-                Else
-                    barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
-
-
-                End If
+                barvacontrol1 = Hex(barvav1).PadLeft(2, "0"c) & Hex(barvav2).PadLeft(2, "0"c) & Hex(barvav3).PadLeft(2, "0"c)
                 ' The penalty cell closes the row and belongs under the final "pen" header.
-                If CheckedListBox1.GetItemCheckState(0) = 1 Then
+                If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                     writer.WriteLine("<td align='center' bgcolor='#" & barvacontrol1 & "'>" & core.penf(i).Text & "</td>")
                 Else
                     writer.WriteLine("<td align='center'>" & core.penf(i).Text & "</td>")
@@ -525,21 +458,21 @@ Public Class tiskovy_formular_7
     Private Sub CheckedListBox1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles CheckedListBox1.SelectedIndexChanged
         ' Line breaks, points only and formatted results exclude one another. Checking any one of
         ' them clears the other two. The colour option, item 0, is never touched here.
-        If CheckedListBox1.SelectedIndex = 3 And CheckedListBox1.GetItemCheckState(3) = 1 Then
-            CheckedListBox1.SetItemCheckState(2, 0)
-            CheckedListBox1.SetItemCheckState(1, 0)
+        If CheckedListBox1.SelectedIndex = 3 And CheckedListBox1.GetItemCheckState(3) = CheckState.Checked Then
+            CheckedListBox1.SetItemCheckState(2, CheckState.Unchecked)
+            CheckedListBox1.SetItemCheckState(1, CheckState.Unchecked)
             System.Threading.Thread.Sleep(10)
 
         Else
-            If CheckedListBox1.SelectedIndex = 2 And CheckedListBox1.GetItemCheckState(2) = 1 Then
-                CheckedListBox1.SetItemCheckState(3, 0)
-                CheckedListBox1.SetItemCheckState(1, 0)
+            If CheckedListBox1.SelectedIndex = 2 And CheckedListBox1.GetItemCheckState(2) = CheckState.Checked Then
+                CheckedListBox1.SetItemCheckState(3, CheckState.Unchecked)
+                CheckedListBox1.SetItemCheckState(1, CheckState.Unchecked)
                 System.Threading.Thread.Sleep(10)
             Else
 
-                If CheckedListBox1.SelectedIndex = 1 And CheckedListBox1.GetItemCheckState(1) = 1 Then
-                    CheckedListBox1.SetItemCheckState(3, 0)
-                    CheckedListBox1.SetItemCheckState(2, 0)
+                If CheckedListBox1.SelectedIndex = 1 And CheckedListBox1.GetItemCheckState(1) = CheckState.Checked Then
+                    CheckedListBox1.SetItemCheckState(3, CheckState.Unchecked)
+                    CheckedListBox1.SetItemCheckState(2, CheckState.Unchecked)
                     System.Threading.Thread.Sleep(10)
                 Else
                 End If
@@ -557,9 +490,9 @@ Public Class tiskovy_formular_7
         core.preparesave(core.path_save & loader.fileseparator & "..\tisk\" & loader.loader_soutezname & "_" & htmlout & ".html")
         Close()
 
-        ' Style 4 is Yes/No, and a return of 6 means Yes. htmlout is a field, so it can still be
+        ' htmlout is a field, so it can still be
         ' read here after Close.
-        If MsgBox(loader.lng_openfile, 4) = 6 Then System.Diagnostics.Process.Start(core.path_save & loader.fileseparator & "..\tisk\" & loader.loader_soutezname & "_" & htmlout & ".html")
+        If MsgBox(loader.lng_openfile, MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then System.Diagnostics.Process.Start(core.path_save & loader.fileseparator & "..\tisk\" & loader.loader_soutezname & "_" & htmlout & ".html")
 
     End Sub
 End Class

@@ -1,5 +1,5 @@
 Public Class tiskovy_formular_8
-    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub tiskovy_formular_8_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' This single item is index 0 everywhere below and starts checked, so colored output is
         ' the default.
         CheckedListBox1.Items.Add("Barevně")
@@ -11,7 +11,7 @@ Public Class tiskovy_formular_8
 
     Private Sub printhtml()
 
-        Dim delkacasovky2 As String
+        Dim delkacasovky2 As Integer
 
         ' Without totalled results nothing is written, and the callers close the form without
         ' printing or saving.
@@ -96,7 +96,6 @@ Public Class tiskovy_formular_8
             Next
             writer.WriteLine("</tr>")
 
-            Dim foto__rgb() As String = New String(10) {}
             For i = 0 To core.pocetsoutezicich - 1
                 writer.WriteLine("<tr>")
                 Dim hodnotaR As String = core.pozice(i).BackColor.R.ToString()
@@ -107,11 +106,7 @@ Public Class tiskovy_formular_8
                 Dim hodnota_hex As String
                 ' Hex turns each decimal component string into hex text, padded to two digits, for
                 ' example 255, 128, 0 gives FF8000.
-                If Hex(hodnotaR) = "0" Then
-                    hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
-                Else
-                    hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
-                End If
+                hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
 
 
                 ' Rows are in final ranking order. The first pocetstartovistfinale competitors are
@@ -141,28 +136,23 @@ Public Class tiskovy_formular_8
                 writer.WriteLine("<td align='left' width='170px'><b>" & (core.uzivatel(core.najdi_uzivatele_dle_listboxjmena(core.finalovaarruz(1, i).Text)).faiid) & " </b></td>")
 
 
-                Dim predel As Single = core.pocetzaklkol
                 ' Round results sit in columns 2 to pocetzaklkol + 1, hence a + 1.
-                For a As Single = 1 To predel
+                For a As Single = 1 To core.pocetzaklkol
                     hodnotaR = core.finalovaarruz(a + 1, i).BackColor.R.ToString()
                     hodnotaG = core.finalovaarruz(a + 1, i).BackColor.G.ToString()
                     hodnotaB = core.finalovaarruz(a + 1, i).BackColor.B.ToString()
-                    If Hex(hodnotaR) = "0" Then
-                        hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
-                    Else
-                        hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
-                    End If
+                    hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
 
-                    Dim foto__rgb22() As String = New String(2) {}
+                    Dim radkykola() As String = New String(2) {}
                     ' A round cell holds two lines separated by CR LF; a missing second line is
                     ' empty. A first line that is not numeric fails the Single conversion.
-                    foto__rgb22 = Split(core.finalovaarruz(a + 1, i).Text & vbCrLf, vbCrLf)
+                    radkykola = Split(core.finalovaarruz(a + 1, i).Text & vbCrLf, vbCrLf)
                     ' Passing the first line through Single normalizes how the number is printed,
                     ' for example "012.50" becomes "12.5" under the current culture.
-                    Dim input As Single = CType(foto__rgb22(0), Single)
+                    Dim input As Single = CType(radkykola(0), Single)
 
                     Dim cas1 As String
-                    cas1 = input & "<br>" & foto__rgb22(1)
+                    cas1 = input & "<br>" & radkykola(1)
 
 
 
@@ -188,11 +178,7 @@ Public Class tiskovy_formular_8
                 hodnotaR = core.finalovasectvys(i).BackColor.R.ToString()
                 hodnotaG = core.finalovasectvys(i).BackColor.G.ToString()
                 hodnotaB = core.finalovasectvys(i).BackColor.B.ToString()
-                If Hex(hodnotaR) = "0" Then
-                    hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
-                Else
-                    hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
-                End If
+                hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
 
                 Dim vysledek As String = core.finalovasectvys(i).Text
                 If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
@@ -205,11 +191,7 @@ Public Class tiskovy_formular_8
                 hodnotaR = core.finalovasectvys_prep(i).BackColor.R.ToString()
                 hodnotaG = core.finalovasectvys_prep(i).BackColor.G.ToString()
                 hodnotaB = core.finalovasectvys_prep(i).BackColor.B.ToString()
-                If Hex(hodnotaR) = "0" Then
-                    hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
-                Else
-                    hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
-                End If
+                hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
                 If core.finalovasectvys_prep(i).Text.Contains("+") = True Then
 
                     Dim castka_prredpoc() As String
@@ -243,7 +225,7 @@ Public Class tiskovy_formular_8
                     writer.WriteLine("<td align='center' width='20px' >" & vysledek & " </td>")
                 End If
 
-                Dim foto_FF() As String = New String(2) {}
+                Dim radkyletu() As String = New String(2) {}
                 If core.pocetfinkol > 1 Then
 
                     ' Only finalists get final cells. The colors of both summary cells come from
@@ -254,19 +236,14 @@ Public Class tiskovy_formular_8
                         hodnotaG = core.finalova_vysledektextbox(0, i).BackColor.G.ToString
                         hodnotaB = core.finalova_vysledektextbox(0, i).BackColor.B.ToString
 
-                        If Hex(hodnotaR) = "0" Then
-                            hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
-                        Else
-                            hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
-                        End If
+                        hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
 
                         If core.pocetfinkol > 2 Then
                             vysledek = core.prep_superfinale(i).Text
-                            Dim vysledek_bod As String = vysledek
                             If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
-                                writer.WriteLine("<td   align='center' bgcolor='#" & hodnota_hex & "'>" & vysledek_bod & "</td>")
+                                writer.WriteLine("<td   align='center' bgcolor='#" & hodnota_hex & "'>" & vysledek & "</td>")
                             Else
-                                writer.WriteLine("<td  align='center' >" & vysledek_bod & "</td>")
+                                writer.WriteLine("<td  align='center' >" & vysledek & "</td>")
                             End If
 
 
@@ -276,11 +253,10 @@ Public Class tiskovy_formular_8
 
                         If core.pocetfinkol > 1 Then
                             vysledek = core.finalova_vysledektextbox(0, i).Text
-                            Dim vysledek_bod As String = vysledek
                             If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
-                                writer.WriteLine("<td   align='center'  bgcolor='#" & hodnota_hex & "'>" & vysledek_bod & "</td>")
+                                writer.WriteLine("<td   align='center'  bgcolor='#" & hodnota_hex & "'>" & vysledek & "</td>")
                             Else
-                                writer.WriteLine("<td  align='center'  >" & vysledek_bod & "</td>")
+                                writer.WriteLine("<td  align='center'  >" & vysledek & "</td>")
                             End If
 
                         End If
@@ -289,21 +265,17 @@ Public Class tiskovy_formular_8
                             ' Each final flight cell also holds two lines separated by CR LF.
                             ' Index 0 of finalova_vysledektextbox holds the final result, so
                             ' flights start at 1.
-                            foto_FF = Split(core.finalova_vysledektextbox(a, i).Text & vbCrLf, vbCrLf)
+                            radkyletu = Split(core.finalova_vysledektextbox(a, i).Text & vbCrLf, vbCrLf)
 
-                            vysledek = foto_FF(0)
+                            vysledek = radkyletu(0)
                             Dim cas1 As String
-                            cas1 = vysledek & "<br>" & foto_FF(1)
+                            cas1 = vysledek & "<br>" & radkyletu(1)
 
 
                             hodnotaR = core.finalova_vysledektextbox(a, i).BackColor.R.ToString()
                             hodnotaG = core.finalova_vysledektextbox(a, i).BackColor.G.ToString()
                             hodnotaB = core.finalova_vysledektextbox(a, i).BackColor.B.ToString()
-                            If Hex(hodnotaR) = "0" Then
-                                hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
-                            Else
-                                hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
-                            End If
+                            hodnota_hex = Hex(hodnotaR).PadLeft(2, "0"c) & Hex(hodnotaG).PadLeft(2, "0"c) & Hex(hodnotaB).PadLeft(2, "0"c)
                             If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
 
                                 writer.WriteLine("<td  align='center'  bgcolor='#" & hodnota_hex & "'>" & cas1 & "</td>")

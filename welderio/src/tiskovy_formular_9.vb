@@ -1,5 +1,5 @@
 Public Class tiskovy_formular_9
-    Private Sub Form3_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub tiskovy_formular_9_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Button1.Text = loader.lng_printonprinters
         Button2.Text = loader.lng_saveintopc
@@ -73,7 +73,6 @@ Public Class tiskovy_formular_9
                 sw.WriteLine("<th valign='top' width='200 px' >" & cyklus & " " & loader.lng_round & " " & core.nazvyletovychuloh(cyklus) & "</th>")
             Next
 
-            Dim radek(10) As String
             ' The row number is the suffix of the control names. If a control for some row in this
             ' range is missing, Controls(name) returns Nothing and the property access throws.
             For cyklus = 0 To core.celkemvevybraneagecat
@@ -86,11 +85,7 @@ Public Class tiskovy_formular_9
                 b = core.Panel13.Controls("age_finalovapozice_" & cyklus).BackColor.B.ToString
 
                 ' Example: a back colour of 255, 192, 203 gives "FFC0CB".
-                If Hex(r) = "0" Then
-                    barva = Hex(r).PadLeft(2, "0"c) & Hex(g).PadLeft(2, "0"c) & Hex(b).PadLeft(2, "0"c)
-                Else
-                    barva = Hex(r).PadLeft(2, "0"c) & Hex(g).PadLeft(2, "0"c) & Hex(b).PadLeft(2, "0"c)
-                End If
+                barva = Hex(r).PadLeft(2, "0"c) & Hex(g).PadLeft(2, "0"c) & Hex(b).PadLeft(2, "0"c)
                 ' Rows below pocetstartovistfinale are the finalists and are marked with an
                 ' asterisk.
                 If cyklus < core.pocetstartovistfinale Then
@@ -112,11 +107,7 @@ Public Class tiskovy_formular_9
                     r = core.Panel13.Controls("age_finalovasectvys_prep_" & cyklus).BackColor.R.ToString
                     g = core.Panel13.Controls("age_finalovasectvys_prep_" & cyklus).BackColor.G.ToString
                     b = core.Panel13.Controls("age_finalovasectvys_prep_" & cyklus).BackColor.B.ToString
-                    If Hex(r) = "0" Then
-                        barva = Hex(r).PadLeft(2, "0"c) & Hex(g).PadLeft(2, "0"c) & Hex(b).PadLeft(2, "0"c)
-                    Else
-                        barva = Hex(r).PadLeft(2, "0"c) & Hex(g).PadLeft(2, "0"c) & Hex(b).PadLeft(2, "0"c)
-                    End If
+                    barva = Hex(r).PadLeft(2, "0"c) & Hex(g).PadLeft(2, "0"c) & Hex(b).PadLeft(2, "0"c)
                     If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                         sw.WriteLine("<td align='center' width='20px' bgcolor='#" & barva & "'>" & core.Panel13.Controls("age_finalovasectvys_prep_" & cyklus).Text & " </td>")
                     Else
@@ -126,11 +117,7 @@ Public Class tiskovy_formular_9
                 r = core.Panel13.Controls("age_finalovasectvys_" & cyklus).BackColor.R.ToString
                 g = core.Panel13.Controls("age_finalovasectvys_" & cyklus).BackColor.G.ToString
                 b = core.Panel13.Controls("age_finalovasectvys_" & cyklus).BackColor.B.ToString
-                If Hex(r) = "0" Then
-                    barva = Hex(r).PadLeft(2, "0"c) & Hex(g).PadLeft(2, "0"c) & Hex(b).PadLeft(2, "0"c)
-                Else
-                    barva = Hex(r).PadLeft(2, "0"c) & Hex(g).PadLeft(2, "0"c) & Hex(b).PadLeft(2, "0"c)
-                End If
+                barva = Hex(r).PadLeft(2, "0"c) & Hex(g).PadLeft(2, "0"c) & Hex(b).PadLeft(2, "0"c)
 
                 If CheckedListBox1.GetItemCheckState(0) = CheckState.Checked Then
                     sw.WriteLine("<td align='center' width='20px' bgcolor='#" & barva & "'>" & core.Panel13.Controls("age_finalovasectvys_" & cyklus).Text & " </td>")
@@ -145,11 +132,7 @@ Public Class tiskovy_formular_9
                     r = core.Panel13.Controls("age_finalovaarruz_" & rundacyklus & "_" & cyklus).BackColor.R.ToString
                     g = core.Panel13.Controls("age_finalovaarruz_" & rundacyklus & "_" & cyklus).BackColor.G.ToString
                     b = core.Panel13.Controls("age_finalovaarruz_" & rundacyklus & "_" & cyklus).BackColor.B.ToString
-                    If Hex(r) = "0" Then
-                        barva = Hex(r).PadLeft(2, "0"c) & Hex(g).PadLeft(2, "0"c) & Hex(b).PadLeft(2, "0"c)
-                    Else
-                        barva = Hex(r).PadLeft(2, "0"c) & Hex(g).PadLeft(2, "0"c) & Hex(b).PadLeft(2, "0"c)
-                    End If
+                    barva = Hex(r).PadLeft(2, "0"c) & Hex(g).PadLeft(2, "0"c) & Hex(b).PadLeft(2, "0"c)
 
                     If CheckedListBox1.GetItemCheckState(2) = CheckState.Checked Then
                         ' With points only, just the first line of the cell text is kept.
@@ -163,8 +146,6 @@ Public Class tiskovy_formular_9
                     ' newlines, which the browser shows as spaces.
                     If CheckedListBox1.GetItemCheckState(1) = CheckState.Checked Then
                         radektext = Replace(radektext, vbNewLine, "<br>")
-                    Else
-                        radektext = radektext
                     End If
                     ' Formatted results replace whatever radektext was built above, including the
                     ' <br> replacement. They read the second line of the cell text, empty in a
