@@ -9,6 +9,10 @@ dotnet build tests/welderio.Tests/welderio.Tests.vbproj -c Release -nologo -v q
 out=tests/welderio.Tests/bin/Release/net48
 export MONO_IOMAP=all
 cd "$out"
+# Mono keeps the file dialog's last folder under $HOME/.mono; a folder of an earlier run that is gone
+# makes the dialog hang, so the tests run with a HOME of their own.
+export HOME="$PWD/home"
+rm -rf "$HOME" && mkdir -p "$HOME"
 # A run that had no display (Xvfb did not start) or wrote no results (Mono hung or ended before the
 # end) is tried again, up to three times.
 for try in 1 2 3; do
