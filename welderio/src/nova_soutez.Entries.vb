@@ -18,8 +18,6 @@ Partial Public Class nova_soutez
 
         ListBox_Seznam_zavodniku.Items.Clear()
 
-
-
         ' The path is the load directory, the separator, the competition name and ".xml", so a
         ' competition named "cup" reads cup.xml from that directory. It is kept in xml_users_file
         ' so delete_uzivatele_XML saves back to the same file.
